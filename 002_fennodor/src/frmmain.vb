@@ -1,0 +1,83 @@
+#Region "Imports"
+Imports System.Web
+Imports System.Security.Permissions
+Imports System.Data.OleDb
+Imports System.Data.Odbc
+Imports System.Security.Cryptography
+Imports System.ComponentModel
+Imports System.Data.SqlTypes
+Imports System.Web.Mail
+Imports System.Net.Mail
+
+#End Region
+
+
+#Region "      FORM  Klasse      "
+Partial Public Class frmmain
+    Inherits System.Windows.Forms.Form
+
+#Region " Vom Windows Form Designer generierter Code "
+
+#Region "Variablen Definition"
+    ''' <summary>
+    ''' These fields are WithEvents, so a Handles clause on one of them follows whatever control the
+    ''' field holds. Assigning a new control detaches those handlers from the old one and attaches
+    ''' them to the new.
+    ''' </summary>
+    Friend WithEvents XpBox_Extra As ptxp1102.XPTaskBox
+    ''' <summary>
+    ''' lvw and lbx are Public, unlike most controls here, so code outside this assembly can reach
+    ''' them. Narrowing them to Friend can break such callers.
+    ''' </summary>
+    Public WithEvents lvw As System.Windows.Forms.ListView
+    Public WithEvents lbx As System.Windows.Forms.ListBox
+    Friend WithEvents XpBox_Stat As ptxp1102.XPTaskBox
+    Friend WithEvents XpBox_Log As ptxp1102.XPTaskBox
+    Friend WithEvents XpLink_Go As ptxp1102.XPLinkedLabelIcon
+    Friend WithEvents XpLink_Stop As ptxp1102.XPLinkedLabelIcon
+    Friend WithEvents XpLink_Options As ptxp1102.XPLinkedLabelIcon
+    Friend WithEvents XpLink_Uebergabe As ptxp1102.XPLinkedLabelIcon
+    Friend WithEvents XpLink_View As ptxp1102.XPLinkedLabelIcon
+    Friend WithEvents Mnu_Style_Blue As System.Windows.Forms.MenuItem
+    Friend WithEvents Mnu_Style_Olive As System.Windows.Forms.MenuItem
+    Friend WithEvents Mnu_Style_Silver As System.Windows.Forms.MenuItem
+    ''' <summary>
+    ''' Mnu_Option_1, Mnu_Option_2 and Mnu_Option are Public while Mnu_Option_3 to 5 are Friend.
+    ''' Keep each access level when renaming or moving them.
+    ''' </summary>
+    Public WithEvents Mnu_Option_1 As System.Windows.Forms.MenuItem
+    Public WithEvents Mnu_Option_2 As System.Windows.Forms.MenuItem
+    Friend WithEvents Mnu_Option_3 As System.Windows.Forms.MenuItem
+    Friend WithEvents Mnu_Option_4 As System.Windows.Forms.MenuItem
+    Public WithEvents Mnu_Option As System.Windows.Forms.MenuItem
+    Friend WithEvents XpBox_eMail As ptxp1102.XPTaskBox
+    Friend WithEvents lvw_email As System.Windows.Forms.ListView
+    Friend WithEvents Mnu_Option_5 As System.Windows.Forms.MenuItem
+    Friend WithEvents lbl_found As System.Windows.Forms.Label
+    Friend WithEvents lbl_foundcount As System.Windows.Forms.Label
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents mEmail As System.Windows.Forms.MenuItem
+    Friend WithEvents mEmail_Options As System.Windows.Forms.MenuItem
+    Friend WithEvents mEmail_Edit As System.Windows.Forms.MenuItem
+    Friend WithEvents XpSplit As System.Windows.Forms.Splitter
+    Friend WithEvents mGoogle As System.Windows.Forms.MenuItem
+    Friend WithEvents mGoogle_Extract As System.Windows.Forms.MenuItem
+    Friend WithEvents CB_MyTodo As System.Windows.Forms.ComboBox
+    Friend WithEvents mDsep4 As System.Windows.Forms.MenuItem
+    Friend WithEvents mDtodo_Create As System.Windows.Forms.MenuItem
+    Friend WithEvents Menu_Buy_1 As System.Windows.Forms.MenuItem
+    Friend WithEvents Lbl_Todo As System.Windows.Forms.Label
+    Friend WithEvents Menu_Buy_2 As System.Windows.Forms.MenuItem
+#End Region
+
+
+#End Region
+
+End Class
+#End Region
+
+#Region "   Notes"
+
+
+#End Region
