@@ -7,7 +7,7 @@ Imports ptxp1102
 Partial Public Class frmoption
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub frmoption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub frmoption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim XpStyle1 As Create = New Create
         SuspendLayout()
 		Btnok.Enabled = False

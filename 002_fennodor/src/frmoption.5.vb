@@ -9,7 +9,7 @@ Partial Public Class frmoption
 	''' or writes the current settings to it. Any error jumps to err_Rtn and ends the handler with
 	''' no message, so any steps after the failing one are skipped.
 	''' </summary>
-	Private Sub Btnpfad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Btnpfad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnpfad.Click
         On Error GoTo err_Rtn
         Dim datei As String
         Dim dFileBrowser As Windows.Forms.FolderBrowserDialog
@@ -29,11 +29,11 @@ Partial Public Class frmoption
             ' already exists there.
             frmoptiondat.SavePfadIni(datei)
             save_button()
-            ' Both branches call new_data after datei_option already points into the new folder.
+            ' An options file already in the folder is loaded; otherwise the current settings are
+            ' written there.
             If System.IO.File.Exists(frmjeanie.datei_option) Then
-                new_data()
-                ' option_ini runs before load_data, so the controls are filled from whatever
-                ' values it leaves in frmjeanie.
+                ' option_ini runs before load_data, so the controls are filled from the values it
+                ' read into frmjeanie.
                 frmoptiondat.option_ini()
                 load_data()
                 frmoptiondat.UbKwFilter()
@@ -50,8 +50,10 @@ err_Rtn:
 	
 	Private Sub Btncanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btncanel.Click
         ' editFlag is cleared so that the next change calls save_button, which enables Btnok
-        ' again.
+        ' again. The change handlers already copied the edits into frmjeanie, so the saved
+        ' settings are read back to discard them.
         editFlag = False
+        frmoptiondat.option_ini()
         Close()
     End Sub
 	
@@ -59,12 +61,12 @@ err_Rtn:
         frmoptiondat.dc_help()
     End Sub
 	
-	Private Sub GBTjahr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTjahr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTjahr.TextChanged
 		frmjeanie.v_GBTjahr = GBTjahr.Text
         save_button()
 	End Sub
 	
-	Private Sub CBoxjahr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CBoxjahr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxjahr.CheckedChanged
 		If CBoxjahr.Checked Then
 			frmjeanie.v_CBoxjahr = "Ja"
 		Else
@@ -73,47 +75,47 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub GBTpfad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTpfad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTpfad.TextChanged
 		frmjeanie.v_GBTpfad = GBTpfad.Text
         save_button()
 	End Sub
 	
-	Private Sub GTxtitel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GTxtitel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GTxtitel.TextChanged
 		frmjeanie.v_GTxtitel = GTxtitel.Text
         save_button()
 	End Sub
 	
-	Private Sub GTxdes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GTxdes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GTxdes.TextChanged
 		frmjeanie.v_GTxdes = GTxdes.Text
         save_button()
 	End Sub
 	
-	Private Sub GTxdate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GTxdate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GTxdate.TextChanged
 		frmjeanie.v_GTxdate = GTxdate.Text
         save_button()
 	End Sub
 	
-	Private Sub GTxkeyw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GTxkeyw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GTxkeyw.TextChanged
 		frmjeanie.v_GTxkeyw = GTxkeyw.Text
         save_button()
 	End Sub
 	
-	Private Sub GTxkeyanz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GTxkeyanz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GTxkeyanz.TextChanged
 		frmjeanie.v_GTxkeyanz = GTxkeyanz.Text
         save_button()
 	End Sub
 	
-	Private Sub IndEx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub IndEx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndEx.TextChanged
 		frmjeanie.v_IndEx = IndEx.Text
         save_button()
 	End Sub
 	
-	Private Sub DomEx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub DomEx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DomEx.TextChanged
 		frmjeanie.v_DomEx = DomEx.Text
         save_button()
 	End Sub
 	
-	Private Sub cBoxquery_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cBoxquery_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBoxquery.CheckedChanged
 		If cBoxquery.Checked Then
 			frmjeanie.v_cBoxquery = "Ja"
 		Else
@@ -122,7 +124,7 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub CBoxfpage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CBoxfpage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxfpage.CheckedChanged
 		If CBoxfpage.Checked Then
 			frmjeanie.v_CBoxfpage = "Ja"
 		Else
@@ -131,7 +133,7 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub CBoxcgi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CBoxcgi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxcgi.CheckedChanged
 		If CBoxcgi.Checked Then
 			frmjeanie.v_CBoxcgi = "Ja"
 		Else
@@ -140,7 +142,7 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub CBoxurl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CBoxurl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxurl.CheckedChanged
 		If CBoxurl.Checked Then
 			frmjeanie.v_CBoxurl = "Ja"
 		Else
@@ -149,7 +151,7 @@ err_Rtn:
         save_button()
 	End Sub
 	
-    Private Sub CBoxrobot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBoxrobot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxrobot.CheckedChanged
 		If CBoxrobot.Checked Then
 			frmjeanie.v_CBoxrobot = "Ja"
 		Else
@@ -158,104 +160,104 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub TxKfilter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TxKfilter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxKfilter.TextChanged
 		' The keyword filter is kept as an array with one entry per line of the box, not as a
 		' single string.
 		frmjeanie.v_fikeyword = TxKfilter.Lines
         save_button()
 	End Sub
 	
-	Private Sub GBTxurl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxurl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxurl.TextChanged
 		frmjeanie.v_curl = GBTxurl.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxverb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxverb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxverb.TextChanged
 		frmjeanie.v_cverb = GBTxverb.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxtit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxtit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxtit.TextChanged
 		frmjeanie.v_ctitel = GBTxtit.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxtittmaxz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxtittmaxz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxtittmaxz.TextChanged
 		frmjeanie.v_ctimax = GBTxtittmaxz.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxkbz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxkbz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxkbz.TextChanged
         frmjeanie.v_cdeslit = GBTxkbz.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxkbzmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxkbzmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxkbzmax.TextChanged
 		frmjeanie.v_cdeslitmax = GBTxkbzmax.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxbes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxbes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxbes.TextChanged
 		frmjeanie.v_cdes = GBTxbes.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxbesmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxbesmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxbesmax.TextChanged
 		frmjeanie.v_cdesmax = GBTxbesmax.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxkey_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxkey_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxkey.TextChanged
 		frmjeanie.v_ckeyw = GBTxkey.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxkeymax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxkeymax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxkeymax.TextChanged
 		frmjeanie.v_ckeywmax = GBTxkeymax.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxcatkz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxcatkz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxcatkz.TextChanged
 		frmjeanie.v_ccatkz = GBTxcatkz.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxsidedate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxsidedate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxsidedate.TextChanged
 		frmjeanie.v_cxdate = GBTxsidedate.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxname.TextChanged
 		frmjeanie.v_cname = GBTxname.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxemail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxemail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxemail.TextChanged
 		frmjeanie.v_cemail = GBTxemail.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxwz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxwz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxwz.TextChanged
 		frmjeanie.v_cwtime = GBTxwz.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxconec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxconec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxconec.TextChanged
 		frmjeanie.v_GBTxconec = GBTxconec.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxwarte_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxwarte_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxwarte.TextChanged
 		frmjeanie.v_GBTxwarte = GBTxwarte.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxagent_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxagent_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxagent.TextChanged
 		frmjeanie.v_GBTxagent = GBTxagent.Text
         save_button()
 	End Sub
 	
-	Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBcBupdate.CheckedChanged
 		
 		' The handler name does not match the control. It reads GBcBupdate.
 		If GBcBupdate.Checked Then
@@ -266,17 +268,17 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub GBTxvz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxvz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxvz.TextChanged
 		frmjeanie.v_GBTxvz = GBTxvz.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxsmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxsmax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxsmax.TextChanged
 		frmjeanie.v_GBTxsmax = GBTxsmax.Text
         save_button()
 	End Sub
 	
-	Private Sub GBTxmsize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxmsize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxmsize.TextChanged
 		frmjeanie.v_GBTxmsize = GBTxmsize.Text
         save_button()
 	End Sub
@@ -700,7 +702,7 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub GBTxeinturl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub GBTxeinturl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBTxeinturl.TextChanged
 		frmjeanie.v_ceinturl = GBTxeinturl.Text
         save_button()
 	End Sub
@@ -710,7 +712,7 @@ err_Rtn:
 	''' A radio button raises CheckedChanged both when it becomes checked and when it becomes
 	''' unchecked. User_Export changes only on the checked one, but save_button runs for both.
 	''' </summary>
-	Private Sub RB_Export_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub RB_Export_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_Export.CheckedChanged
 		
 		If RB_Export.Checked Then
 			frmjeanie.User_Export = 1
@@ -718,14 +720,14 @@ err_Rtn:
         save_button()
     End Sub
 	
-	Private Sub RB_MyEngines_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub RB_MyEngines_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_MyEngines.CheckedChanged
 		If RB_MyEngines.Checked Then
 			frmjeanie.User_Export = 2
 		End If
         save_button()
 	End Sub
 	
-	Private Sub RB_Gossamer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub RB_Gossamer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_Gossamer.CheckedChanged
 		
 		If RB_Gossamer.Checked Then
 			frmjeanie.User_Export = 3

@@ -39,7 +39,7 @@ Partial Public Class frmoption
     ''' With no Handles clause, this runs only if it is attached to RB_IndexU.CheckedChanged with
     ''' AddHandler. The same holds for every other handler in this file that has no Handles clause.
     ''' </summary>
-    Private Sub RB_RB_IndexU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RB_RB_IndexU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_IndexU.CheckedChanged
         If RB_IndexU.Checked Then
             frmjeanie.User_Export = 5
         End If
@@ -50,7 +50,7 @@ Partial Public Class frmoption
     ''' Follows the same rule as RB_PowerSeek_CheckedChanged: the code is written only on check, and
     ''' save_button is called on both check and uncheck.
     ''' </summary>
-    Private Sub RB_EasyLink_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RB_EasyLink_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_EasyLink.CheckedChanged
         If RB_EasyLink.Checked Then
             frmjeanie.User_Export = 6
         End If
@@ -62,19 +62,19 @@ Partial Public Class frmoption
     ''' Each TextChanged handler copies the box text into the matching frmjeanie field on every
     ''' change, one keystroke at a time. Nothing here keeps the previous value.
     ''' </summary>
-    Private Sub TxEngUrl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngUrl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngUrl.TextChanged
         ' TextChanged also fires when Text is set in code. Filling the boxes from stored settings
         ' therefore writes these fields again and calls save_button as well.
         frmjeanie.v_cEngUrl = TxEngUrl.Text
         save_button()
     End Sub
 
-    Private Sub TxEngVbZ_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngVbZ_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngVbZ.TextChanged
         frmjeanie.v_cEngVbZ = TxEngVbZ.Text
         save_button()
     End Sub
 
-    Private Sub TxEngTi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngTi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngTi.TextChanged
         frmjeanie.v_cEngTi = TxEngTi.Text
         save_button()
     End Sub
@@ -83,42 +83,42 @@ Partial Public Class frmoption
     ''' The limit is stored as the raw box text. A box that is emptied stores an empty string, and
     ''' no check for empty or zero is made here.
     ''' </summary>
-    Private Sub TxEngTiMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngTiMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngTiMax.TextChanged
         frmjeanie.v_cEngTiMax = TxEngTiMax.Text
         save_button()
     End Sub
 
-    Private Sub TxEngDesc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngDesc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngDesc.TextChanged
         frmjeanie.v_cEngDesc = TxEngDesc.Text
         save_button()
     End Sub
 
-    Private Sub TxEngDescMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngDescMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngDescMax.TextChanged
         frmjeanie.v_cEngDescMax = TxEngDescMax.Text
         save_button()
     End Sub
 
-    Private Sub TxEngKeyw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngKeyw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngKeyw.TextChanged
         frmjeanie.v_cEngKeyw = TxEngKeyw.Text
         save_button()
     End Sub
 
-    Private Sub TxEngKeywMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngKeywMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngKeywMax.TextChanged
         frmjeanie.v_cEngKeywMax = TxEngKeywMax.Text
         save_button()
     End Sub
 
-    Private Sub TxEngCategorie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngCategorie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngCategorie.TextChanged
         frmjeanie.v_cEngCate = TxEngCategorie.Text
         save_button()
     End Sub
 
-    Private Sub TxEngAddUrl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngAddUrl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngAddUrl.TextChanged
         frmjeanie.v_cEngAddUrl = TxEngAddUrl.Text
         save_button()
     End Sub
 
-    Private Sub TxEngeMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngeMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngeMail.TextChanged
         frmjeanie.v_cEngEmail = TxEngeMail.Text
         save_button()
     End Sub
@@ -126,12 +126,12 @@ Partial Public Class frmoption
     ''' <summary>
     ''' The password goes into frmjeanie.v_cEngPass as typed, the same way as every other field.
     ''' </summary>
-    Private Sub TxEngPass_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngPass_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngPass.TextChanged
         frmjeanie.v_cEngPass = TxEngPass.Text
         save_button()
     End Sub
 
-    Private Sub TxEngAgb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngAgb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngAgb.TextChanged
         frmjeanie.v_cEngAgb = TxEngAgb.Text
         save_button()
     End Sub
@@ -140,7 +140,7 @@ Partial Public Class frmoption
     ''' The wait time is kept as text like the other values. Any conversion to a number happens
     ''' wherever v_cEngWaitTime is read.
     ''' </summary>
-    Private Sub TxEngWtime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxEngWtime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxEngWtime.TextChanged
         frmjeanie.v_cEngWaitTime = TxEngWtime.Text
         save_button()
     End Sub
@@ -383,62 +383,62 @@ Partial Public Class frmoption
     ''' The Gossamer fields follow the same pattern as the Eng fields above: text goes straight into
     ''' frmjeanie, then save_button is called.
     ''' </summary>
-    Private Sub TxGoss_Ubg_Url_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Ubg_Url_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Ubg_Url.TextChanged
         frmjeanie.v_cGoosA_UBG_Url = TxGoss_Ubg_Url.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Vbz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Vbz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Vbz.TextChanged
         frmjeanie.v_cGoosVbz = TxGoss_Vbz.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Title_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Title_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Title.TextChanged
         frmjeanie.v_cGoosTitle = TxGoss_Title.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Title_Maxc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Title_Maxc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Title_Maxc.TextChanged
         frmjeanie.v_cGoosTitle_Maxc = TxGoss_Title_Maxc.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Desc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Desc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Desc.TextChanged
         frmjeanie.v_cGoosDesc = TxGoss_Desc.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Desc_Maxc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Desc_Maxc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Desc_Maxc.TextChanged
         frmjeanie.v_cGoosDesc_Maxc = TxGoss_Desc_Maxc.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Cat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Cat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Cat.TextChanged
         frmjeanie.v_cGoosCat = TxGoss_Cat.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Add_Url_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Add_Url_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Add_Url.TextChanged
         frmjeanie.v_cGoosUrl = TxGoss_Add_Url.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_CName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_CName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_CName.TextChanged
         frmjeanie.v_cGoosCName = TxGoss_CName.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_CMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_CMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_CMail.TextChanged
         frmjeanie.v_cGoosCMail = TxGoss_CMail.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_Add_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_Add_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_Add.TextChanged
         frmjeanie.v_cGoosAdd = TxGoss_Add.Text
         save_button()
     End Sub
 
-    Private Sub TxGoss_WaitTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxGoss_WaitTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxGoss_WaitTime.TextChanged
         frmjeanie.v_cGoosWaitTime = TxGoss_WaitTime.Text
         save_button()
     End Sub
@@ -450,7 +450,7 @@ Partial Public Class frmoption
     ''' decided by NumTextBox_0_9. Only typed characters pass through KeyPress. Text pasted from the
     ''' box's context menu, or set in code, is not checked here.
     ''' </summary>
-    Private Sub GBTjahr_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTjahr_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTjahr.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             ' Handled = False lets the character reach the box.
             e.Handled = False
@@ -464,7 +464,7 @@ Partial Public Class frmoption
     ''' <summary>
     ''' Same filter as GBTjahr_KeyPress, applied to the title max box.
     ''' </summary>
-    Private Sub GBTxtittmaxz_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTxtittmaxz_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxtittmaxz.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             e.Handled = False
         Else
@@ -475,7 +475,7 @@ Partial Public Class frmoption
     ''' <summary>
     ''' Same filter as GBTjahr_KeyPress.
     ''' </summary>
-    Private Sub GBTxkbzmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTxkbzmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxkbzmax.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             e.Handled = False
         Else
@@ -486,7 +486,7 @@ Partial Public Class frmoption
     ''' <summary>
     ''' Same filter as GBTjahr_KeyPress.
     ''' </summary>
-    Private Sub GBTxbesmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTxbesmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxbesmax.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             e.Handled = False
         Else
@@ -497,7 +497,7 @@ Partial Public Class frmoption
     ''' <summary>
     ''' Same filter as GBTjahr_KeyPress.
     ''' </summary>
-    Private Sub GBTxkeymax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTxkeymax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxkeymax.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             e.Handled = False
         Else
@@ -509,7 +509,7 @@ Partial Public Class frmoption
     ''' Same filter as GBTjahr_KeyPress, here for the wait time box. A value typed here is stored as
     ''' text by the matching TextChanged handler.
     ''' </summary>
-    Private Sub GBTxwz_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GBTxwz_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxwz.KeyPress
         If NumTextBox_0_9(Asc(e.KeyChar)) = True Then
             e.Handled = False
         Else

@@ -8,7 +8,7 @@ Partial Public Class frmoption
 ''' stored without it.
 ''' </summary>
 Private Sub GBTxconec_KeyPress(ByVal sender As Object, _
-                              ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                              ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxconec.KeyPress
 ' Asc gives the character code of the pressed key. Setting e.Handled to True stops the TextBox
 ' from inserting that character.
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
@@ -19,7 +19,7 @@ End If
 End Sub
 
 Private Sub GBTxwarte_KeyPress(ByVal sender As Object, _
-                              ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                              ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxwarte.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -28,7 +28,7 @@ End If
 End Sub
 
 Private Sub GBTxvz_KeyPress(ByVal sender As Object, _
-                           ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                           ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxvz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -37,7 +37,7 @@ End If
 End Sub
 
 Private Sub GBTxsmax_KeyPress(ByVal sender As Object, _
-                             ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                             ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxsmax.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -46,7 +46,7 @@ End If
 End Sub
 
 Private Sub GBTxmsize_KeyPress(ByVal sender As Object, _
-                              ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                              ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GBTxmsize.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -55,7 +55,7 @@ End If
 End Sub
 
 Private Sub GTxkeyanz_KeyPress(ByVal sender As Object, _
-                              ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                              ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GTxkeyanz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -64,7 +64,7 @@ End If
 End Sub
 
 Private Sub TxGoss_Title_Maxc_KeyPress(ByVal sender As Object, _
-                                      ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                      ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxGoss_Title_Maxc.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -73,7 +73,7 @@ End If
 End Sub
 
 Private Sub TxGoss_Desc_Maxc_KeyPress(ByVal sender As Object, _
-                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxGoss_Desc_Maxc.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -82,7 +82,7 @@ End If
 End Sub
 
 Private Sub TxGoss_WaitTime_KeyPress(ByVal sender As Object, _
-                                    ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                    ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxGoss_WaitTime.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -91,7 +91,7 @@ End If
 End Sub
 
 Private Sub TxEngTiMax_KeyPress(ByVal sender As Object, _
-                               ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                               ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxEngTiMax.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -100,7 +100,7 @@ End If
 End Sub
 
 Private Sub TxEngDescMax_KeyPress(ByVal sender As Object, _
-                                 ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                 ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxEngDescMax.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -109,7 +109,7 @@ End If
 End Sub
 
 Private Sub TxEngKeywMax_KeyPress(ByVal sender As Object, _
-                                 ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                 ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxEngKeywMax.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -118,7 +118,7 @@ End If
 End Sub
 
 Private Sub TxEngWtime_KeyPress(ByVal sender As Object, _
-                               ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                               ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxEngWtime.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -297,31 +297,31 @@ End Sub
 ''' save_button.
 ''' </summary>
 Private Sub Tx_Iu_GoUrl_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Iu_GoUrl.TextChanged
 frmjeanie.cIu_GoUrl = Me.Tx_Iu_GoUrl.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Verbz_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Iu_Verbz.TextChanged
 frmjeanie.cIu_Verbz = Me.Tx_Iu_Verbz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Title_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Iu_Title.TextChanged
 frmjeanie.cIu_Title = Me.Tx_Iu_Title.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Title_Maxz_TextChanged(ByVal sender As Object, _
-                                        ByVal e As System.EventArgs) 
+                                        ByVal e As System.EventArgs) Handles Tx_Iu_Title_Maxz.TextChanged
 frmjeanie.cIu_Title_Maxz = Me.Tx_Iu_Title_Maxz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Title_Maxz_KeyPress(ByVal sender As Object, _
-                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Iu_Title_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -330,19 +330,19 @@ End If
 End Sub
 
 Private Sub Tx_Iu_Description_TextChanged(ByVal sender As Object, _
-                                         ByVal e As System.EventArgs) 
+                                         ByVal e As System.EventArgs) Handles Tx_Iu_Description.TextChanged
 frmjeanie.cIu_Description = Me.Tx_Iu_Description.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Description_Maxz_TextChanged(ByVal sender As Object, _
-                                              ByVal e As System.EventArgs) 
+                                              ByVal e As System.EventArgs) Handles Tx_Iu_Description_Maxz.TextChanged
 frmjeanie.cIu_Description_Maxz = Me.Tx_Iu_Description_Maxz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Description_Maxz_KeyPress(ByVal sender As Object, _
-                                           ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                           ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Iu_Description_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -351,19 +351,19 @@ End If
 End Sub
 
 Private Sub Tx_Iu_Keywords_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Iu_Keywords.TextChanged
 frmjeanie.cIu_Keywords = Me.Tx_Iu_Keywords.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Keywords_Maxz_TextChanged(ByVal sender As Object, _
-                                           ByVal e As System.EventArgs) 
+                                           ByVal e As System.EventArgs) Handles Tx_Iu_Keywords_Maxz.TextChanged
 frmjeanie.cIu_Keywords_Maxz = Me.Tx_Iu_Keywords_Maxz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Keywords_Maxz_KeyPress(ByVal sender As Object, _
-                                        ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                        ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Iu_Keywords_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -372,73 +372,73 @@ End If
 End Sub
 
 Private Sub Tx_Iu_Category_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Iu_Category.TextChanged
 frmjeanie.cIu_Category = Me.Tx_Iu_Category.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Op_1_Category_TextChanged(ByVal sender As Object, _
-                                           ByVal e As System.EventArgs) 
+                                           ByVal e As System.EventArgs) Handles Tx_Iu_Op_1_Category.TextChanged
 frmjeanie.cIu_Op_1_Category = Me.Tx_Iu_Op_1_Category.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Op_2_Category_TextChanged(ByVal sender As Object, _
-                                           ByVal e As System.EventArgs) 
+                                           ByVal e As System.EventArgs) Handles Tx_Iu_Op_2_Category.TextChanged
 frmjeanie.cIu_Op_2_Category = Me.Tx_Iu_Op_2_Category.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Name_TextChanged(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles Tx_Iu_Name.TextChanged
 frmjeanie.cIu_Name = Me.Tx_Iu_Name.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Email_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Iu_Email.TextChanged
 frmjeanie.cIu_Email = Me.Tx_Iu_Email.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_address_TextChanged(ByVal sender As Object, _
-                                     ByVal e As System.EventArgs) 
+                                     ByVal e As System.EventArgs) Handles Tx_Iu_address.TextChanged
 frmjeanie.cIu_address = Me.Tx_Iu_address.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Eintrurl_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Iu_Eintrurl.TextChanged
 frmjeanie.cIu_Eintrurl = Me.Tx_Iu_Eintrurl.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_City_TextChanged(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles Tx_Iu_City.TextChanged
 frmjeanie.cIu_City = Me.Tx_Iu_City.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_DownLoadUrl_TextChanged(ByVal sender As Object, _
-                                         ByVal e As System.EventArgs) 
+                                         ByVal e As System.EventArgs) Handles Tx_Iu_DownLoadUrl.TextChanged
 frmjeanie.cIu_DownLoadUrl = Me.Tx_Iu_DownLoadUrl.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Hidden_TextChanged(ByVal sender As Object, _
-                                    ByVal e As System.EventArgs) 
+                                    ByVal e As System.EventArgs) Handles Tx_Iu_Hidden.TextChanged
 frmjeanie.cIu_Hidden = Me.Tx_Iu_Hidden.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Wait_TextChanged(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles Tx_Iu_Wait.TextChanged
 frmjeanie.cIu_Wait = Me.Tx_Iu_Wait.Text
 save_button()
 End Sub
 
 Private Sub Tx_Iu_Wait_KeyPress(ByVal sender As Object, _
-                               ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                               ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Iu_Wait.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -450,7 +450,7 @@ End Sub
 ''' This menu entry loads the Iu preset without direct field assignments. See cVariToIndexU.
 ''' </summary>
 Private Sub ConMenu_Indexu_3_Click(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles ConMenu_Indexu_3.Click
 cVariToIndexU()
 End Sub
 
@@ -459,7 +459,7 @@ End Sub
 ''' cVariToIndexUFree.
 ''' </summary>
 Private Sub ConMenu_IndexU_Free_Click(ByVal sender As Object, _
-                                     ByVal e As System.EventArgs) 
+                                     ByVal e As System.EventArgs) Handles ConMenu_IndexU_Free.Click
 cVariToIndexUFree()
 End Sub
 
@@ -558,7 +558,7 @@ Me.Tx_Iu_GoUrl.Focus()
 End Sub
 
 Private Sub ConMenu_MyEngines_1_Click(ByVal sender As Object, _
-                                     ByVal e As System.EventArgs) 
+                                     ByVal e As System.EventArgs) Handles ConMenu_MyEngines_1.Click
 cVariToMyEngines()
 End Sub
 
@@ -588,31 +588,31 @@ End Sub
 ''' The Ey handlers follow the same store-then-save_button rule as the Ps and Iu groups.
 ''' </summary>
 Private Sub Tx_Ey_GoUrl_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Ey_GoUrl.TextChanged
 frmjeanie.cEy_GoUrl = Me.Tx_Ey_GoUrl.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Verbz_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Ey_Verbz.TextChanged
 frmjeanie.cEy_Verbz = Me.Tx_Ey_Verbz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Title_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Ey_Title.TextChanged
 frmjeanie.cEy_Title = Me.Tx_Ey_Title.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Title_Maxz_TextChanged(ByVal sender As Object, _
-                                        ByVal e As System.EventArgs) 
+                                        ByVal e As System.EventArgs) Handles Tx_Ey_Title_Maxz.TextChanged
 frmjeanie.cEy_Title_Maxz = Me.Tx_Ey_Title_Maxz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Title_Maxz_KeyPress(ByVal sender As Object, _
-                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                     ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Ey_Title_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -621,19 +621,19 @@ End If
 End Sub
 
 Private Sub Tx_Ey_Description_TextChanged(ByVal sender As Object, _
-                                         ByVal e As System.EventArgs) 
+                                         ByVal e As System.EventArgs) Handles Tx_Ey_Description.TextChanged
 frmjeanie.cEy_Description = Me.Tx_Ey_Description.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Description_Maxz_TextChanged(ByVal sender As Object, _
-                                              ByVal e As System.EventArgs) 
+                                              ByVal e As System.EventArgs) Handles Tx_Ey_Description_Maxz.TextChanged
 frmjeanie.cEy_Description_Maxz = Me.Tx_Ey_Description_Maxz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Description_Maxz_KeyPress(ByVal sender As Object, _
-                                           ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                           ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Ey_Description_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -642,7 +642,7 @@ End If
 End Sub
 
 Private Sub Tx_Ey_Keywords_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Ey_Keywords.TextChanged
 frmjeanie.cEy_Keywords = Me.Tx_Ey_Keywords.Text
 save_button()
 End Sub
@@ -652,13 +652,13 @@ End Sub
 ''' groups. Any code reading it must use this name.
 ''' </summary>
 Private Sub Tx_Ey_Keywords_MaxAnz_TextChanged(ByVal sender As Object, _
-                                             ByVal e As System.EventArgs) 
+                                             ByVal e As System.EventArgs) Handles Tx_Ey_Keywords_MaxAnz.TextChanged
 frmjeanie.cEy_Keywords_MaxAnz = Me.Tx_Ey_Keywords_MaxAnz.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Keywords_MaxAnz_KeyPress(ByVal sender As Object, _
-                                          ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                                          ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Ey_Keywords_MaxAnz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -667,49 +667,49 @@ End If
 End Sub
 
 Private Sub Tx_Ey_Category_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Ey_Category.TextChanged
 frmjeanie.cEy_Category = Me.Tx_Ey_Category.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Import_Key_TextChanged(ByVal sender As Object, _
-                                        ByVal e As System.EventArgs) 
+                                        ByVal e As System.EventArgs) Handles Tx_Ey_Import_Key.TextChanged
 frmjeanie.cEy_Import_Key = Me.Tx_Ey_Import_Key.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Land_TextChanged(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles Tx_Ey_Land.TextChanged
 frmjeanie.cEy_Land = Me.Tx_Ey_Land.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Email_TextChanged(ByVal sender As Object, _
-                                   ByVal e As System.EventArgs) 
+                                   ByVal e As System.EventArgs) Handles Tx_Ey_Email.TextChanged
 frmjeanie.cEy_Email = Me.Tx_Ey_Email.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Eintrurl_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Ey_Eintrurl.TextChanged
 frmjeanie.cEy_Eintrurl = Me.Tx_Ey_Eintrurl.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_PassWord_TextChanged(ByVal sender As Object, _
-                                      ByVal e As System.EventArgs) 
+                                      ByVal e As System.EventArgs) Handles Tx_Ey_PassWord.TextChanged
 frmjeanie.cEy_PassWord = Me.Tx_Ey_PassWord.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Wait_TextChanged(ByVal sender As Object, _
-                                  ByVal e As System.EventArgs) 
+                                  ByVal e As System.EventArgs) Handles Tx_Ey_Wait.TextChanged
 frmjeanie.cEy_Wait = Me.Tx_Ey_Wait.Text
 save_button()
 End Sub
 
 Private Sub Tx_Ey_Wait_KeyPress(ByVal sender As Object, _
-                               ByVal e As System.Windows.Forms.KeyPressEventArgs) 
+                               ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Ey_Wait.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then
  e.Handled = False
 Else
@@ -721,17 +721,17 @@ End Sub
 ''' The three EasyLink menu entries differ only in the variant number passed to cVariToEasyLink.
 ''' </summary>
 Private Sub ConMenu_EasyLink_1_Click(ByVal sender As Object, _
-                                    ByVal e As System.EventArgs) 
+                                    ByVal e As System.EventArgs) Handles ConMenu_EasyLink_1.Click
 cVariToEasyLink(1)
 End Sub
 
 Private Sub ConMenu_EasyLink_2_Click(ByVal sender As Object, _
-                                    ByVal e As System.EventArgs) 
+                                    ByVal e As System.EventArgs) Handles ConMenu_EasyLink_2.Click
 cVariToEasyLink(2)
 End Sub
 
 Private Sub ConMenu_EasyLink_3_Click(ByVal sender As Object, _
-                                    ByVal e As System.EventArgs) 
+                                    ByVal e As System.EventArgs) Handles ConMenu_EasyLink_3.Click
 cVariToEasyLink(3)
 End Sub
 

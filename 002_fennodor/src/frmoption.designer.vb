@@ -277,6 +277,16 @@ Partial Class frmoption
 
     Private editFlag As Boolean
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private components As System.ComponentModel.IContainer
 
 End Class
