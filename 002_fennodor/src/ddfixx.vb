@@ -137,6 +137,7 @@ Module ddfixx
         Else
             Try
                 Dim trial As New frmTrialreg
+                xpTrialReg = False
                 trial.ShowDialog()
                 If xpTrialReg = False Then
                     xpStartDate = ""
@@ -148,9 +149,9 @@ Module ddfixx
 
                 ' Counts days from xpTrialRegDate to today. Only 0 to 2 is accepted, so the
                 ' registration date may be at most two days in the past and never in the future.
-                ' An unparseable date makes ptDayDiff return 0, which is accepted.
+                ' An answer that is not a date is refused.
                 Dim dbase As Integer = ptDayDiff(xpTrialRegDate, ptime)
-                If dbase < 0 Then
+                If dbase < 0 Or xpTrialRegDate = "" Then
                     xpStartDate = ""
                     xpEndDate = ""
                     xstart = False
@@ -172,6 +173,8 @@ Module ddfixx
 
                     regRSA = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("xpwinend")
                     regRSA.SetValue("xpwintwo", ntime)
+                    xpStartDate = ptime
+                    xpEndDate = ntime
 
                     xstart = True
                     MsgBox("trial one activated")

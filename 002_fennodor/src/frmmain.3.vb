@@ -4,9 +4,6 @@ Imports System.IO
 Partial Public Class frmmain
 	Inherits System.Windows.Forms.Form
 	
-	Public WithEvents tbarp2 As System.Windows.Forms.StatusBarPanel
-	Public WithEvents pbar As System.Windows.Forms.ProgressBar
-	
 	''' <summary>
 	''' Appends one timestamped, localized line to lbx for event code ianzeige and selects it, so
 	''' the list scrolls to the newest entry. iwert is used only by code 5, and iurl only by the

@@ -18,7 +18,24 @@ Partial Public Class frmmain
 
 #Region " Vom Windows Form Designer generierter Code "
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
 #Region "Variablen Definition"
+    Friend WithEvents tbar As System.Windows.Forms.StatusBar
+    Friend WithEvents tbarp1 As System.Windows.Forms.StatusBarPanel
+    Public WithEvents tbarp2 As System.Windows.Forms.StatusBarPanel
+    Public WithEvents pbar As System.Windows.Forms.ProgressBar
+    Friend WithEvents mainM As System.Windows.Forms.MainMenu
+    Friend WithEvents mFile, mFopt, MenuItem1, mFupdate, MenuItem4, mFexit, MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents mData, mDadd, mDtodo, mDsep1, mDsep2, mDemp, mDempall, mDemptodo, mDempind, mDsep3 As System.Windows.Forms.MenuItem
+    Friend WithEvents mCat, mCrec, mCsep1, mCtocat, mCsep2, mLanguage, mGerman, mEnglisch, mStyle As System.Windows.Forms.MenuItem
+    Friend WithEvents mHelp, mHelpcon, mHelpstart, MenuItem3, mHelpReg, mHelpsep1, mHelpabout, mHelpsep2 As System.Windows.Forms.MenuItem
+    Friend WithEvents XpPanel_Left As ptxp1102.XPTaskPanel
+    Friend WithEvents XpBox_Spider As ptxp1102.XPTaskBox
+    Friend WithEvents XpPanel_Right As ptxp1102.XPSoftBarrier
     ''' <summary>
     ''' These fields are WithEvents, so a Handles clause on one of them follows whatever control the
     ''' field holds. Assigning a new control detaches those handlers from the old one and attaches
@@ -70,6 +87,10 @@ Partial Public Class frmmain
     Friend WithEvents Lbl_Todo As System.Windows.Forms.Label
     Friend WithEvents Menu_Buy_2 As System.Windows.Forms.MenuItem
 #End Region
+
+    ' The crawl's worker thread, and the count of e-mail addresses found.
+    Private Sp1 As System.Threading.Thread
+    Private cEcont As Integer
 
 
 #End Region

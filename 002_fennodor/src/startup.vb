@@ -400,11 +400,13 @@ Module startup
             If cBorderColorFg = "" Then
                 XpMsgInfo(ResString("10002", Select_Language), ResString("10007", Select_Language))
                 Application.Exit()
+                Return
             End If
             ' Trim makes a style name of only spaces count as missing.
             If Trim(cVisuaStyle) = "" Then
                 XpMsgInfo(ResString("10002", Select_Language), ResString("10008", Select_Language))
                 Application.Exit()
+                Return
             End If
             ' Border Skin
             cSkinSettingsColor = cGetSkinsettings()
