@@ -48,7 +48,7 @@ Partial Public Class frmmain
             If sft = False Then
                 zi = frmoptiondat.cMdom(t)
                 If zi <> "" Then
-                    idx = InStr(cdo, zi, 1)
+                    idx = InStr(cdo, zi, CompareMethod.Text)
                     If idx > 0 Then
                         v_caemail = t
                         sft = True
@@ -206,11 +206,11 @@ Fehler:
 
                         ' A second "<" before the ">" means the tag is broken or unterminated, so
                         ' the anchor is skipped.
-                        If InStr(Mid(link_hyper, 2), "<", 1) = 0 Then
+                        If InStr(Mid(link_hyper, 2), "<", CompareMethod.Text) = 0 Then
 
                             ' Drops the leading "<a " so only the attributes reach cExtractLink.
                             link_hyper = Mid(link_hyper, 4)
-                            k = InStr(LCase(link_hyper), "href=", 1)
+                            k = InStr(LCase(link_hyper), "href=", CompareMethod.Text)
                             If k > 0 Then
 
 
@@ -347,7 +347,7 @@ Fehler1:
     ''' gives "abc/". Without the delimiter the whole string comes back, and an empty sString gives
     ''' "".
     ''' </summary>
-    Public Function strLeft(ByVal sString As String, ByVal vDelimiter) As String
+    Public Function strLeft(ByVal sString As String, ByVal vDelimiter As Object) As String
         On Error GoTo Fehler
         Dim lDelimiterPos As Long
         Dim strTemp As String = ""
