@@ -279,7 +279,11 @@ Partial Class frmoption
 
     Public Sub New()
         MyBase.New()
+        ' The designer's year (GBTjahr.Text) reaches the setting through its change handler; the
+        ' setting is kept, and load_data shows it.
+        Dim jahr As String = frmjeanie.v_GBTjahr
         InitializeComponent()
+        frmjeanie.v_GBTjahr = jahr
     End Sub
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)

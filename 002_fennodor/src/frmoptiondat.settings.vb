@@ -198,7 +198,7 @@ Partial Module frmoptiondat
     ''' <summary>Opens the help book: starts ebook.exe from the program folder.</summary>
     Public Sub dc_help()
         Try
-            Shell(instpfad & "\ebook.exe", AppWinStyle.NormalFocus)
+            Shell(datei_help, AppWinStyle.NormalFocus)
         Catch ex As Exception
         End Try
     End Sub
