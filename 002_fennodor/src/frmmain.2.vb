@@ -742,8 +742,9 @@ Err_h:
 
         If File.Exists(datei_indexedview) = True Then
 
-            ' Shell does not wait for the viewer and returns its process id.
-            c1 = Shell(datei_indexedview, AppWinStyle.NormalFocus, False)
+            ' Shell does not wait for the viewer and returns its process id. The browser is
+            ' given the page to open.
+            c1 = Shell("""" & datei_indexedview & """ """ & indexed_html & """", AppWinStyle.NormalFocus, False)
         Else
             strc = ResString("905", Select_Language)
             MsgBox(strc, MsgBoxStyle.Information, ResString("10002", Select_Language))

@@ -83,8 +83,8 @@ Partial Module frmoptiondat
         Dim adresse As String = UrlSchluessel(url).Replace("https://", "").Replace("http://", "")
         Dim host As String = Split(adresse, "/")(0)
         For Each eintrag As String In DomArray_aus
-            Dim aus As String = UrlSchluessel(eintrag).TrimStart("-"c).Replace("https://", "").Replace("http://", "")
-            If aus <> "" AndAlso (host = aus Or host.EndsWith("." & aus) Or adresse.StartsWith(aus & "/")) Then Return False
+            Dim aus As String = UrlSchluessel(eintrag).Replace("https://", "").Replace("http://", "")
+            If (adresse & "/").StartsWith(aus & "/") Or host.EndsWith("." & aus) Then Return False
         Next
         Return True
     End Function
@@ -199,14 +199,14 @@ Partial Module frmoptiondat
         Return Not (v_CBoxjahr = "Ja" And jahr <> "" AndAlso Val(jahr) < Val(v_GBTjahr))
     End Function
 
-    ''' <summary>With the keyword filter on: True only for a page holding every "+" word and no "-" word.</summary>
+    ''' <summary>With the keyword filter on: True only for a page holding every word of KeywArray_ein ("+") and none of KeywArray_aus ("-").</summary>
     Public Function SideKeyw_Filter(ByVal html As String) As Boolean
         If Not KeywFilter Then Return True
         For Each wort As String In KeywArray_ein
-            If InStr(1, html, Trim(wort).TrimStart("+"c), CompareMethod.Text) = 0 Then Return False
+            If InStr(1, html, wort, CompareMethod.Text) = 0 Then Return False
         Next
         For Each wort As String In KeywArray_aus
-            If Trim(wort).TrimStart("-"c) <> "" AndAlso InStr(1, html, Trim(wort).TrimStart("-"c), CompareMethod.Text) > 0 Then Return False
+            If InStr(1, html, wort, CompareMethod.Text) > 0 Then Return False
         Next
         Return True
     End Function

@@ -97,8 +97,8 @@ Partial Module frmoptiondat
     Public Sub cDelItemTodo(ByVal cb As ComboBox, ByVal name As String)
         IO.File.WriteAllLines(cTodoFileIni, cTodoZeilen(TodoIniZeilen(cTodoFileIni, name)))
         If IO.File.Exists(cTodoDatei(name)) Then IO.File.Delete(cTodoDatei(name))
-        cb.Items.Remove(Trim(name))
         If cb.Items.Count > 0 Then cb.SelectedIndex = 0
+        cb.Items.Remove(Trim(name))
     End Sub
 
 End Module
