@@ -36,6 +36,7 @@ Public Class frmuebergabe
         Me.LblEngine.Location = New System.Drawing.Point(8, 8)
         Me.LblEngine.Name = "LblEngine"
         Me.LblEngine.Size = New System.Drawing.Size(560, 20)
+        Me.LbxResult.BackColor = System.Drawing.SystemColors.Window
         Me.LbxResult.HorizontalScrollbar = True
         Me.LbxResult.Location = New System.Drawing.Point(8, 32)
         Me.LbxResult.Name = "LbxResult"
