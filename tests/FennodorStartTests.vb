@@ -1,0 +1,96 @@
+Imports Microsoft.Win32
+
+Public Class FennodorStartTests
+
+    Private Shared Function Res(ByVal key As String) As String
+        Return fennodor.ResString(key, fennodor.startup.Select_Language)
+    End Function
+
+    ''' <summary>A server folder for this test, and no trial stored yet.</summary>
+    Private Shared Function FreshStart() As String
+        Dim dir = NewInstall()
+        fennodor.startup._frmmain = Nothing
+        Registry.CurrentUser.DeleteSubKeyTree("xpwinstart", False)
+        Registry.CurrentUser.DeleteSubKeyTree("xpwinend", False)
+        Directory.CreateDirectory(Path.Combine(dir, "server"))
+        Return Path.Combine(dir, "server")
+    End Function
+
+    Private Shared Sub Fill(ByVal boxes As TextBox(), ByVal text As String)
+        For Each b In boxes
+            b.Text = text
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub F1_FreshStart_TrialFormChecksItsFields_TheServerRefuses_NoMainWindow()
+        Dim orderOffered = False
+        Using server As New StandInServer(FreshStart())
+            Using d As New Dialogs(onDialog:=Sub(f) f.BeginInvoke(Sub()
+                                                 If TypeOf f Is fennodor.FrmOrder Then
+                                                     orderOffered = True
+                                                 Else
+                                                     Dim t = CType(f, fennodor.frmTrialreg)
+                                                     t.TxVorName.Text = "Erika Muster"
+                                                     t.BtnSend.PerformClick()
+                                                     Fill({t.TxStrasse, t.TxPlz, t.TxOrt, t.TxLand, t.TxRuf, t.TxeMail}, "x")
+                                                     t.BtnSend.PerformClick()
+                                                     Assert.True(t.Visible)
+                                                 End If
+                                                 f.Close()
+                                             End Sub))
+                fennodor.startup.main()
+                ' main ends with Application.Exit, which leaves a quit message behind; Pump takes it,
+                ' so that the next modal dialog of a later test runs.
+                Pump()
+                Assert.Equal({Res("1116"), Res("1122") & Res("1123")}, d.Seen)
+            End Using
+        End Using
+        Assert.True(orderOffered)
+        Assert.False(fennodor.startup.cSkinColorBack)
+        Assert.Null(fennodor.startup._frmmain)
+        Assert.Null(Registry.CurrentUser.OpenSubKey("xpwinstart"))
+    End Sub
+
+    <Fact>
+    Public Sub F4_OrderForm_ChecksItsFields_TheServerAnswersUnpaid()
+        Dim folder = FreshStart()
+        fennodor.startup.CheckConn = New fennodor.CheckInternetConnection()
+        Dim stillOpen = False
+        Using server As New StandInServer(folder)
+            Using d As New Dialogs(onDialog:=Sub(f) f.BeginInvoke(Sub()
+                                                 Dim o = CType(f, fennodor.FrmOrder)
+                                                 o.BtnSend.PerformClick()
+                                                 Fill({o.TxtName, o.TxtStrasse, o.TxtOrt, o.TxtLand, o.TxtEmail, o.TxtTelefon}, "x")
+                                                 o.BtnSend.PerformClick()
+                                                 stillOpen = o.Visible
+                                                 o.Close()
+                                             End Sub))
+                fennodor.FixxOrder()
+                Assert.Equal({"please: First name / Surname", "Windows error - attempts it it later again"}, d.Seen)
+            End Using
+        End Using
+        Assert.True(stillOpen)
+        Assert.Contains("vupdates.vendor.example", File.ReadAllText(Path.Combine(folder, "requests.log")))
+        Assert.False(fennodor.cSkinBorderLine())
+    End Sub
+
+    <Fact>
+    Public Sub MainWindow_OpensBehindTheLicenceCheck()
+        FennodorStart.Prepare()
+        Dim shown = False
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim frm = fennodor.startup._frmmain
+                                   If frm IsNot Nothing AndAlso frm.Visible Then
+                                       shown = frm.XpPanel_Left.Visible AndAlso frm.XpPanel_Right.Visible
+                                       frm.Close()
+                                   End If
+                               End Sub
+            t.Start()
+            fennodor.cWinSettings()
+        End Using
+        Assert.True(shown)
+    End Sub
+
+End Class
