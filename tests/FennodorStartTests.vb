@@ -71,7 +71,9 @@ Public Class FennodorStartTests
             End Using
         End Using
         Assert.True(stillOpen)
-        Assert.Contains("vupdates.vendor.example", File.ReadAllText(Path.Combine(folder, "requests.log")))
+        Dim order = Uri.UnescapeDataString(File.ReadAllText(Path.Combine(folder, "requests.log")).Replace("+", " "))
+        Assert.Contains("vupdates.vendor.example", order)
+        Assert.Contains("Bestellte Version: Fennodor Professional 3.1 - Specially price", order)
         Assert.False(fennodor.cSkinBorderLine())
     End Sub
 

@@ -37,6 +37,8 @@ Public Class FrmOrder
                 Rd_01.Text = "Fennodor Professional 3.1 - Specially price 65,- Euro / 79,- US Dollar"
                 Rd_02.Text = "Fennodor Professional 3.1 mit Sourcecode - Specially price 495,- Euro / 600,- US Dollar"
         End Select
+        ' The edition checked before these texts were set is ordered with the text now shown.
+        OrderWahl = If(Rd_02.Checked, Rd_02.Text, Rd_01.Text)
     End Sub
 
     Private Sub Rd_01_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rd_01.CheckedChanged
