@@ -6,7 +6,7 @@
 ' takes the host from each request's URL.
 '
 ' Usage: server.exe <port> <folder>. It answers only this machine's own requests. By host:
-'   download.example         jeanieversion.php answers the text of <folder>/download/version.txt;
+'   download.example         jeanieversion.php answers the version written in <folder>/download/version.txt;
 '                            any other path serves the file of that name from <folder>/download/.
 '   vupdates.example         always refuses: 403 (an HTTPS tunnel, CONNECT, the listener answers 400).
 '   vupdates.vendor.example  answers unpaid (a body without "Registrierung OK"). Only a test switches
@@ -27,11 +27,12 @@ Module Server
             Return
         End If
         _folder = Path.GetFullPath(args(1))
-        ' HttpListener takes requests for every host name only with the prefix "+".
+        ' HttpListener takes requests for every host name only with the prefix "+", which listens on
+        ' every address of the machine; Answer refuses requests from elsewhere.
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://+:" & args(0) & "/")
         listener.Start()
-        Console.WriteLine("Listening on 127.0.0.1:" & args(0) & " over " & _folder)
+        Console.WriteLine("Listening on port " & args(0) & " over " & _folder)
         Do
             Dim ctx = listener.GetContext()
             Try
@@ -51,8 +52,12 @@ Module Server
             ctx.Response.StatusCode = 403
         ElseIf host = "download.example" Then
             Dim name = urlPath.Substring(urlPath.LastIndexOf("/"c) + 1)
-            If name = "jeanieversion.php" Then name = "version.txt"
-            Send(ctx, Path.Combine(_folder, "download", name))
+            Dim version = Path.Combine(_folder, "download", "version.txt")
+            If name = "jeanieversion.php" AndAlso IO.File.Exists(version) Then
+                Write(ctx, IO.File.ReadAllText(version).Trim(), "text/html")
+            Else
+                Send(ctx, Path.Combine(_folder, "download", name))
+            End If
         ElseIf host = "vupdates.example" Then
             Log(req)
             ctx.Response.StatusCode = 403
