@@ -60,6 +60,7 @@ Public Class frmupdate 'Deklaration Frm'
                 MsgBox(tResStr, MsgBoxStyle.Critical)
                 BtnExit.Focus()
                 If datei_Response IsNot Nothing Then datei_Response.Close()
+                Exit Sub
             Finally
                 If datei_Response IsNot Nothing Then
                     datei_Response.Close()

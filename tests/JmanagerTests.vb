@@ -1,0 +1,128 @@
+''' <summary>
+''' The update manager's jobs through frmupdate, started with start.main's steps, against the
+''' stand-in update server. The installed fennodor.exe is a copy of server.exe: it has a version,
+''' and when the manager starts it, it ends at once.
+''' </summary>
+Public Class JmanagerTests
+    Implements IDisposable
+
+    Private ReadOnly _culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+    Private _server As StandInServer
+    Private _dir As String
+    Private _installed As String
+
+    Private Function Start(Optional ByVal serverVersion As String = Nothing, Optional ByVal culture As String = "en-US") As jmanager.frmupdate
+        If _server IsNot Nothing Then _server.Dispose()
+        _dir = NewInstall()
+        Dim fennodor = Path.Combine(_dir, "fennodor.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "server.exe"), fennodor)
+        _installed = Diagnostics.FileVersionInfo.GetVersionInfo(fennodor).ProductVersion
+        Dim download = Directory.CreateDirectory(Path.Combine(_dir & "-server", "download")).FullName
+        If serverVersion IsNot Nothing Then File.WriteAllText(Path.Combine(download, "version.txt"), serverVersion & vbLf)
+        _server = New StandInServer(_dir & "-server")
+        jmanager.start.instpfad = CurDir()
+        jmanager.start.datei_update = jmanager.start.instpfad & "\upgrade\"
+        jmanager.start.CheckConn = New jmanager.CheckInternetConnection
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+        jmanager.ptfunctionen.Language_Ini()
+        Dim frm As New jmanager.frmupdate
+        frm.Show()
+        Pump()
+        Return frm
+    End Function
+
+    Private Function Lines(ByVal frm As jmanager.frmupdate) As String()
+        Return frm.LBx.Items.Cast(Of String).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub J1_Start_ListsTheInstalledVersionInTheUsersLanguage()
+        Dim frm = Start(culture:="de-DE")
+        Assert.Equal({" Installierte Version: " & _installed}, Lines(frm))
+        Assert.Equal("&Starten", frm.BtnStart.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub J1_FrenchAndSpanishHaveTheirTexts_OtherLanguagesGetEnglish()
+        For Each c In {({"fr-FR", "&Démarrer"}), ({"es-ES", "&Iniciar"}), ({"de-AT", "&Start"})}
+            Dim frm = Start(culture:=c(0))
+            Assert.Equal(c(1), frm.BtnStart.Text)
+            frm.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub J2_NewerVersion_DownloadsTheListAndPutsEachFileInPlace()
+        Dim frm = Start("9.9")
+        Dim download = Path.Combine(_server.Folder, "download")
+        File.WriteAllText(Path.Combine(download, "updatelist.txt"), "spider.dat" & vbCrLf & "update.html" & vbCrLf & "readme.txt" & vbCrLf)
+        For Each f In {"spider.dat", "update.html", "readme.txt"}
+            File.WriteAllText(Path.Combine(download, f), "new " & f)
+        Next
+        Directory.CreateDirectory(Path.Combine(_dir, "daten"))
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.BtnStart.PerformClick()
+            Assert.Equal({"Do you want to download and install the new version now?", "The update has been installed. Fennodor is started now."}, d.Seen)
+        End Using
+        Assert.Equal("new spider.dat", File.ReadAllText(Path.Combine(_dir, "daten", "spider.dat")))
+        Assert.Equal("new update.html", File.ReadAllText(Path.Combine(_dir, "help", "update.html")))
+        Assert.Equal("new readme.txt", File.ReadAllText(Path.Combine(_dir, "readme.txt")))
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub J2_NewerVersion_AnsweringNo_Closes()
+        Dim frm = Start("9.9")
+        Using d As New Dialogs(DialogResult.No)
+            frm.BtnStart.PerformClick()
+        End Using
+        Assert.True(frm.IsDisposed)
+        Assert.Equal({"updatelist.txt"}, Directory.GetFiles(Path.Combine(_dir, "upgrade")).Select(Function(f) Path.GetFileName(f)))
+    End Sub
+
+    <Fact>
+    Public Sub J3_SameVersion_SaysSoAndDisablesStart()
+        Dim frm = Start()
+        File.WriteAllText(Path.Combine(_server.Folder, "download", "version.txt"), _installed)
+        Using d As New Dialogs()
+            frm.BtnStart.PerformClick()
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal({" Version on the server            : " & _installed, " You already have the latest version."}, Lines(frm).Skip(1))
+        Assert.False(frm.BtnStart.Enabled)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub J4_FailingServer_GivesItsMessage()
+        ' No version.txt: the version query fails. Then a newer version whose update list is missing.
+        Dim frm = Start()
+        Using d As New Dialogs()
+            frm.BtnStart.PerformClick()
+            Assert.Equal({"The version query to the update server failed. Please try again later."}, d.Seen)
+        End Using
+        Assert.Equal(1, frm.LBx.Items.Count)
+        Assert.True(frm.BtnStart.Enabled)
+        File.WriteAllText(Path.Combine(_server.Folder, "download", "version.txt"), "9.9")
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.BtnStart.PerformClick()
+            Assert.Equal("The update failed.", d.Seen.Last())
+        End Using
+        Assert.Equal(" The update list could not be loaded.", Lines(frm).Last())
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub J5_Exit_StartsFennodorAndCloses()
+        Dim frm = Start()
+        frm.BtnExit.PerformClick()
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = _culture
+        If _server IsNot Nothing Then _server.Dispose()
+    End Sub
+
+End Class
