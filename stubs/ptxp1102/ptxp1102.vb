@@ -1,6 +1,6 @@
 ' Stand-in for the ptxp1102 XP task-panel control library (outside code that can't be had).
 ' Panels that draw their HeaderText and Icon in a header band and take their colours from the
-' XP colour scheme set in Theme, and a link label with an icon. Only the members fennodor uses.
+' XP colour scheme set in Theme, and a link label that holds an icon. Only the members fennodor uses.
 
 Namespace ptxp1102
 
@@ -128,20 +128,11 @@ Namespace ptxp1102
         Inherits XPHeaderPanel
     End Class
 
-    ''' <summary>A link label with an icon left of its text.</summary>
+    ''' <summary>A link label with an icon; the icon is kept, not drawn (the labels are laid out for their text alone).</summary>
     Public Class XPLinkedLabelIcon
         Inherits LinkLabel
 
         Public Property Icon As Icon
-
-        Public Sub New()
-            Padding = New Padding(18, 0, 0, 0)
-        End Sub
-
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If Icon IsNot Nothing Then e.Graphics.DrawIcon(Icon, New Rectangle(0, (Height - 16) \ 2, 16, 16))
-        End Sub
     End Class
 
 End Namespace
