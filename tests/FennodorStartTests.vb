@@ -10,11 +10,15 @@ Public Class FennodorStartTests
     Private Shared Function FreshStart() As String
         Dim dir = NewInstall()
         fennodor.startup._frmmain = Nothing
-        Registry.CurrentUser.DeleteSubKeyTree("xpwinstart", False)
-        Registry.CurrentUser.DeleteSubKeyTree("xpwinend", False)
+        NoTrial()
         Directory.CreateDirectory(Path.Combine(dir, "server"))
         Return Path.Combine(dir, "server")
     End Function
+
+    Private Shared Sub NoTrial()
+        Registry.CurrentUser.DeleteSubKeyTree("xpwinstart", False)
+        Registry.CurrentUser.DeleteSubKeyTree("xpwinend", False)
+    End Sub
 
     Private Shared Sub Fill(ByVal boxes As TextBox(), ByVal text As String)
         For Each b In boxes
@@ -75,6 +79,28 @@ Public Class FennodorStartTests
         Assert.Contains("vupdates.vendor.example", order)
         Assert.Contains("Bestellte Version: Fennodor Professional 3.1 - Specially price", order)
         Assert.False(fennodor.cSkinBorderLine())
+    End Sub
+
+    <Fact>
+    Public Sub TrialCheck_OnlyAStoredTrialThatHasNotEnded_OpensTheWindow_ElseTheOrderFormIsOffered()
+        FreshStart()
+        Dim today = fennodor.ptDateNow()
+        For Each c In {({today, fennodor.ptFutureDate(today, 30)}, True), ({fennodor.ptFutureDate(today, -31), fennodor.ptFutureDate(today, -1)}, False),
+                       ({fennodor.ptFutureDate(today, 2), fennodor.ptFutureDate(today, 32)}, False), ({today, ""}, False)}
+            Registry.CurrentUser.CreateSubKey("xpwinstart").SetValue("xpwinone", c.Item1(0))
+            Registry.CurrentUser.CreateSubKey("xpwinend").SetValue("xpwintwo", c.Item1(1))
+            Dim offered = False
+            Using d As New Dialogs(onDialog:=Sub(f)
+                                                 offered = TypeOf f Is fennodor.FrmOrder
+                                                 f.Close()
+                                             End Sub)
+                fennodor.cWinToBorder()
+            End Using
+            Assert.Equal(c.Item2, fennodor.startup.cSkinColorBack)
+            Assert.Equal(Not c.Item2, offered)
+        Next
+        Assert.Equal("30", fennodor.startup.cWinTopPos)
+        NoTrial()
     End Sub
 
     <Fact>

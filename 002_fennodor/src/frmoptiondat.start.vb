@@ -67,8 +67,8 @@ Partial Public Module frmoptiondat
 
     ''' <summary>The number of the colour scheme (ThemeStyle) of cVisuaStyle; Unthemed for any other name.</summary>
     Public Function cGetSkinsettings() As Integer
-        Dim t As Object = Nothing
-        If [Enum].TryParse(Of ptxp1102.ThemeStyle)(cVisuaStyle, t) Then Return CInt(t)
+        Dim t As ptxp1102.ThemeStyle
+        If [Enum].TryParse(cVisuaStyle, t) Then Return t
         Return ptxp1102.ThemeStyle.Unthemed
     End Function
 
