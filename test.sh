@@ -7,9 +7,10 @@ export MONO_IOMAP=all
 RUNNER=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -name xunit.console.exe -path '*net452*' | head -1)
 RUN=(mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow)
 if [ -z "$DISPLAY" ]; then RUN=(xvfb-run -a -s "-screen 0 1280x1024x24" "${RUN[@]}"); fi
-"${RUN[@]}" 2>&1 | tee /tmp/suite-tests.log
+LOG=$(mktemp)
+"${RUN[@]}" 2>&1 | tee "$LOG"
 rc=${PIPESTATUS[0]}
-line=$(grep -E 'Total: [0-9]+' /tmp/suite-tests.log | tail -1)
+line=$(grep -E 'Total: [0-9]+' "$LOG" | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line"); failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
 errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line"); skipped=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
 [ -z "$total" ] && { echo "0 passed, 1 failed"; exit 1; }
