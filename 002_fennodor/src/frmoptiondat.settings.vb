@@ -195,10 +195,13 @@ Partial Module frmoptiondat
         End Select
     End Sub
 
-    ''' <summary>Opens the help book: starts ebook.exe from the program folder.</summary>
+    ''' <summary>
+    ''' Opens the help book: starts ebook.exe from the program folder (a path with the system's
+    ''' separator, so that the help book finds its libraries beside it).
+    ''' </summary>
     Public Sub dc_help()
         Try
-            Shell(datei_help, AppWinStyle.NormalFocus)
+            Shell(System.IO.Path.Combine(instpfad, "ebook.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
         End Try
     End Sub
