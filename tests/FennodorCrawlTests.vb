@@ -11,18 +11,13 @@ Public Class FennodorCrawlTests
         lese_ToDo(datei_todo)
     End Sub
 
-    ''' <summary>Opens the dialog as the main window's menu does, letting work fill and confirm it.</summary>
-    Private Shared Function Open(ByVal dialog As Form, ByVal work As Action(Of Form)) As Dialogs
-        Dim d As New Dialogs(onDialog:=work)
-        dialog.ShowDialog()
-        d.Dispose()
-        Return d
-    End Function
-
     <Fact>
     Public Sub M6_AddToTodoList_QueuesTheUrlsAndAppendsThemToTheActiveList()
         Start("http://a.example/")
-        Open(New frmaddtodo(), Sub(f) CType(f, frmaddtodo).TxUrls.Text = "www.b.example" & vbCrLf & vbCrLf & "http://c.example/x.html" : CType(f, frmaddtodo).BtnOk.PerformClick())
+        Dim f As New frmaddtodo()
+        f.Show()
+        f.TxUrls.Text = "www.b.example" & vbCrLf & vbCrLf & "http://c.example/x.html"
+        f.BtnOk.PerformClick()
         Dim expected = {"http://a.example/", "http://www.b.example", "http://c.example/x.html"}
         Assert.Equal(expected, todogo.Cast(Of String))
         Assert.Equal(expected, File.ReadAllLines(datei_todo))
@@ -33,14 +28,11 @@ Public Class FennodorCrawlTests
     <Fact>
     Public Sub M6_EditTodoList_SavesTheEditedListToTheActiveFile()
         Start("http://a.example/", "http://b.example/")
-        Dim shown As String() = Nothing
-        Open(New frmeditTodo(), Sub(f)
-                                    Dim e = CType(f, frmeditTodo)
-                                    shown = e.TxTodo.Lines
-                                    e.TxTodo.Text = "http://b.example/" & vbCrLf & "http://d.example/"
-                                    e.BtnOk.PerformClick()
-                                End Sub)
-        Assert.Equal({"http://a.example/", "http://b.example/"}, shown)
+        Dim f As New frmeditTodo()
+        f.Show()
+        Assert.Equal({"http://a.example/", "http://b.example/"}, f.TxTodo.Lines)
+        f.TxTodo.Text = "http://b.example/" & vbCrLf & "http://d.example/"
+        f.BtnOk.PerformClick()
         lese_ToDo(datei_todo)
         Assert.Equal({"http://b.example/", "http://d.example/"}, todogo.Cast(Of String))
     End Sub
@@ -48,21 +40,20 @@ Public Class FennodorCrawlTests
     <Fact>
     Public Sub M6_CreateTodoList_NeedsANameAndACategory_ThenTheListIsOffered()
         Start()
-        Dim refusedTodo = True
-        Dim d = Open(New FrmNewTodo(), Sub(f)
-                                           Dim n = CType(f, FrmNewTodo)
-                                           n.TxName.Text = "todo"
-                                           refusedTodo = Not n.BtnOk.Enabled
-                                           n.TxName.Text = "shops"
-                                           n.TxCategory.Text = "cat="
-                                           n.BtnOk.PerformClick()
-                                           Pump()
-                                           Assert.True(n.Visible)
-                                           n.TxCategory.Text = "cat=Shopping"
-                                           n.BtnOk.PerformClick()
-                                       End Sub)
-        Assert.True(refusedTodo)
-        Assert.Equal({ResString("21040", Select_Language)}, d.Seen)
+        Dim f As New FrmNewTodo()
+        f.Show()
+        f.TxName.Text = "todo"
+        Assert.False(f.BtnOk.Enabled)
+        f.TxName.Text = "shops"
+        f.TxCategory.Text = "cat="
+        Using d As New Dialogs()
+            f.BtnOk.PerformClick()
+            Assert.Equal({ResString("21040", Select_Language)}, d.Seen)
+        End Using
+        Assert.True(f.Visible)
+        f.TxCategory.Text = "cat=Shopping"
+        f.BtnOk.PerformClick()
+        Assert.False(f.Visible)
         Assert.True(File.Exists(cMyTodoPath & "shops.dat"))
         Dim cb As New ComboBox
         cFillCbTodo(cb, cTodoFileIni, 1)
@@ -127,13 +118,15 @@ Public Class FennodorCrawlTests
     Public Sub MetaAndDublinCoreTags_AndTheYearLimit()
         Start()
         Dim page = "<html><head><TITLE>Shop &amp; more</TITLE><meta name=""description"" content=""All things""><META content='b1, b2 , b3' name=keywords>" &
-                   "<meta name=""date"" content=""2003-05-01""></head></html>"
+                   "<meta name=""date"" content=""2003-05-01""><meta name=abstract content=""Short""></head></html>"
         v_GTxkeyanz = "2"
         Assert.True(find_meta(page))
         Assert.Equal({"Shop & more", "All things", "b1, b2", "2003-05-01"}, {v_catitel, v_cades, v_cakeyw, v_cadate})
+        Assert.False(find_meta("<title>Only a title</title>"))
         ' Meta names from the options; the year limit refuses older pages.
         v_GTxdes = "abstract"
-        Assert.False(find_meta(page))
+        Assert.True(find_meta(page))
+        Assert.Equal("Short", v_cades)
         v_GTxdes = "" : v_CBoxjahr = "Ja" : v_GBTjahr = "2004"
         Assert.False(find_meta(page))
         v_GBTjahr = "2003"

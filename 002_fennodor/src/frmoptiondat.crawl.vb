@@ -182,15 +182,15 @@ Partial Module frmoptiondat
             Next
             If name <> "" And Not meta.ContainsKey(name) Then meta(name) = inhalt
         Next
-        v_catitel = CStr(meta(titel))
+        v_catitel = meta(titel) & ""
         If v_catitel = "" Then v_catitel = Trim(System.Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Match(html, "<title[^>]*>(.*?)</title>", RO).Groups(1).Value))
-        v_cades = CStr(meta(des))
+        v_cades = meta(des) & ""
         v_cakdes = v_cades
-        v_cadate = CStr(meta(datum))
-        v_caname = CStr(meta(autor))
-        v_cagen = CStr(meta("generator"))
+        v_cadate = meta(datum) & ""
+        v_caname = meta(autor) & ""
+        v_cagen = meta("generator") & ""
         Dim worte As New ArrayList
-        For Each wort As String In Split(CStr(meta(keyw)), ",")
+        For Each wort As String In Split(meta(keyw) & "", ",")
             If Trim(wort) <> "" And (Val(v_GTxkeyanz) <= 0 Or worte.Count < Val(v_GTxkeyanz)) Then worte.Add(Trim(wort))
         Next
         v_cakeyw = Join(worte.ToArray(), ", ")
