@@ -15,6 +15,7 @@ Public Class FennodorCatalogTests
         cAktTodoFile = list : cTodoCategory = category : action_url = url
         v_caeinturl = url : v_catitel = title : v_cakdes = des : v_cades = des : v_cakeyw = keyw : v_caemail = email
         save_Sidecat(save_catalog())
+        action_vari_leeren()
     End Sub
 
     ''' <summary>Opens the dialog as the main window does, letting work use it.</summary>
@@ -94,6 +95,8 @@ Public Class FennodorCatalogTests
         Assert.Equal("http://cat.example/add.cgi?x=1&t=Title&s=Sho&k=k1%2C+k2&c=9&date=2004-01-01&n=Me&u=http%3A%2F%2Fa.example%2F", cUbgRequest(layout, adr, verb, rec))
         Assert.Equal("2", wait)
         Assert.Null(cUbgLayout(0, adr, verb, wait))
+        ' The crawl cuts its records to these lengths too.
+        v_ctimax = "" : v_cdeslitmax = "" : v_cdesmax = "" : v_ckeywmax = ""
     End Sub
 
 End Class
