@@ -9,7 +9,7 @@ Imports SHDocVw
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmmain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmmain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim XPStyleCreate As New XpStyles.Create()
         Dim item(5) As ListViewItem
@@ -177,7 +177,7 @@ Partial Public Class frmmain
     End Sub
 
 
-    Private Sub frmmain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmmain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         ' Any error while deciding counts as a refusal. The handler at Err_h cancels the close, so
         ' the window stays open.
@@ -204,7 +204,7 @@ Err_h:
     End Sub
 
 
-    Private Sub mainspider__Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mainspider__Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         Call MySize()
 
@@ -444,7 +444,7 @@ Err_h:
 
     '########################################################################################################
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFexit.Click
 
         If Spider_start_aktiv = True Then
             If beArb_Todo = True Then
@@ -460,7 +460,7 @@ Err_h:
 
     '***** Menü
 
-    Private Sub mFopt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mFopt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFopt.Click
 
         Dim frmoption1 As New frmoption()
         frmoption1.ShowDialog(Me)
@@ -479,7 +479,7 @@ Err_h:
         Mframe.ShowDialog(Me)
     End Sub
 
-    Private Sub mDadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mDadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDadd.Click
         Dim frmaddtodo3 As New frmaddtodo()
 
         frmaddtodo3.ShowDialog(Me)

@@ -452,12 +452,12 @@ Fehler:
         End Try
 
     End Sub
-    Private Sub mCtocat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mCtocat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mCtocat.Click
         Dim frmUebergabe As New frmuebergabe
         frmUebergabe.ShowDialog(Me)
     End Sub
 
-    Private Sub mDtodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mDtodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDtodo.Click
         Dim slet As New frmeditTodo
         If Val(Str(todogo.Count)) > 0 Then
             slet.ShowDialog(Me)
@@ -478,7 +478,7 @@ Fehler:
 
     End Sub
 
-    Private Sub mDempall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mDempall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDempall.Click
         Dim xx As MsgBoxResult
         Dim xy As String
         Dim xz As String
@@ -497,7 +497,7 @@ Fehler:
         End If
     End Sub
 
-    Private Sub mDemptodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mDemptodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDemptodo.Click
         Dim xx As MsgBoxResult
         Dim xy As String
         Dim xz As String
@@ -515,7 +515,7 @@ Fehler:
         End If
     End Sub
 
-    Private Sub mDempind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mDempind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDempind.Click
         Dim xx As MsgBoxResult
         Dim xy As String
         Dim xz As String
@@ -533,16 +533,16 @@ Fehler:
         End If
     End Sub
 
-    Private Sub mHelpabout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mHelpabout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mHelpabout.Click
         Dim fobj As New FrmAbout
         fobj.ShowDialog(Me)
     End Sub
 
-    Private Sub mHelpcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mHelpcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mHelpcon.Click
         Call frmoptiondat.dc_help()
     End Sub
 
-    Private Sub mHelpstart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mHelpstart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mHelpstart.Click
         Call frmoptiondat.dc_help()
     End Sub
 
@@ -749,12 +749,12 @@ Fehler:
         End If
     End Sub
 
-    Private Sub mCrec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mCrec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mCrec.Click
         Dim frmECat As New frmeditsidecat
         frmECat.ShowDialog(Me)
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFupdate.Click
         Dim shm As String
         Dim hsh As Integer
         Dim shell_manager As String
@@ -939,11 +939,11 @@ Fehler:
 
     End Sub
 
-    Private Sub mGerman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mGerman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mGerman.Click
         Call mainSprache(CDe)
     End Sub
 
-    Private Sub mEnglisch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mEnglisch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mEnglisch.Click
 
         Call mainSprache(CUs)
     End Sub

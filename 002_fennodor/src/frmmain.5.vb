@@ -195,7 +195,7 @@ Partial Public Class frmmain
     End Sub
 
     Private Sub Menu_Buy_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Buy_2.Click
-        Dim Value_Up As New cSi
+        Dim Value_Up As New FrmHoly
         Value_Up.ShowDialog(Me)
     End Sub
 

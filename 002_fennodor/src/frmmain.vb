@@ -92,6 +92,24 @@ Partial Public Class frmmain
     Private Sp1 As System.Threading.Thread
     Private cEcont As Integer
 
+    ''' <summary>True while the program runs on a registered trial (not licensed, trial valid).</summary>
+    Private ReadOnly Property IsTrialReg As Boolean
+        Get
+            Return cWinPanelPosX AndAlso cSkinColorBack
+        End Get
+    End Property
+
+    ''' <summary>Shows the registration menu on a registered trial; it grants nothing.</summary>
+    Private Sub cVi(ByVal trialReg As Boolean)
+        mHelpReg.Visible = trialReg
+        mHelpsep1.Visible = trialReg
+    End Sub
+
+    Private Sub mHelpReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mHelpReg.Click
+        Dim reg As New frmuserreg
+        reg.ShowDialog(Me)
+    End Sub
+
 
 #End Region
 

@@ -71,7 +71,7 @@ Partial Module frmoptiondat
         For Each zeile As String In TodoIniZeilen(iniFile)
             cb.Items.Add(TodoIniName(zeile))
         Next
-        If modus = 1 AndAlso cb.Items.Contains(cAktTodoFile) Then cb.SelectedItem = cAktTodoFile
+        If modus = 1 AndAlso cAktTodoFile IsNot Nothing AndAlso cb.Items.Contains(cAktTodoFile) Then cb.SelectedItem = cAktTodoFile
     End Sub
 
     ''' <summary>Sets cTodoCategory to the category recorded for the user list NAME ("" if it has none).</summary>
