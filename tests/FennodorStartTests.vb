@@ -107,17 +107,21 @@ Public Class FennodorStartTests
     Public Sub MainWindow_OpensBehindTheLicenceCheck()
         FennodorStart.Prepare()
         Dim shown = False
+        ' The window's Load lets messages run: it is closed once the loop is idle, after Load.
+        Dim close As EventHandler = Sub(s, e) fennodor.startup._frmmain.Close()
         Using t As New Timer With {.Interval = 100}
             AddHandler t.Tick, Sub()
                                    Dim frm = fennodor.startup._frmmain
                                    If frm IsNot Nothing AndAlso frm.Visible Then
                                        shown = frm.XpPanel_Left.Visible AndAlso frm.XpPanel_Right.Visible
-                                       frm.Close()
+                                       t.Stop()
+                                       AddHandler Application.Idle, close
                                    End If
                                End Sub
             t.Start()
             fennodor.cWinSettings()
         End Using
+        RemoveHandler Application.Idle, close
         Assert.True(shown)
     End Sub
 

@@ -715,6 +715,7 @@ Err_h:
         Dim Mframe As New frmoption()
 
         Mframe.ShowDialog(Me)
+        Call Option_Checked()
 
     End Sub
 

@@ -760,7 +760,7 @@ Fehler:
         Dim shell_manager As String
 
         Try
-            shm = instpfad & "\jmanager.exe"
+            shm = IO.Path.Combine(instpfad, "jmanager.exe")
             shell_manager = shm
             ' Style 1 opens jmanager.exe in a normal focused window. This form closes only if
             ' Shell succeeded, because an exception skips Me.Close.

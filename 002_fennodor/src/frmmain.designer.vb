@@ -147,13 +147,11 @@ Partial Public Class frmmain
         '
         Me.mFupdate.Index = 2
         Me.mFupdate.Text = "&Update-Manager"
-        Me.mFupdate.Visible = False
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 3
         Me.MenuItem4.Text = "-"
-        Me.MenuItem4.Visible = False
         '
         'mFexit
         '
