@@ -107,17 +107,17 @@ Public Class FennodorStartTests
     Public Sub MainWindow_OpensBehindTheLicenceCheck()
         FennodorStart.Prepare()
         Dim shown = False
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   Dim frm = fennodor.startup._frmmain
-                                   If frm IsNot Nothing AndAlso frm.Visible Then
-                                       shown = frm.XpPanel_Left.Visible AndAlso frm.XpPanel_Right.Visible
-                                       frm.Close()
-                                   End If
-                               End Sub
-            t.Start()
-            fennodor.cWinSettings()
-        End Using
+        ' Idle comes only once the window is shown and its loop waits (Load pumps messages itself).
+        Dim onIdle As EventHandler = Sub()
+                                         Dim frm = fennodor.startup._frmmain
+                                         If frm IsNot Nothing AndAlso frm.Visible Then
+                                             shown = frm.XpPanel_Left.Visible AndAlso frm.XpPanel_Right.Visible
+                                             frm.Close()
+                                         End If
+                                     End Sub
+        AddHandler Application.Idle, onIdle
+        fennodor.cWinSettings()
+        RemoveHandler Application.Idle, onIdle
         Assert.True(shown)
     End Sub
 
