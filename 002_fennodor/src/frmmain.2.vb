@@ -762,7 +762,10 @@ Err_hXpLink_View:
     ''' </summary>
     Public Function session_time(ByVal aaction As Boolean)
         'execute like this:  session_time (true/false)
+        ' Hooked once however often a crawl starts, and ticking on the window's thread.
+        RemoveHandler aTimer.Elapsed, AddressOf OnTimer
         AddHandler aTimer.Elapsed, AddressOf OnTimer
+        aTimer.SynchronizingObject = Me
         aTimer.Interval = 1000
         aTimer.Enabled = aaction
         Return Nothing
@@ -784,10 +787,11 @@ Err_hXpLink_View:
     End Sub
 
     ''' <summary>
-    ''' Each counter function adds one to its global and writes it to its fixed row. The integer is
-    ''' converted to text implicitly.
+    ''' Each counter function adds one to its global and writes it to its fixed row (on the window's
+    ''' thread, also when the crawl calls it). The integer is converted to text implicitly.
     ''' </summary>
     Public Function Zaehle_Visited_Hoch()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Visited_Hoch))
         visitz = visitz + 1
         lvw.Items(0).SubItems(1).Text = visitz
 
@@ -795,6 +799,7 @@ Err_hXpLink_View:
     End Function
 
     Public Function Zaehle_Indexed_Hoch()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Indexed_Hoch))
         indexz = indexz + 1
         lvw.Items(1).SubItems(1).Text = indexz
 
@@ -802,6 +807,7 @@ Err_hXpLink_View:
     End Function
 
     Public Function Zaehle_Failed_Hoch()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Failed_Hoch))
         failedz = failedz + 1
         lvw.Items(2).SubItems(1).Text = failedz
 
@@ -809,6 +815,7 @@ Err_hXpLink_View:
     End Function
 
     Public Function Zaehle_Todo_Hoch()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Todo_Hoch))
         toz = toz + 1
         lvw.Items(3).SubItems(1).Text = toz
 
@@ -819,6 +826,7 @@ Err_hXpLink_View:
     ''' There is no lower bound here, so toz can fall below zero.
     ''' </summary>
     Public Function Zaehle_Todo_Runter()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Todo_Runter))
         toz = toz - 1
         lvw.Items(3).SubItems(1).Text = toz
 
@@ -826,6 +834,7 @@ Err_hXpLink_View:
     End Function
 
     Public Function Zaehle_Total_Hoch()
+        If InvokeRequired Then Return Invoke(New Func(Of Object)(AddressOf Zaehle_Total_Hoch))
         totalz = totalz + 1
         lvw.Items(4).SubItems(1).Text = totalz
 

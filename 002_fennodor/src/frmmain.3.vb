@@ -11,6 +11,8 @@ Partial Public Class frmmain
 	''' returns Nothing.
 	''' </summary>
 	Public Function Status_Log_Session(ByVal ianzeige As Integer, ByVal iwert As Integer, ByVal iurl As String) As Object
+		' The crawl calls this from its own thread; the window's controls are written on the window's thread.
+		If InvokeRequired Then Return Invoke(New Func(Of Integer, Integer, String, Object)(AddressOf Status_Log_Session), ianzeige, iwert, iurl)
 		On Error GoTo fehler
 		Dim action As String
 		Dim uaction As String
@@ -315,6 +317,7 @@ fehler:
 	''' and Nothing is returned.
 	''' </summary>
 	Public Function Status_Fuss_Zeile(ByVal ianzeige As Integer, ByVal iwert As Integer) As Object
+		If InvokeRequired Then Return Invoke(New Func(Of Integer, Integer, Object)(AddressOf Status_Fuss_Zeile), ianzeige, iwert)
 		On Error GoTo fehler
 		Dim iout As String
 		
@@ -606,13 +609,14 @@ fehler:
                     
                     
                     
-				Catch excpt As Exception
-					' Any failure in the request, the size count or the read lands here. Setting
-					' goma sends the page to the branch that skips parsing.
+				Catch excpt As Exception When Not TypeOf excpt Is System.Threading.ThreadAbortException
+					' Any failure in the request, the size count or the read lands here (not Stop,
+					' which ends this thread). Setting goma sends the page to the branch that skips
+					' parsing.
 					Status_Log_Session(3, 0, "")
 					Status_Fuss_Zeile(4, 0)
 					Zaehle_Failed_Hoch()
-					pbar.Value = 0
+					PbarZeigen(pbar, 0)
 					uListe = ""
 					urlx = Nothing
 					webResponse = Nothing
@@ -723,12 +727,15 @@ fehler:
             
 			' This is checked after every queue entry, including ones that were skipped.
 			If cWinPanelPosX = True Then
-				If indexz = cWinPanelPosLeft Then
-					MsgBox(frmoptiondat.ResString(frmoptiondat.cStrGo("8MsMf3yUV6U="), Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString(frmoptiondat.cStrGo("0IU4E/+aghI="), Select_Language))
+				If indexz >= cWinPanelPosLeft Then
+					Invoke(New MethodInvoker(Sub() MsgBox(frmoptiondat.ResString(frmoptiondat.cStrGo("8MsMf3yUV6U="), Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString(frmoptiondat.cStrGo("0IU4E/+aghI="), Select_Language))))
 					prgStop = True
 					Exit Do
 				End If
 			End If
+			' Stop (myende) may have written the list back meanwhile (Mono's Abort can come late):
+			' then this entry stays in it.
+			If prgStop Then Exit Do
 			_akt_rec_doto = _akt_rec_doto + 1
 			If StartP > todogo.Count - 1 Then
 				prgStop = True
@@ -737,11 +744,14 @@ fehler:
 		Loop 
 		
 		action_url = ""
-		' Restores the buttons for a new run, whichever way the loop ended.
+		' Restores the buttons for a new run, whichever way the loop ended (on the window's thread,
+		' where myende also ends this thread).
+		Invoke(New MethodInvoker(Sub()
 		XpLink_Go.Enabled = True
 		XpLink_Stop.Enabled = False
-        'Aktion beenden
-        myende()
+        'Aktion beenden (unless Stop has ended it)
+        If Spider_start_aktiv Then myende()
+		End Sub))
 
 
 	End Sub
@@ -757,9 +767,6 @@ fehler:
         Dim iBytes As Integer
         Dim buffer(512) As Byte
         Dim webrequest As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
-        ' The bar uses a fixed scale of 80000 bytes. Larger pages just leave it full because of
-        ' the clamp below.
-        pProgress.Maximum = 80000
         Dim strmToRead As Stream
         strmToRead = webrequest.GetResponse().GetResponseStream()
         Do
@@ -769,7 +776,6 @@ fehler:
 
             azBytesRead = azBytesRead + iBytes
 
-            pProgress.Refresh()
             If maxFileKb > 0 Then
 
                 ' maxFileKb is compared with the raw byte total in azBytesRead, not a kilobyte
@@ -784,11 +790,7 @@ fehler:
 
             Status_Fuss_Zeile(1, azBytesRead)
 
-            If pProgress.Value + iBytes <= pProgress.Maximum Then
-                pProgress.Value += iBytes
-            Else
-                pProgress.Value = pProgress.Maximum
-            End If
+            PbarZeigen(pProgress, pProgress.Value + iBytes)
 
         Loop While Not iBytes = 0
         If iCheck = True Then
@@ -798,8 +800,7 @@ fehler:
         End If
 
         ' The bar is cleared so the next page starts from zero.
-        pProgress.Value = 0
-        pProgress.Refresh()
+        PbarZeigen(pProgress, 0)
 
         strmToRead.Close()
 
@@ -807,4 +808,18 @@ fehler:
 fehler:
 
     End Function
+
+    ''' <summary>
+    ''' Shows wert bytes on the bar, on the window's thread. The bar uses a fixed scale of 80000
+    ''' bytes; larger pages just leave it full.
+    ''' </summary>
+    Private Sub PbarZeigen(ByVal pProgress As ProgressBar, ByVal wert As Integer)
+        If InvokeRequired Then
+            Invoke(New Action(Of ProgressBar, Integer)(AddressOf PbarZeigen), pProgress, wert)
+            Exit Sub
+        End If
+        pProgress.Maximum = 80000
+        pProgress.Value = Math.Min(wert, pProgress.Maximum)
+        pProgress.Refresh()
+    End Sub
 End Class

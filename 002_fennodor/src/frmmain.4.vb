@@ -17,6 +17,8 @@ Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 
     Private Function cego(ByVal cs As String, ByVal cdo As String, ByVal cDoName As String)
+        ' The crawl calls this from its own thread; the e-mail list is filled on the window's thread.
+        If InvokeRequired Then Return Invoke(New Func(Of String, String, String, Object)(AddressOf cego), cs, cdo, cDoName)
         On Error GoTo Fehler
         Dim cL As New cA
         Dim sx As String
@@ -585,6 +587,8 @@ Fehler:
         If System.IO.File.Exists(datei_cata_sich) Then
             System.IO.File.Delete(datei_cata_sich)
         End If
+        ' The index control lists the pages catalogued, so the next crawl may take them again.
+        System.IO.File.Delete(datei_index_control)
         '*********************************************************
         lvw.Items.Item(0).SubItems(1).Text = Trim("0")
         lvw.Items.Item(2).SubItems(1).Text = Trim("0")
