@@ -195,13 +195,10 @@ Partial Module frmoptiondat
         End Select
     End Sub
 
-    ''' <summary>
-    ''' Opens the help book: starts ebook.exe from the program folder (a path with the system's
-    ''' separator, so that the help book finds its libraries beside it).
-    ''' </summary>
+    ''' <summary>Opens the help book: starts datei_help (ebook.exe in the program folder).</summary>
     Public Sub dc_help()
         Try
-            Shell(System.IO.Path.Combine(instpfad, "ebook.exe"), AppWinStyle.NormalFocus)
+            Shell(datei_help, AppWinStyle.NormalFocus)
         Catch ex As Exception
         End Try
     End Sub

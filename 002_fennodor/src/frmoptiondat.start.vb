@@ -94,18 +94,16 @@ Partial Public Module frmoptiondat
         Datai_Option_Ini = instpfad & "\fennodor.ini"
         datpfad = instpfad & "\daten"
         Try
-            If IO.File.Exists(Datai_Option_Ini) Then
-                For Each line As String In IO.File.ReadAllLines(Datai_Option_Ini)
-                    If line.StartsWith("datpfad=") AndAlso IO.Directory.Exists(line.Substring(8)) Then datpfad = line.Substring(8)
-                Next
-            End If
+            Dim chosen As String = IniValue(Datai_Option_Ini, "datpfad")
+            If chosen IsNot Nothing AndAlso IO.Directory.Exists(chosen) Then datpfad = chosen
             IO.Directory.CreateDirectory(datpfad)
             IO.Directory.CreateDirectory(cMyTodoDir)
         Catch ex As Exception
             XpMsgInfo(ResString("10002", Select_Language), ex.Message)
             Return False
         End Try
-        datei_help = instpfad & "\ebook.exe"
+        ' A path with the system's separator, so that the help book finds its libraries beside it.
+        datei_help = IO.Path.Combine(instpfad, "ebook.exe")
         datei_update = instpfad & "\upgrade\"
         datei_indexedview = instpfad & "\iexplore.exe"
         datei_option = datpfad & "\options.dat"
