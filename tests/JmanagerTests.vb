@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The update manager's jobs through frmupdate, started with start.main's steps, against the
-''' stand-in update server. The installed fennodor.exe is a copy of server.exe: it has a version,
-''' and when the manager starts it, it ends at once.
+''' stand-in update server. The install folder holds the real fennodor.exe with its libraries; where
+''' the manager starts it, the test sees it running (its trial form) and ends it.
 ''' </summary>
 Public Class JmanagerTests
     Implements IDisposable
@@ -15,7 +15,9 @@ Public Class JmanagerTests
         If _server IsNot Nothing Then _server.Dispose()
         _dir = NewInstall()
         Dim fennodor = Path.Combine(_dir, "fennodor.exe")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "server.exe"), fennodor)
+        For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Concat({fennodor & ".config", fennodor})
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Path.GetFileName(f)), Path.Combine(_dir, Path.GetFileName(f)))
+        Next
         _installed = Diagnostics.FileVersionInfo.GetVersionInfo(fennodor).ProductVersion
         Dim download = Directory.CreateDirectory(Path.Combine(_dir & "-server", "download")).FullName
         If serverVersion IsNot Nothing Then File.WriteAllText(Path.Combine(download, "version.txt"), serverVersion & vbLf)
@@ -29,6 +31,26 @@ Public Class JmanagerTests
         frm.Show()
         Pump()
         Return frm
+    End Function
+
+    ''' <summary>Asserts that the fennodor.exe of the install folder was started and still runs a few seconds later; ends it.</summary>
+    Private Sub AssertFennodorRuns()
+        Threading.Thread.Sleep(4000)
+        Dim running = Directory.GetDirectories("/proc").Where(Function(p) File.Exists(p & "/cmdline")).Where(
+            Function(p) Path.GetFileName(p).All(AddressOf Char.IsDigit) AndAlso
+                SafeRead(p & "/cmdline").Contains(_dir) AndAlso SafeRead(p & "/cmdline").Contains("fennodor.exe")).ToList()
+        Assert.NotEmpty(running)
+        For Each p In running
+            Diagnostics.Process.GetProcessById(CInt(Path.GetFileName(p))).Kill()
+        Next
+    End Sub
+
+    Private Shared Function SafeRead(ByVal file As String) As String
+        Try
+            Return IO.File.ReadAllText(file)
+        Catch ex As IOException
+            Return ""
+        End Try
     End Function
 
     Private Function Lines(ByVal frm As jmanager.frmupdate) As String()
@@ -69,6 +91,7 @@ Public Class JmanagerTests
         Assert.Equal("new update.html", File.ReadAllText(Path.Combine(_dir, "help", "update.html")))
         Assert.Equal("new readme.txt", File.ReadAllText(Path.Combine(_dir, "readme.txt")))
         Assert.True(frm.IsDisposed)
+        AssertFennodorRuns()
     End Sub
 
     <Fact>
@@ -118,6 +141,7 @@ Public Class JmanagerTests
         Dim frm = Start()
         frm.BtnExit.PerformClick()
         Assert.True(frm.IsDisposed)
+        AssertFennodorRuns()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -20,7 +20,7 @@ Public Class frmupdate 'Deklaration Frm'
 
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Dim inStvsstart As String
-        inStvsstart = instpfad & "\" & "fennodor.exe"
+        inStvsstart = IO.Path.Combine(instpfad, "fennodor.exe")
         Dim retVal As Integer
         retVal = Shell(inStvsstart, AppWinStyle.NormalFocus)
         Me.Close()
@@ -36,7 +36,7 @@ Public Class frmupdate 'Deklaration Frm'
         Dim UrlResp As String
         Dim tResStr As String
         If CheckConn.IsConnected = True Then
-            Datei_up = instpfad & "\" & "fennodor.exe"
+            Datei_up = IO.Path.Combine(instpfad, "fennodor.exe")
             UrlStr = "http://download.example/vz/p1/e1/cpt/fennodor/jeanieversion.php"
             UrlBase = "http://download.example/vz/p1/e1/cpt/fennodor/"
             Try
