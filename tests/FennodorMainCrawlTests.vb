@@ -128,6 +128,31 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
+    Public Sub M2_StoppedInTheMiddleOfPagesAgainAndAgain_ALaterCrawlStillIndexes()
+        Dim f = Window(301, "Ja", {Home & "n0.html"})
+        Using server = Site(), d As New Dialogs(DialogResult.Yes)
+            ' A chain of pages of 40 KB each: a Stop cuts into a page that is being read.
+            For i = 0 To 299
+                File.WriteAllText(Path.Combine(server.Folder, "www", "www.site.example", "n" & i & ".html"),
+                                  "<title>N" & i & "</title><meta name=""description"" content=""N""><a href=""n" & (i + 1) & ".html"">next</a>" & New String("x"c, 40000))
+            Next
+            For i = 1 To 9
+                Dim before = fennodor.indexz
+                Click(f.XpLink_Go)
+                Dim until = DateTime.Now.AddSeconds(8)
+                Do While fennodor.indexz < before + 2 And DateTime.Now < until
+                    Pump(20)
+                Loop
+                Pump(37 * i)
+                Click(f.XpLink_Stop)
+                Pump()
+                Assert.True(fennodor.indexz >= before + 2, "crawl " & i & " indexed nothing")
+            Next
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub M2_TrialMode_StopsAtFourDocuments_AlsoOnASecondCrawl()
         Dim pages = Enumerable.Range(1, 6).Select(Function(i) Home & "p" & i & ".html").ToArray()
         Dim f = Window(301, "Nein", pages.Take(5).ToArray(), trial:=True)

@@ -619,9 +619,11 @@ fehler:
 					PbarZeigen(pbar, 0)
 					uListe = ""
 					urlx = Nothing
-					webResponse = Nothing
 					webRequest = Nothing
 					goma = True
+				Finally
+					' What the page holds is closed, also when Stop aborts the thread.
+					If webResponse IsNot Nothing Then webResponse.Close()
 				End Try
 				
 				If goma = False Then
@@ -759,15 +761,15 @@ fehler:
 	''' <summary>
 	''' Fetches sURL through its own request, separate from the response cPetS already holds. It
 	''' only counts bytes into azBytesRead and moves the bar. The caller must reset azBytesRead to 0
-	''' first, since this only adds to it. Any error jumps to fehler and returns Nothing with no
-	''' message, leaving iCheck as it was.
+	''' first, since this only adds to it. Any error returns Nothing with no message, leaving
+	''' iCheck as it was; the stream is closed on every way out, also when Stop aborts the thread.
 	''' </summary>
 	Public Function ProgressBarinPercent(ByVal sURL As String, ByVal pProgress As System.Windows.Forms.ProgressBar) As Object
-		On Error GoTo fehler
         Dim iBytes As Integer
         Dim buffer(512) As Byte
-        Dim webrequest As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
         Dim strmToRead As Stream
+        Try
+        Dim webrequest As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
         strmToRead = webrequest.GetResponse().GetResponseStream()
         Do
             ' Read returns 0 only at end of stream, which ends the loop. The buffer holds 513
@@ -802,11 +804,10 @@ fehler:
         ' The bar is cleared so the next page starts from zero.
         PbarZeigen(pProgress, 0)
 
-        strmToRead.Close()
-
-        Exit Function
-fehler:
-
+        Catch
+        Finally
+            If strmToRead IsNot Nothing Then strmToRead.Close()
+        End Try
     End Function
 
     ''' <summary>
