@@ -38,7 +38,7 @@ Public Class FennodorCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M6_CreateTodoList_NeedsANameAndACategory_ThenTheListIsOffered()
+    Public Sub M6_CreateTodoList_NeedsANameAndACategory_ThenTheWindowSwitchesToItAndDelDeletesIt()
         Start()
         Dim f As New FrmNewTodo()
         f.Show()
@@ -55,11 +55,24 @@ Public Class FennodorCrawlTests
         f.BtnOk.PerformClick()
         Assert.False(f.Visible)
         Assert.True(File.Exists(cMyTodoPath & "shops.dat"))
-        Dim cb As New ComboBox
-        cFillCbTodo(cb, cTodoFileIni, 1)
-        Assert.Equal({"todo", "shops"}, cb.Items.Cast(Of String))
-        cMyTodoCategory("shops")
-        Assert.Equal("cat=Shopping", cTodoCategory)
+        File.WriteAllLines(cMyTodoPath & "shops.dat", {"http://s.example/"})
+        ' The main window offers the list; choosing it makes it active, Del deletes it after Yes, and the built-in list never.
+        Dim w As New frmmain()
+        w.Show()
+        Pump()
+        Assert.Equal({"todo", "shops"}, w.CB_MyTodo.Items.Cast(Of String))
+        w.CB_MyTodo.SelectedItem = "shops"
+        Assert.Equal({"shops", "cat=Shopping", "1"}, {cAktTodoFile, cTodoCategory, CStr(todogo.Count)})
+        Dim del = Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.CB_MyTodo, {New KeyEventArgs(Keys.Delete)})
+        Using d As New Dialogs(DialogResult.Yes)
+            del()
+            Assert.Equal({"todo"}, w.CB_MyTodo.Items.Cast(Of String))
+            Assert.Equal("todo", cAktTodoFile)
+            Assert.False(File.Exists(cMyTodoPath & "shops.dat"))
+            del()
+            Assert.Equal({ResString("11807", Select_Language), ResString("11805", Select_Language)}, d.Seen)
+        End Using
+        w.Close()
     End Sub
 
     <Fact>

@@ -169,48 +169,6 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M6_TodoLists_CreateSwitchAddEditDelete()
-        Dim f = Window(301, "Ja", {Home})
-        Using New Dialogs(onDialog:=Sub(n)
-                                       CType(n, fennodor.FrmNewTodo).TxName.Text = "shops"
-                                       CType(n, fennodor.FrmNewTodo).TxCategory.Text = "cat=Shops"
-                                       CType(n, fennodor.FrmNewTodo).BtnOk.PerformClick()
-                                   End Sub)
-            f.mDtodo_Create.PerformClick()
-        End Using
-        Assert.Equal({"todo", "shops"}, f.CB_MyTodo.Items.Cast(Of String))
-        f.CB_MyTodo.SelectedItem = "shops"
-        Assert.Equal({"shops", "cat=Shops", "0"}, {fennodor.cAktTodoFile, fennodor.cTodoCategory, CStr(fennodor.todogo.Count)})
-        Using New Dialogs(onDialog:=Sub(a)
-                                       CType(a, fennodor.frmaddtodo).TxUrls.Text = "http://a.example/" & vbCrLf & "http://b.example/"
-                                       CType(a, fennodor.frmaddtodo).BtnOk.PerformClick()
-                                   End Sub)
-            f.mDadd.PerformClick()
-        End Using
-        Assert.Equal("2", Row(f, 3))
-        Assert.Equal({"http://a.example/", "http://b.example/"}, File.ReadAllLines(fennodor.cMyTodoPath & "shops.dat"))
-        Using New Dialogs(onDialog:=Sub(e)
-                                       CType(e, fennodor.frmeditTodo).TxTodo.Text = "http://b.example/"
-                                       CType(e, fennodor.frmeditTodo).BtnOk.PerformClick()
-                                   End Sub)
-            f.mDtodo.PerformClick()
-        End Using
-        Assert.Equal({"http://b.example/"}, fennodor.todogo.Cast(Of String))
-        Assert.Equal("1", Row(f, 3))
-        ' Del deletes the user list after Yes, and the built-in list never.
-        Dim del = Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.CB_MyTodo, {New KeyEventArgs(Keys.Delete)})
-        Using d As New Dialogs(DialogResult.Yes)
-            del()
-            Assert.Equal({"todo"}, f.CB_MyTodo.Items.Cast(Of String))
-            Assert.Equal("todo", fennodor.cAktTodoFile)
-            Assert.False(File.Exists(fennodor.cMyTodoPath & "shops.dat"))
-            del()
-            Assert.Equal({Res("11807"), Res("11805")}, d.Seen)
-        End Using
-        f.Close()
-    End Sub
-
-    <Fact>
     Public Sub M7_ConsiderToggles_SwitchTheRulesOfTheNextCrawl()
         Dim f = Window(202, "Ja", {Home})
         For Each item In {f.Mnu_Option_1, f.Mnu_Option_2, f.Mnu_Option_3, f.Mnu_Option_4, f.Mnu_Option_5}

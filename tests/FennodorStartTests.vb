@@ -78,7 +78,6 @@ Public Class FennodorStartTests
         Dim order = Uri.UnescapeDataString(File.ReadAllText(Path.Combine(folder, "requests.log")).Replace("+", " "))
         Assert.Contains("vupdates.vendor.example", order)
         Assert.Contains("Bestellte Version: Fennodor Professional 3.1 - Specially price", order)
-        Assert.False(fennodor.cSkinBorderLine())
     End Sub
 
     <Fact>

@@ -11,7 +11,3 @@ Partial Module startup
     Public xpTrialRegDate As String = ""
 
 End Module
-
-''' <summary>The options store that main creates; its members come with the settings.</summary>
-Partial Public Class optiondataction
-End Class

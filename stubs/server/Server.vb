@@ -9,8 +9,7 @@
 '   download.example         jeanieversion.php answers the version written in <folder>/download/version.txt;
 '                            any other path serves the file of that name from <folder>/download/.
 '   vupdates.example         always refuses: 403 (an HTTPS tunnel, CONNECT, the listener answers 400).
-'   vupdates.vendor.example  answers unpaid (a body without "Registrierung OK"). Only a test switches
-'                            it, by creating the file <folder>/paid: then it answers "Registrierung OK".
+'   vupdates.vendor.example  answers unpaid (a body without "Registrierung OK").
 '   www.google.com           a results page linking (<a href="http://host/path">) every page under
 '                            <folder>/www/<host>/ that holds all words of the query (parameter q).
 '   any other host           <folder>/www/<host>/<path> (index.html for a folder) where it exists;
@@ -63,7 +62,7 @@ Module Server
             ctx.Response.StatusCode = 403
         ElseIf host = "vupdates.vendor.example" Then
             Log(req)
-            Write(ctx, If(File.Exists(Path.Combine(_folder, "paid")), "Registrierung OK", "Zahlung offen"), "text/html")
+            Write(ctx, "Zahlung offen", "text/html")
         ElseIf host = "www.google.com" Then
             Write(ctx, Results(If(req.QueryString("q"), "")), "text/html")
         Else
