@@ -38,7 +38,11 @@ Public Class FrmOrder
                 Rd_02.Text = "Fennodor Professional 3.1 mit Sourcecode - Specially price 495,- Euro / 600,- US Dollar"
         End Select
         ' The edition checked before these texts were set is ordered with the text now shown.
-        OrderWahl = If(Rd_02.Checked, Rd_02.Text, Rd_01.Text)
+        If Rd_02.Checked Then
+            OrderWahl = Rd_02.Text
+        Else
+            OrderWahl = Rd_01.Text
+        End If
     End Sub
 
     Private Sub Rd_01_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rd_01.CheckedChanged

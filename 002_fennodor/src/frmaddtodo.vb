@@ -67,7 +67,13 @@ Public Class frmaddtodo
     Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         Dim neu As New ArrayList
         For Each zeile As String In TxUrls.Lines
-            If Trim(zeile) <> "" Then neu.Add(If(InStr(zeile, "://") > 0, "", "http://") & Trim(zeile))
+            If Trim(zeile) <> "" Then
+                If InStr(zeile, "://") > 0 Then
+                    neu.Add(Trim(zeile))
+                Else
+                    neu.Add("http://" & Trim(zeile))
+                End If
+            End If
         Next
         If neu.Count > 0 Then
             cTodoAnhaengen(cTodoDatei(cAktTodoFile), neu)

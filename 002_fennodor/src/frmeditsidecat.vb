@@ -54,13 +54,22 @@ Public Class frmeditsidecat
             Me.TxFeld(i) = New System.Windows.Forms.TextBox
             Me.TxFeld(i).Location = New System.Drawing.Point(112, y)
             Me.TxFeld(i).Multiline = (i = 2)
-            Me.TxFeld(i).ScrollBars = If(i = 2, System.Windows.Forms.ScrollBars.Vertical, System.Windows.Forms.ScrollBars.None)
-            Me.TxFeld(i).Size = New System.Drawing.Size(520, If(i = 2, 48, 20))
+            If i = 2 Then
+                Me.TxFeld(i).ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+                Me.TxFeld(i).Size = New System.Drawing.Size(520, 48)
+            Else
+                Me.TxFeld(i).ScrollBars = System.Windows.Forms.ScrollBars.None
+                Me.TxFeld(i).Size = New System.Drawing.Size(520, 20)
+            End If
             Me.TxFeld(i).ReadOnly = (i = 5)
             Me.TxFeld(i).TabIndex = i + 1
             Me.Controls.Add(Me.LblFeld(i))
             Me.Controls.Add(Me.TxFeld(i))
-            y += If(i = 2, 54, 26)
+            If i = 2 Then
+                y += 54
+            Else
+                y += 26
+            End If
         Next
         Me.BtnOk.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.BtnOk.Location = New System.Drawing.Point(416, y + 8)
@@ -103,7 +112,9 @@ Public Class frmeditsidecat
         BtnCancel.Text = ResString("1310", Select_Language)
         recs = cCatLesen()
         For Each r As String() In recs
-            LvwRec.Items.Add(New ListViewItem(New String() {r(cCatUrl), r(cCatTitel)}) With {.Tag = r})
+            Dim item As New ListViewItem(New String() {r(cCatUrl), r(cCatTitel)})
+            item.Tag = r
+            LvwRec.Items.Add(item)
         Next
         If LvwRec.Items.Count > 0 Then LvwRec.Items(0).Selected = True
     End Sub

@@ -730,7 +730,7 @@ fehler:
 			' This is checked after every queue entry, including ones that were skipped.
 			If cWinPanelPosX = True Then
 				If indexz >= cWinPanelPosLeft Then
-					Invoke(New MethodInvoker(Sub() MsgBox(frmoptiondat.ResString(frmoptiondat.cStrGo("8MsMf3yUV6U="), Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString(frmoptiondat.cStrGo("0IU4E/+aghI="), Select_Language))))
+					Invoke(New MethodInvoker(AddressOf TrialLimitMeldung))
 					prgStop = True
 					Exit Do
 				End If
@@ -748,14 +748,22 @@ fehler:
 		action_url = ""
 		' Restores the buttons for a new run, whichever way the loop ended (on the window's thread,
 		' where myende also ends this thread).
-		Invoke(New MethodInvoker(Sub()
+		Invoke(New MethodInvoker(AddressOf CrawlEnde))
+
+
+	End Sub
+
+	''' <summary>The trial limit's message, on the window's thread.</summary>
+	Private Sub TrialLimitMeldung()
+		MsgBox(frmoptiondat.ResString(frmoptiondat.cStrGo("8MsMf3yUV6U="), Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString(frmoptiondat.cStrGo("0IU4E/+aghI="), Select_Language))
+	End Sub
+
+	''' <summary>Restores the buttons for a new run, on the window's thread, and ends the crawl unless Stop has ended it.</summary>
+	Private Sub CrawlEnde()
 		XpLink_Go.Enabled = True
 		XpLink_Stop.Enabled = False
-        'Aktion beenden (unless Stop has ended it)
+        'Aktion beenden
         If Spider_start_aktiv Then myende()
-		End Sub))
-
-
 	End Sub
 	
 	''' <summary>

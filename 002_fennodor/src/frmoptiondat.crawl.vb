@@ -93,14 +93,16 @@ Partial Module frmoptiondat
     Public Function hole_url(ByVal url As String) As String
         aktuellurl = Trim(url)
         Dim u As Uri = WebAdresse(url)
-        Return If(u Is Nothing, "", u.GetLeftPart(UriPartial.Authority))
+        If u Is Nothing Then Return ""
+        Return u.GetLeftPart(UriPartial.Authority)
     End Function
 
     ''' <summary>The domain of an address: its host without "www.".</summary>
     Public Function cExtrDom(ByVal siteUrl As String) As String
         Dim u As Uri = WebAdresse(siteUrl)
         If u Is Nothing Then Return ""
-        Return If(u.Host.StartsWith("www."), u.Host.Substring(4), u.Host)
+        If u.Host.StartsWith("www.") Then Return u.Host.Substring(4)
+        Return u.Host
     End Function
 
     ''' <summary>True when the address lies in the domain being crawled (action_url).</summary>
@@ -122,20 +124,25 @@ Partial Module frmoptiondat
         Dim wert As String = LTrim(Mid(tag, InStr(1, tag, "href=", CompareMethod.Text) + 5))
         If wert.StartsWith("""") Or wert.StartsWith("'") Then
             Dim ende As Integer = InStr(2, wert, Left(wert, 1))
-            Return If(ende = 0, Mid(wert, 2), Mid(wert, 2, ende - 2))
+            If ende = 0 Then Return Mid(wert, 2)
+            Return Mid(wert, 2, ende - 2)
         End If
         Dim bis As Integer = wert.IndexOfAny({" "c, ">"c, CChar(vbTab)})
-        Return If(bis < 0, wert, wert.Substring(0, bis))
+        If bis < 0 Then Return wert
+        Return wert.Substring(0, bis)
     End Function
 
     ''' <summary>The absolute http address of a link of the current page (aktuellurl), or "" for mailto:, javascript:, anchors and other schemes.</summary>
     Public Function Urls_Bilden(ByVal href As String) As String
         Dim h As String = Trim(System.Net.WebUtility.HtmlDecode(href))
         If InStr(h, "#") > 0 Then h = Left(h, InStr(h, "#") - 1)
-        Dim basis As Uri = WebAdresse(If(aktuellurl <> "", aktuellurl, action_url & "/"))
+        Dim seite As String = aktuellurl
+        If seite = "" Then seite = action_url & "/"
+        Dim basis As Uri = WebAdresse(seite)
         Dim u As Uri = Nothing
         If h = "" Or basis Is Nothing OrElse Not Uri.TryCreate(basis, h, u) Then Return ""
-        Return If(WebAdresse(u.AbsoluteUri) Is Nothing, "", u.AbsoluteUri)
+        If WebAdresse(u.AbsoluteUri) Is Nothing Then Return ""
+        Return u.AbsoluteUri
     End Function
 
     ''' <summary>True for an address in one of FrontPage's own folders (_vti_cnf, _vti_bin, _private ...), the patterns of FrontPage_List.</summary>
@@ -162,7 +169,8 @@ Partial Module frmoptiondat
     End Function
 
     Private Function MetaName(ByVal wert As String, ByVal vorgabe As String) As String
-        Return If(Trim(wert) = "", vorgabe, Trim(wert))
+        If Trim(wert) = "" Then Return vorgabe
+        Return Trim(wert)
     End Function
 
     ''' <summary>The same for the Dublin-Core tags (DC.title, DC.description, DC.subject, DC.date, DC.creator).</summary>
@@ -227,7 +235,8 @@ Partial Module frmoptiondat
     End Function
 
     Private Function Gekappt(ByVal text As String, ByVal max As String) As String
-        Return If(Val(max) > 0 And Len(text) > Val(max), Trim(Left(text, CInt(Val(max)))), text)
+        If Val(max) > 0 And Len(text) > Val(max) Then Return Trim(Left(text, CInt(Val(max))))
+        Return text
     End Function
 
     ''' <summary>Empties the catalogue buffers after each page.</summary>
@@ -249,7 +258,11 @@ Partial Module frmoptiondat
             Next
         End If
         v_cano = CStr(nr + 1)
-        v_catno = If(Trim(cAktTodoFile) = "todo", "", cTodoCategory)
+        If Trim(cAktTodoFile) = "todo" Then
+            v_catno = ""
+        Else
+            v_catno = cTodoCategory
+        End If
         v_caurl = action_url
         IO.File.AppendAllLines(datei_catalog, {Join({v_cano, v_caeinturl, v_catitel, v_cakdes, v_cades, v_cakeyw, v_cadate, v_caname, v_caemail, v_catno, v_caurl, v_cagen}, vbTab)})
         Return v_cano

@@ -126,8 +126,12 @@ Partial Module frmoptiondat
         WriteLayout(cEyFile, "cEy_")
     End Sub
 
-    Private Function LayoutFields(ByVal prefix As String) As Reflection.FieldInfo()
-        Return Array.FindAll(GetType(startup).GetFields(), Function(f) f.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase))
+    Private Function LayoutFields(ByVal prefix As String) As ArrayList
+        Dim felder As New ArrayList
+        For Each f As Reflection.FieldInfo In GetType(startup).GetFields()
+            If f.Name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase) Then felder.Add(f)
+        Next
+        Return felder
     End Function
 
     Private Sub WriteLayout(ByVal name As String, ByVal prefix As String)
@@ -158,15 +162,20 @@ Partial Module frmoptiondat
     ''' <summary>Sets key=value in the configuration file Datai_Option_Ini, keeping its other lines.</summary>
     Private Sub IniWrite(ByVal key As String, ByVal value As String)
         Dim lines As New Generic.List(Of String)
-        If System.IO.File.Exists(Datai_Option_Ini) Then lines.AddRange(System.IO.File.ReadAllLines(Datai_Option_Ini))
-        lines.RemoveAll(Function(l) l.StartsWith(key & "=", StringComparison.Ordinal))
+        If System.IO.File.Exists(Datai_Option_Ini) Then
+            For Each line As String In System.IO.File.ReadAllLines(Datai_Option_Ini)
+                If Not line.StartsWith(key & "=", StringComparison.Ordinal) Then lines.Add(line)
+            Next
+        End If
         lines.Add(key & "=" & value)
         System.IO.File.WriteAllLines(Datai_Option_Ini, lines)
     End Sub
 
     ''' <summary>Value under the numeric key in a preset source of the program folder (cResFile*); "" on a miss.</summary>
     Public Function StrFromRes(ByVal key As String, ByVal res As String) As String
-        Return If(IniValue(System.IO.Path.Combine(instpfad, res), key), "")
+        Dim value As String = IniValue(System.IO.Path.Combine(instpfad, res), key)
+        If value Is Nothing Then Return ""
+        Return value
     End Function
 
     ''' <summary>Remembers the chosen data folder for the next start and uses it from now on.</summary>

@@ -12,7 +12,12 @@ Partial Public Module frmoptiondat
     ''' </summary>
     Public Function ResString(ByVal rIndex As String, ByVal LgManuel As String) As String
         Try
-            Dim t As String = If(LgManuel = CDe, ResDe, ResUs).GetString(rIndex)
+            Dim t As String
+            If LgManuel = CDe Then
+                t = ResDe.GetString(rIndex)
+            Else
+                t = ResUs.GetString(rIndex)
+            End If
             If Trim(t) <> "" Then Return t
         Catch ex As Exception
         End Try
@@ -30,7 +35,11 @@ Partial Public Module frmoptiondat
 
     ''' <summary>German on a German (de-DE) system, English on any other.</summary>
     Public Sub Language_Ini()
-        Select_Language = If(Trim(Threading.Thread.CurrentThread.CurrentCulture.Name) = CDe, CDe, CUs)
+        If Trim(Threading.Thread.CurrentThread.CurrentCulture.Name) = CDe Then
+            Select_Language = CDe
+        Else
+            Select_Language = CUs
+        End If
     End Sub
 
     ''' <summary>
@@ -137,7 +146,11 @@ Partial Public Module frmoptiondat
 
     ''' <summary>Reads the catalogue data: caz counts its records (0 where there is no catalogue yet).</summary>
     Public Sub Read_CatDat()
-        caz = If(IO.File.Exists(datei_catalog), IO.File.ReadAllLines(datei_catalog).Length, 0)
+        If IO.File.Exists(datei_catalog) Then
+            caz = IO.File.ReadAllLines(datei_catalog).Length
+        Else
+            caz = 0
+        End If
     End Sub
 
     ''' <summary>

@@ -55,14 +55,22 @@ Partial Module frmoptiondat
             For Each satz As String In IO.File.ReadAllLines(datei_catalog)
                 Dim key As String = Split(satz, vbTab)(0)
                 If neu.ContainsKey(key) Then
-                    cat.Add(Join(neu(key).Select(Function(f) EineZeile(f)).ToArray(), vbTab))
+                    Dim felder As New List(Of String)
+                    For Each f As String In neu(key)
+                        felder.Add(EineZeile(f))
+                    Next
+                    cat.Add(Join(felder.ToArray(), vbTab))
                 ElseIf Not weg.Contains(key) Then
                     cat.Add(satz)
                 End If
             Next
         End If
         IO.File.WriteAllLines(datei_catalog, cat)
-        IO.File.WriteAllLines(datei_sidecat, recs.Select(Function(r) r(0) & vbTab & r(cCatUrl)))
+        Dim side As New List(Of String)
+        For Each r As String() In recs
+            side.Add(r(0) & vbTab & r(cCatUrl))
+        Next
+        IO.File.WriteAllLines(datei_sidecat, side)
     End Sub
 
     Private Function UbgFeld(ByVal text As String, Optional ByVal feld As Integer = 0, Optional ByVal max As String = "") As String()
@@ -135,7 +143,11 @@ Partial Module frmoptiondat
                 teile.Add(s)
             Else
                 If Val(f(2)) > 0 Then wert = Left(wert, CInt(Val(f(2))))
-                teile.Add(If(pos = 0, s & "=", Left(s, pos)) & System.Net.WebUtility.UrlEncode(wert))
+                If pos = 0 Then
+                    teile.Add(s & "=" & System.Net.WebUtility.UrlEncode(wert))
+                Else
+                    teile.Add(Left(s, pos) & System.Net.WebUtility.UrlEncode(wert))
+                End If
             End If
         Next
         Dim url As String = Trim(adr)

@@ -37,7 +37,8 @@ Partial Module frmoptiondat
 
     ''' <summary>Appends URLs to a list file, each on its own line.</summary>
     Public Sub cTodoAnhaengen(ByVal datei As String, ByVal urls As ArrayList)
-        Dim alt As String = If(IO.File.Exists(datei), IO.File.ReadAllText(datei), "")
+        Dim alt As String = ""
+        If IO.File.Exists(datei) Then alt = IO.File.ReadAllText(datei)
         If alt <> "" And Not alt.EndsWith(vbLf) Then IO.File.AppendAllText(datei, Environment.NewLine)
         IO.File.AppendAllLines(datei, cTodoZeilen(urls))
     End Sub

@@ -31,6 +31,7 @@ Public Class optiondataction
         Using r As New System.IO.StreamReader(datei_option)
             cList.AddRange(CType(cXml.Deserialize(r), Generic.List(Of optiondat)))
         End Using
-        Return If(cList.Count > 0, cList(0), Nothing)
+        If cList.Count > 0 Then Return cList(0)
+        Return Nothing
     End Function
 End Class
