@@ -2,6 +2,17 @@ Imports ebook
 
 Public Class EbookTests
 
+    ''' <summary>The help book of the program folder (where ebook.exe lies), with one file set aside while body runs.</summary>
+    Private Shared Sub Without(ByVal file As String, ByVal body As Action)
+        Dim f = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "help", file)
+        IO.File.Move(f, f & ".away")
+        Try
+            body()
+        Finally
+            IO.File.Move(f & ".away", f)
+        End Try
+    End Sub
+
     Private Function Start() As FrmMain
         Dim frm As New FrmMain
         frm.Show()
@@ -11,17 +22,24 @@ Public Class EbookTests
 
     <Fact>
     Public Sub E1_Start_ReadsTheTreeAndOpensTheStartPage()
-        NewInstall()
-        Dim frm = Start()
-        Assert.Equal({"Einleitung", "Erste Schritte", "Update Manager"}, frm.TrV.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Assert.Equal("Optionen", frm.TrV.Nodes(1).Nodes(1).Nodes(0).Text)
-        Assert.EndsWith("inhalt.html", frm.AxWebBrowser1.LocationURL)
-        frm.Close()
+        ' Started from another folder (a shortcut's), while another reader holds the contents file open.
+        Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elsewhere-" & Guid.NewGuid().ToString("N"))).FullName)
+        Using held As New FileStream(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "help", "node.dat"), FileMode.Open, FileAccess.Read, FileShare.Read), d As New Dialogs()
+            Dim frm = Start()
+            Assert.Empty(d.Seen)
+            Assert.Equal({"Einleitung", "Erste Schritte", "Update Manager"}, frm.TrV.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+            Assert.Equal("Optionen", frm.TrV.Nodes(1).Nodes(1).Nodes(0).Text)
+            Assert.EndsWith("inhalt.html", frm.AxWebBrowser1.LocationURL)
+            frm.Close()
+        End Using
     End Sub
 
     <Fact>
     Public Sub E2_StartWithoutNodeFile_SaysSoAndEnds()
-        NewInstall("help" & Path.DirectorySeparatorChar & "node.dat")
+        Without("node.dat", AddressOf StartWithoutNodeFile)
+    End Sub
+
+    Private Sub StartWithoutNodeFile()
         Using d As New Dialogs()
             Dim frm As New FrmMain
             ' Application.Exit in Load disposes the form while Mono still creates it, and Mono
@@ -37,10 +55,13 @@ Public Class EbookTests
 
     <Fact>
     Public Sub E3_PickTopic_OpensItsPageOrTheErrorPage()
-        Dim dir = NewInstall("help" & Path.DirectorySeparatorChar & "installation.html")
+        Without("installation.html", AddressOf PickTopics)
+    End Sub
+
+    Private Sub PickTopics()
         Dim frm = Start()
         frm.TrV.SelectedNode = frm.TrV.Nodes(1)
-        Assert.Equal(Path.Combine(dir, "help", "erste_schritte.html"), Path.GetFullPath(frm.AxWebBrowser1.LocationURL.Replace("\", "/")))
+        Assert.Equal(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "help", "erste_schritte.html"), Path.GetFullPath(frm.AxWebBrowser1.LocationURL.Replace("\", "/")))
         frm.TrV.SelectedNode = frm.TrV.Nodes(1).Nodes(0)
         Assert.EndsWith("error.html", frm.AxWebBrowser1.LocationURL)
         frm.Close()

@@ -66,6 +66,38 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
+    Public Sub J1_StartedFromAnotherFolder_ListsTheVersionInTheProgramFolder()
+        ' start.main as the program runs it, from a shortcut's folder; the window is read and closed from its loop.
+        Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elsewhere-" & Guid.NewGuid().ToString("N"))).FullName)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim seen As String() = Nothing
+        Using t As New Timer With {.Interval = 500}
+            AddHandler t.Tick, Sub()
+                                   Dim frm = OpenForm(Of jmanager.frmupdate)()
+                                   If frm Is Nothing Then Exit Sub
+                                   t.Stop()
+                                   seen = Lines(frm)
+                                   frm.Close()
+                               End Sub
+            t.Start()
+            jmanager.start.main()
+        End Using
+        Dim program = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fennodor.exe")
+        Assert.Equal({" Installed version: " & Diagnostics.FileVersionInfo.GetVersionInfo(program).ProductVersion}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub J1_ProgramWithoutVersionResource_ListsNoVersion()
+        Start().Close()
+        File.WriteAllText(Path.Combine(_dir, "fennodor.exe"), "no program")
+        Dim frm As New jmanager.frmupdate
+        frm.Show()
+        Pump()
+        Assert.Equal({" Installed version: "}, Lines(frm))
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub J1_FrenchAndSpanishHaveTheirTexts_OtherLanguagesGetEnglish()
         For Each c In {({"fr-FR", "&Démarrer"}), ({"es-ES", "&Iniciar"}), ({"de-AT", "&Start"})}
             Dim frm = Start(culture:=c(0))
@@ -96,9 +128,11 @@ Public Class JmanagerTests
 
     <Fact>
     Public Sub J2_NewerVersion_AnsweringNo_Closes()
-        Dim frm = Start("9.9")
+        ' 10 is newer than the installed 3, compared as numbers.
+        Dim frm = Start("10.0")
         Using d As New Dialogs(DialogResult.No)
             frm.BtnStart.PerformClick()
+            Assert.Equal({"Do you want to download and install the new version now?"}, d.Seen)
         End Using
         Assert.True(frm.IsDisposed)
         Assert.Equal({"updatelist.txt"}, Directory.GetFiles(Path.Combine(_dir, "upgrade")).Select(Function(f) Path.GetFileName(f)))

@@ -51,7 +51,7 @@ L0:
         On Error GoTo L0
 
         Dim intLaenge As Integer
-        Dim fs As New System.IO.FileStream(FileNodeTxT, IO.FileMode.Open, IO.FileAccess.ReadWrite)
+        Dim fs As New System.IO.FileStream(FileNodeTxT, IO.FileMode.Open, IO.FileAccess.Read)
         Dim sr As New System.IO.StreamReader(fs, System.Text.Encoding.Default)
         Dim sZeile As String
         Dim intEbene1 As Integer
@@ -125,6 +125,9 @@ L0:
         sr.Close()
 
 L0:
+        ' On an error the file is closed too, and the book says that its contents file is faulty.
+        If Not sr Is Nothing Then sr.Close()
+        If Err.Number <> 0 Then MsgBox("Fehlerhafte Handbuchdatei!")
         Exit Sub
     End Sub
 

@@ -2,8 +2,8 @@ Module Functionen
 
     Public Sub _vari_ini()
 
-        ' The paths follow the current directory when this runs.
-        InstPath = CurDir()
+        ' The paths follow the program's own folder, wherever it is started from.
+        InstPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         HelpPath = InstPath & "\help\"
         FileNodeTxT = InstPath & "\help" & "\" & "node.dat"
         FileHelpStart = InstPath & "\help" & "\" & "inhalt.html"

@@ -24,9 +24,8 @@ Module start
         Dim Frm As New frmupdate
         uPListInhalt = New ArrayList
         CheckConn = New CheckInternetConnection
-        ' This is the current working directory, not the program's folder, so the update path
-        ' depends on where the tool is started.
-        instpfad = CurDir()
+        ' The program's own folder, wherever the tool is started from.
+        instpfad = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         ' The trailing backslash lets file names be appended directly.
         datei_update = instpfad & "\upgrade\"
         '-------------------------------------

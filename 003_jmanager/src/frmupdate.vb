@@ -35,6 +35,9 @@ Public Class frmupdate 'Deklaration Frm'
         Dim datei_Response As WebResponse
         Dim UrlResp As String
         Dim tResStr As String
+        Dim vServer As Version = Nothing
+        Dim vLocal As Version = Nothing
+        Dim bNeuer As Boolean
         If CheckConn.IsConnected = True Then
             Datei_up = IO.Path.Combine(instpfad, "fennodor.exe")
             UrlStr = "http://download.example/vz/p1/e1/cpt/fennodor/jeanieversion.php"
@@ -70,7 +73,14 @@ Public Class frmupdate 'Deklaration Frm'
             tResStr = ResString("2123", Select_Language)
             LBx.Items.Add(" " & tResStr & "            : " & Trim(UrlResp))
             If LBx.Items.Count > 0 Then LBx.SelectedIndex = LBx.Items.Count - 1 'Listbox positionierung
-            If Trim(UrlResp) > Trim(inStvs) Then
+            ' Versions are compared part by part as numbers (10 is newer than 9); text that is no
+            ' version is compared as text.
+            If Version.TryParse(Trim(UrlResp), vServer) And Version.TryParse(Trim(inStvs), vLocal) Then
+                bNeuer = vServer > vLocal
+            Else
+                bNeuer = Trim(UrlResp) > Trim(inStvs)
+            End If
+            If bNeuer Then
                 tResStr = ResString("2103", Select_Language)
                 LBx.Items.Add(" " & tResStr)
                 If LBx.Items.Count > 0 Then LBx.SelectedIndex = LBx.Items.Count - 1 'Listbox positionierung
@@ -145,6 +155,8 @@ Public Class frmupdate 'Deklaration Frm'
         Dim bytes As Integer
         Dim uPrefix As String
         Dim tResStr As String
+        Dim fileRes As HttpWebResponse = Nothing
+        Dim destStream As FileStream = Nothing
         tResStr = ResString("2114", Select_Language)
         uPrefix = fPfad & fName & fPrefix
 
@@ -159,8 +171,8 @@ Public Class frmupdate 'Deklaration Frm'
 
             '' Initialize the Web requests and stream readers
             Dim fileReq As HttpWebRequest = DirectCast(WebRequest.Create(fUrl & fName), HttpWebRequest)
-            Dim fileRes As HttpWebResponse = DirectCast(fileReq.GetResponse(), HttpWebResponse)
-            Dim destStream As New FileStream(uPrefix, FileMode.Create)
+            fileRes = DirectCast(fileReq.GetResponse(), HttpWebResponse)
+            destStream = New FileStream(uPrefix, FileMode.Create)
             Dim writerStream As Stream = fileReq.GetResponse().GetResponseStream()
 
             '' This is the filesize and the progressbar's maximum value
@@ -195,6 +207,9 @@ Public Class frmupdate 'Deklaration Frm'
         Catch ex As Exception
 
             MsgBox(Err.Description)
+            ' What the download holds open is closed, so the file is not left locked.
+            If destStream IsNot Nothing Then destStream.Close()
+            If fileRes IsNot Nothing Then fileRes.Close()
 
             Return False
 
@@ -259,6 +274,8 @@ L0:
         Dim uPrefix As String
         Dim uPost As String
         Dim tResStr As String
+        Dim fileRes As HttpWebResponse = Nothing
+        Dim destStream As FileStream = Nothing
         uPost = ""
         tResStr = ResString("2114", Select_Language)
         uPrefix = PcPfad & filename & uPost
@@ -272,8 +289,8 @@ L0:
 
             '' Initialize the Web requests and stream readers
             Dim fileReq As HttpWebRequest = DirectCast(WebRequest.Create(dUrl & filename), HttpWebRequest)
-            Dim fileRes As HttpWebResponse = DirectCast(fileReq.GetResponse(), HttpWebResponse)
-            Dim destStream As New FileStream(uPrefix, FileMode.Create)
+            fileRes = DirectCast(fileReq.GetResponse(), HttpWebResponse)
+            destStream = New FileStream(uPrefix, FileMode.Create)
             Dim writerStream As Stream = fileReq.GetResponse().GetResponseStream()
 
             '' This is the filesize and the progressbar's maximum value
@@ -306,6 +323,9 @@ L0:
         Catch ex As Exception
 
             MsgBox(Err.Description)
+            ' What the download holds open is closed, so the file is not left locked.
+            If destStream IsNot Nothing Then destStream.Close()
+            If fileRes IsNot Nothing Then fileRes.Close()
             Return False
 
         End Try
@@ -332,7 +352,7 @@ L0:
         End If
         Exit Function
 tError:
-        RightStr = RightStr = ""
+        RightStr = ""
     End Function
 
     Function UpFiles_Distribute(ByVal User_PcPfad As String, ByVal UpPfad As String, ByVal UpArray As ArrayList) _

@@ -85,7 +85,8 @@ Err_Ini:
             Return ""
         Else
             If File.Exists(ptPfadDatei) Then
-                t8 = FileVersionInfo.GetVersionInfo(ptPfadDatei).ProductVersion.ToString
+                ' A file without a version resource has no product version: it gives "".
+                t8 = FileVersionInfo.GetVersionInfo(ptPfadDatei).ProductVersion & ""
                 V_Repprt = t8
             Else
                 V_Repprt = ""
