@@ -108,6 +108,8 @@ Public Class FennodorMainCrawlTests
             Pump()
             Assert.Equal({Res("22017"), Res("972")}, d.Seen)
         End Using
+        ' Ending once more, with no crawl thread left, is harmless.
+        f.myende()
         Assert.False(fennodor.Spider_start_aktiv)
         Dim rest = File.ReadAllLines(fennodor.datei_todo)
         Assert.InRange(rest.Length, 1, 97)

@@ -123,7 +123,7 @@ Public Class FennodorSettingsTests
             frm.ConMenu_MyEngines_1.PerformClick()
             Assert.Equal({"http://www.example.com/add.php?", "title=", "5"}, {frm.TxEngUrl.Text, frm.TxEngTi.Text, frm.TxEngWtime.Text})
             frm.ConMenu_IndexU_Free.PerformClick()
-            Assert.Equal({"keywords=Nothing", "nothing", "nothing"}, {frm.Tx_Iu_Keywords.Text, frm.Tx_Iu_City.Text, fennodor.startup.cIu_DownLoadUrl})
+            Assert.Equal({"keywords=", "keywords=", "nothing", "download_url="}, {frm.Tx_Iu_Keywords.Text, fennodor.startup.cIu_Keywords, frm.Tx_Iu_City.Text, fennodor.startup.cIu_DownLoadUrl})
             frm.ConMenu_Indexu_3.PerformClick()
             Assert.Equal({"address=", "city=", "download_url="}, {frm.Tx_Iu_address.Text, frm.Tx_Iu_City.Text, frm.Tx_Iu_DownLoadUrl.Text})
             frm.ConMenu_EasyLink_2.PerformClick()

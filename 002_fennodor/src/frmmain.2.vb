@@ -755,6 +755,7 @@ Err_h:
         Exit Sub
 
 Err_hXpLink_View:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, ResString("10002", Select_Language))
     End Sub
 
 

@@ -612,10 +612,9 @@ fehler:
 				Catch excpt As Exception When Not TypeOf excpt Is System.Threading.ThreadAbortException
 					' Any failure in the request, the size count or the read lands here (not Stop,
 					' which ends this thread). Setting goma sends the page to the branch that skips
-					' parsing.
+					' parsing, which counts it as failed.
 					Status_Log_Session(3, 0, "")
 					Status_Fuss_Zeile(4, 0)
-					Zaehle_Failed_Hoch()
 					PbarZeigen(pbar, 0)
 					uListe = ""
 					urlx = Nothing
@@ -677,8 +676,9 @@ fehler:
                             
 							save_Sidecat(zpa)
 							Zaehle_Total_Hoch()
-							Zaehle_Todo_Runter()
 						End If
+						' The page is done, also when the catalogue holds it already.
+						Zaehle_Todo_Runter()
 						action_vari_leeren()
 						zpa = ""
                         

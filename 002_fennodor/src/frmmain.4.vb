@@ -393,8 +393,10 @@ Fehler:
         Try
             Sp1.Abort()
             Sp1 = Nothing
-        Catch ex As Exception
+        Catch ex As System.Threading.ThreadAbortException
             System.Threading.Thread.ResetAbort()
+        Catch ex As Exception
+            ' No crawl thread (Stop once more): there is nothing to end.
         End Try
 
 
@@ -449,6 +451,7 @@ Fehler:
         Catch ex As Exception
             pbar.Value = 0
             req = Nothing
+            If Response_robot IsNot Nothing Then Response_robot.Close()
             Response_robot = Nothing
             my_robot = Nothing
         End Try
@@ -771,6 +774,7 @@ Fehler:
             hsh = Shell(shell_manager, 1)
             Me.Close()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ResString("10002", Select_Language))
         End Try
 
     End Sub

@@ -6,8 +6,8 @@ Partial Public Class frmoption
 	
 	''' <summary>
 	''' Lets the user pick a data folder, stores it, and either reloads the options file found there
-	''' or writes the current settings to it. Any error jumps to err_Rtn and ends the handler with
-	''' no message, so any steps after the failing one are skipped.
+	''' or writes the current settings to it. Any error jumps to err_Rtn, which shows it and ends the
+	''' handler, so any steps after the failing one are skipped.
 	''' </summary>
 	Private Sub Btnpfad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnpfad.Click
         On Error GoTo err_Rtn
@@ -45,6 +45,7 @@ Partial Public Class frmoption
         End If
         Exit Sub
 err_Rtn:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, ResString("10002", Select_Language))
         Exit Sub
 	End Sub
 	
@@ -495,8 +496,8 @@ err_Rtn:
 	''' <summary>
 	''' Writes the current settings out. The general options come from frmjeanie fields, which the
 	''' change handlers keep in step with the controls. The per-format layouts are read straight
-	''' from the controls and copied into frmjeanie before each write. Any error ends the routine
-	''' silently, so files later in the order are not written.
+	''' from the controls and copied into frmjeanie before each write. Any error is shown and ends
+	''' the routine, so files later in the order are not written.
 	''' </summary>
 	Private Sub new_data()
         On Error GoTo err_Rtn
@@ -652,6 +653,7 @@ err_Rtn:
 
         Exit Sub
 err_Rtn:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, ResString("10002", Select_Language))
         Exit Sub
 	End Sub
 	

@@ -465,8 +465,7 @@ End Sub
 
 ''' <summary>
 ''' Fills every Iu box from the cResFileIu preset and copies each value straight into frmjeanie.
-''' Most keys match cVariToIndexU; address, city, download address and keywords differ, as noted on
-''' those lines.
+''' Most keys match cVariToIndexU; address and city differ, as noted on those lines.
 ''' </summary>
 Private Sub cVariToIndexUFree()
 ' Setting Text in code raises TextChanged when the value actually changes, which can also run a
@@ -487,10 +486,8 @@ frmjeanie.cIu_Description = Me.Tx_Iu_Description.Text
 Me.Tx_Iu_Description_Maxz.Text = _
    frmoptiondat.StrFromRes("12", frmjeanie.cResFileIu)
 frmjeanie.cIu_Description_Maxz = Me.Tx_Iu_Description_Maxz.Text
-' The literal seven characters "Nothing" are appended to the keyword text. This is a string, not
-' the Nothing keyword, so the stored keywords always end with it in this preset.
 Me.Tx_Iu_Keywords.Text = frmoptiondat.StrFromRes("14", _
-                                                 frmjeanie.cResFileIu) + "Nothing"
+                                                 frmjeanie.cResFileIu)
 frmjeanie.cIu_Keywords = Me.Tx_Iu_Keywords.Text
 Me.Tx_Iu_Keywords_Maxz.Text = frmoptiondat.StrFromRes("16", frmjeanie.cResFileIu)
 frmjeanie.cIu_Keywords_Maxz = Me.Tx_Iu_Keywords_Maxz.Text
@@ -512,9 +509,7 @@ frmjeanie.cIu_Eintrurl = Me.Tx_Iu_Eintrurl.Text
 ' This preset reads key "32" for the city, where cVariToIndexU reads "41".
 Me.Tx_Iu_City.Text = frmoptiondat.StrFromRes("32", frmjeanie.cResFileIu)
 frmjeanie.cIu_City = Me.Tx_Iu_City.Text
-' This preset reads key "39" for the download address, where cVariToIndexU reads "34". The keys
-' are out of ascending order here; "34" is the one not used.
-Me.Tx_Iu_DownLoadUrl.Text = frmoptiondat.StrFromRes("39", frmjeanie.cResFileIu)
+Me.Tx_Iu_DownLoadUrl.Text = frmoptiondat.StrFromRes("34", frmjeanie.cResFileIu)
 frmjeanie.cIu_DownLoadUrl = Me.Tx_Iu_DownLoadUrl.Text
 Me.Tx_Iu_Hidden.Text = frmoptiondat.StrFromRes("36", frmjeanie.cResFileIu)
 frmjeanie.cIu_Hidden = Me.Tx_Iu_Hidden.Text
@@ -528,7 +523,7 @@ End Sub
 ''' <summary>
 ''' Fills the Iu boxes from the cResFileIu preset but never writes frmjeanie itself. The stored
 ''' fields change only through the TextChanged handlers, and only for boxes whose text actually
-''' changes. Keywords get no suffix here, unlike the Free variant.
+''' changes.
 ''' </summary>
 Private Sub cVariToIndexU()
 Me.Tx_Iu_GoUrl.Text = frmoptiondat.StrFromRes("2", frmjeanie.cResFileIu)
@@ -550,7 +545,6 @@ Me.Tx_Iu_address.Text = frmoptiondat.StrFromRes("40", frmjeanie.cResFileIu)
 Me.Tx_Iu_Eintrurl.Text = frmoptiondat.StrFromRes("30", frmjeanie.cResFileIu)
 ' City comes from key "41" here, not "32" as in cVariToIndexUFree.
 Me.Tx_Iu_City.Text = frmoptiondat.StrFromRes("41", frmjeanie.cResFileIu)
-' Download address comes from key "34" here, not "39" as in cVariToIndexUFree.
 Me.Tx_Iu_DownLoadUrl.Text = frmoptiondat.StrFromRes("34", frmjeanie.cResFileIu)
 Me.Tx_Iu_Hidden.Text = frmoptiondat.StrFromRes("36", frmjeanie.cResFileIu)
 Me.Tx_Iu_Wait.Text = frmoptiondat.StrFromRes("38", frmjeanie.cResFileIu)
