@@ -33,7 +33,7 @@ Public Class JmanagerTests
         Return frm
     End Function
 
-    ''' <summary>Asserts that the fennodor.exe of the install folder was started and still runs a few seconds later; ends it.</summary>
+    ''' <summary>Asserts that the fennodor.exe of the install folder was started there and still runs a few seconds later; ends it.</summary>
     Private Sub AssertFennodorRuns()
         Threading.Thread.Sleep(4000)
         Dim running = Directory.GetDirectories("/proc").Where(Function(p) File.Exists(p & "/cmdline")).Where(
@@ -41,6 +41,8 @@ Public Class JmanagerTests
                 SafeRead(p & "/cmdline").Contains(_dir) AndAlso SafeRead(p & "/cmdline").Contains("fennodor.exe")).ToList()
         Assert.NotEmpty(running)
         For Each p In running
+            Dim cwd = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("readlink", p & "/cwd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Assert.Equal(_dir, cwd.StandardOutput.ReadToEnd().Trim())
             Diagnostics.Process.GetProcessById(CInt(Path.GetFileName(p))).Kill()
         Next
     End Sub
@@ -173,6 +175,8 @@ Public Class JmanagerTests
     <Fact>
     Public Sub J5_Exit_StartsFennodorAndCloses()
         Dim frm = Start()
+        ' The manager itself was started from another folder.
+        Directory.SetCurrentDirectory(Path.GetTempPath())
         frm.BtnExit.PerformClick()
         Assert.True(frm.IsDisposed)
         AssertFennodorRuns()

@@ -22,6 +22,8 @@ Public Class frmupdate 'Deklaration Frm'
         Dim inStvsstart As String
         inStvsstart = IO.Path.Combine(instpfad, "fennodor.exe")
         Dim retVal As Integer
+        ' fennodor takes the current directory as its program folder.
+        ChDir(instpfad)
         retVal = Shell(inStvsstart, AppWinStyle.NormalFocus)
         Me.Close()
     End Sub
@@ -98,6 +100,7 @@ Public Class frmupdate 'Deklaration Frm'
                                 If UpFiles_Distribute(instpfad & "\", datei_update, uPListInhalt) = True Then
                                     tResStr = ResString("2106", Select_Language)
                                     MsgBox(tResStr, MsgBoxStyle.Information, "Info")
+                                    ChDir(instpfad)
                                     retStart = Shell(Datei_up, AppWinStyle.NormalFocus)
                                     Me.Close()
                                 Else
