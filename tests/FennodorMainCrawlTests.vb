@@ -6,10 +6,6 @@ Public Class FennodorMainCrawlTests
 
     Private Const Home As String = "http://www.site.example/"
 
-    Private Shared Function Res(ByVal key As String) As String
-        Return fennodor.ResString(key, fennodor.Select_Language)
-    End Function
-
     ''' <summary>
     ''' The options saved as the dialog saves them (links followed when follow is "Ja"), the list
     ''' "todo" holding urls, the counters of a fresh start, then the main window.
@@ -43,14 +39,10 @@ Public Class FennodorMainCrawlTests
         Return New StandInServer(Path.Combine(CurDir(), "server"))
     End Function
 
-    Private Shared Sub Click(ByVal link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-    End Sub
-
     ''' <summary>Fennodor Go, answering Yes; waits (at most 20 s) until the crawl has ended. The messages seen.</summary>
     Private Shared Function Crawl(ByVal f As fennodor.frmmain) As List(Of String)
         Using d As New Dialogs(DialogResult.Yes)
-            Click(f.XpLink_Go)
+            ClickLink(f.XpLink_Go)
             Dim until = DateTime.Now.AddSeconds(20)
             Do While fennodor.Spider_start_aktiv And DateTime.Now < until
                 Pump(50)
@@ -96,7 +88,7 @@ Public Class FennodorMainCrawlTests
         Dim urls = Enumerable.Range(1, 100).Select(Function(i) "http://www.none.example/p" & i & ".html").ToArray()
         Dim f = Window(301, "Ja", urls)
         Using server = Site(), d As New Dialogs(DialogResult.Yes)
-            Click(f.XpLink_Go)
+            ClickLink(f.XpLink_Go)
             Dim until = DateTime.Now.AddSeconds(10)
             Do While fennodor.visitz < 3 And DateTime.Now < until
                 Pump(20)
@@ -104,7 +96,7 @@ Public Class FennodorMainCrawlTests
             Assert.False(f.mFexit.Enabled)
             f.Close()
             Assert.True(f.Visible)
-            Click(f.XpLink_Stop)
+            ClickLink(f.XpLink_Stop)
             Pump()
             Assert.Equal({Res("22017"), Res("972")}, d.Seen)
         End Using
@@ -140,13 +132,13 @@ Public Class FennodorMainCrawlTests
             Next
             For i = 1 To 9
                 Dim before = fennodor.indexz
-                Click(f.XpLink_Go)
+                ClickLink(f.XpLink_Go)
                 Dim until = DateTime.Now.AddSeconds(8)
                 Do While fennodor.indexz < before + 2 And DateTime.Now < until
                     Pump(20)
                 Loop
                 Pump(37 * i)
-                Click(f.XpLink_Stop)
+                ClickLink(f.XpLink_Stop)
                 Pump()
                 Assert.True(fennodor.indexz >= before + 2, "crawl " & i & " indexed nothing")
             Next
@@ -218,7 +210,7 @@ Public Class FennodorMainCrawlTests
     Public Sub M9_IndexView_CopiesTheIndexAndStartsTheViewer()
         Dim f = Window(301, "Ja", {Home})
         Using d As New Dialogs()
-            Click(f.XpLink_View)
+            ClickLink(f.XpLink_View)
             Assert.Equal({Res("904")}, d.Seen)
         End Using
         File.WriteAllText(fennodor.datei_indexed, "<p>Index</p>")
@@ -226,7 +218,7 @@ Public Class FennodorMainCrawlTests
         Dim viewer = Path.Combine(CurDir(), "iexplore.exe"), shown = Path.Combine(CurDir(), "shown.txt")
         File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > '" & shown & "'" & vbLf)
         Diagnostics.Process.Start("chmod", "+x " & viewer).WaitForExit()
-        Click(f.XpLink_View)
+        ClickLink(f.XpLink_View)
         Dim until = DateTime.Now.AddSeconds(10)
         Do Until File.Exists(shown) OrElse DateTime.Now > until
             Pump(50)

@@ -18,17 +18,9 @@ Public Class FennodorMainTests
         Return frm
     End Function
 
-    Private Shared Function Res(ByVal key As String) As String
-        Return fennodor.ResString(key, fennodor.startup.Select_Language)
-    End Function
-
     ''' <summary>Raises a control's event as the user's click does (its On... method).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
         c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub ClickLink(ByVal link As LinkLabel)
-        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
 
     ''' <summary>

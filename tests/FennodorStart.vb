@@ -27,4 +27,14 @@ Public Module FennodorStart
         Return dir
     End Function
 
+    ''' <summary>fennodor's text under key in the language chosen.</summary>
+    Public Function Res(ByVal key As String) As String
+        Return fennodor.ResString(key, fennodor.startup.Select_Language)
+    End Function
+
+    ''' <summary>Clicks a link label as the user does (its OnLinkClicked).</summary>
+    Public Sub ClickLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
 End Module

@@ -2,10 +2,6 @@ Imports Microsoft.Win32
 
 Public Class FennodorStartTests
 
-    Private Shared Function Res(ByVal key As String) As String
-        Return fennodor.ResString(key, fennodor.startup.Select_Language)
-    End Function
-
     ''' <summary>A server folder for this test, and no trial stored yet.</summary>
     Private Shared Function FreshStart() As String
         Dim dir = NewInstall()
