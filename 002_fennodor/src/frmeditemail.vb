@@ -67,13 +67,15 @@ Public Class frmeditemail
     End Function
 
     Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        IO.File.WriteAllLines(datei_email_dat, cAdressen())
-        LblCount.Text = CStr(cAdressen().Length)
+        Dim adressen As String() = cAdressen()
+        IO.File.WriteAllLines(datei_email_dat, adressen)
+        LblCount.Text = CStr(adressen.Length)
     End Sub
 
     Private Sub BtnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExport.Click
-        IO.File.WriteAllText(datei_email_xp, Join(cAdressen(), cEmailTrenn))
-        MessageBox.Show(cAdressen().Length & " -> " & datei_email_xp, Replace(ResString("11408", Select_Language), "&", ""), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Dim adressen As String() = cAdressen()
+        IO.File.WriteAllText(datei_email_xp, Join(adressen, cEmailTrenn))
+        MessageBox.Show(adressen.Length & " -> " & datei_email_xp, Replace(ResString("11408", Select_Language), "&", ""), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Class
