@@ -21,7 +21,7 @@ Public Class EbookTests
     End Function
 
     <Fact>
-    Public Sub E1_Start_ReadsTheTreeAndOpensTheStartPage()
+    Public Sub Start_ReadsTheTreeAndOpensTheStartPage()
         ' Started from another folder (a shortcut's), while another reader holds the contents file open.
         Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elsewhere-" & Guid.NewGuid().ToString("N"))).FullName)
         Using held As New FileStream(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "help", "node.dat"), FileMode.Open, FileAccess.Read, FileShare.Read), d As New Dialogs()
@@ -35,7 +35,7 @@ Public Class EbookTests
     End Sub
 
     <Fact>
-    Public Sub E2_StartWithoutNodeFile_SaysSoAndEnds()
+    Public Sub StartWithoutNodeFile_SaysSoAndEnds()
         Without("node.dat", AddressOf StartWithoutNodeFile)
     End Sub
 
@@ -54,7 +54,7 @@ Public Class EbookTests
     End Sub
 
     <Fact>
-    Public Sub E3_PickTopic_OpensItsPageOrTheErrorPage()
+    Public Sub PickTopic_OpensItsPageOrTheErrorPage()
         Without("installation.html", AddressOf PickTopics)
     End Sub
 
@@ -68,7 +68,7 @@ Public Class EbookTests
     End Sub
 
     <Fact>
-    Public Sub E4_Resize_PageFillsTheRightAndTreeTheLeft()
+    Public Sub Resize_PageFillsTheRightAndTreeTheLeft()
         NewInstall()
         Dim frm = Start()
         frm.ClientSize = New Drawing.Size(900, 600)
@@ -80,7 +80,7 @@ Public Class EbookTests
     End Sub
 
     <Fact>
-    Public Sub E5_DateiExit_ClosesTheWindow()
+    Public Sub DateiExit_ClosesTheWindow()
         NewInstall()
         Dim frm = Start()
         frm.MnuExit.PerformClick()
@@ -89,7 +89,7 @@ Public Class EbookTests
     End Sub
 
     <Fact>
-    Public Sub E6_About_ShowsTheAssemblyAttributes()
+    Public Sub About_ShowsTheAssemblyAttributes()
         NewInstall()
         Dim frm = Start()
         frm.MnuAbout.PerformClick()

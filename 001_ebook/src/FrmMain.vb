@@ -57,7 +57,6 @@ L0:
         Dim intEbene1 As Integer
         Dim intEbene2 As Integer
         Dim intEbene3 As Integer
-        Dim flag As Boolean = True
         Dim strRest As String
         Dim nd1 As Integer
         Dim nd2 As Integer
@@ -81,7 +80,7 @@ L0:
             .HideSelection = False
 
             Do While sr.Peek > -1
-                sZeile = sr.ReadLine.ToString
+                sZeile = sr.ReadLine
 
                 ' Val returns 0 for blank or non-numeric fields, and a line whose first field
                 ' is 0 is skipped.
@@ -111,13 +110,13 @@ L0:
                 If intEbene1 > 0 Then
                     Select Case iLevel
                         Case 1
-                            nd1 = .Nodes.Add(New TreeNode(CStr(strRest)))
+                            nd1 = .Nodes.Add(New TreeNode(strRest))
                         Case 2
                             ' Children attach by index to the most recently added parent, so
                             ' the file must list parents before their children.
-                            nd2 = .Nodes.Item(nd1).Nodes.Add(New TreeNode(CStr(strRest)))
+                            nd2 = .Nodes.Item(nd1).Nodes.Add(New TreeNode(strRest))
                         Case 3
-                            nd3 = .Nodes.Item(nd1).Nodes.Item(nd2).Nodes.Add(New TreeNode(CStr(strRest)))
+                            nd3 = .Nodes.Item(nd1).Nodes.Item(nd2).Nodes.Add(New TreeNode(strRest))
                     End Select
                 End If
             Loop
@@ -140,8 +139,7 @@ L0:
     ''' gets Left 277 and Width 473.
     ''' </summary>
     Private Sub MySize()
-        Dim _State As String = Me.WindowState.ToString
-        If _State <> "Minimized" Then
+        If Me.WindowState <> FormWindowState.Minimized Then
             With AxWebBrowser1
                 .Left = TabC.Left + TabC.Width + 2
                 ' These guards keep the width and height positive when the window is very
