@@ -4,27 +4,26 @@ Imports System.Text
 Imports System.Net
 
 Public Class frmupdate 'Deklaration Frm'
-    Dim inStvs As String
+    Dim instVersion As String
     Dim uPListInhalt As ArrayList
 
     Private Sub frmupdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim aInfo As New AssemblyInfo
         Dim tResStr As String
         uPListInhalt = New ArrayList()
         Language_Update()
         tResStr = ResString("2100", Select_Language)
-        inStvs = ptFileVersion(instpfad & "\" & "fennodor.exe")
-        LBx.Items.Add(" " & tResStr & " " & inStvs)
+        instVersion = ptFileVersion(instpfad & "\" & "fennodor.exe")
+        LBx.Items.Add(" " & tResStr & " " & instVersion)
         If LBx.Items.Count > 0 Then LBx.SelectedIndex = LBx.Items.Count - 1
     End Sub
 
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
-        Dim inStvsstart As String
-        inStvsstart = IO.Path.Combine(instpfad, "fennodor.exe")
+        Dim instExe As String
+        instExe = IO.Path.Combine(instpfad, "fennodor.exe")
         Dim retVal As Integer
         ' fennodor takes the current directory as its program folder.
         ChDir(instpfad)
-        retVal = Shell(inStvsstart, AppWinStyle.NormalFocus)
+        retVal = Shell(instExe, AppWinStyle.NormalFocus)
         Me.Close()
     End Sub
 
@@ -57,7 +56,7 @@ Public Class frmupdate 'Deklaration Frm'
                 objStream = datei_Response.GetResponseStream()
                 objEncoding = Encoding.Default
                 objRead = New StreamReader(objStream, objEncoding)
-                UrlResp = objRead.ReadToEnd().ToString()
+                UrlResp = objRead.ReadToEnd()
                 objRead.Close()
             Catch ex As Exception
                 tResStr = ResString("2101", Select_Language)
@@ -77,10 +76,10 @@ Public Class frmupdate 'Deklaration Frm'
             If LBx.Items.Count > 0 Then LBx.SelectedIndex = LBx.Items.Count - 1 'Listbox positionierung
             ' Versions are compared part by part as numbers (10 is newer than 9); text that is no
             ' version is compared as text.
-            If Version.TryParse(Trim(UrlResp), vServer) And Version.TryParse(Trim(inStvs), vLocal) Then
+            If Version.TryParse(Trim(UrlResp), vServer) And Version.TryParse(Trim(instVersion), vLocal) Then
                 bNeuer = vServer > vLocal
             Else
-                bNeuer = Trim(UrlResp) > Trim(inStvs)
+                bNeuer = Trim(UrlResp) > Trim(instVersion)
             End If
             If bNeuer Then
                 tResStr = ResString("2103", Select_Language)
@@ -89,7 +88,7 @@ Public Class frmupdate 'Deklaration Frm'
                 BtnStart.Enabled = False
                 tResStr = ResString("2104", Select_Language)
                 ob = MsgBox(tResStr, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Download")
-                If ob = 6 Then
+                If ob = MsgBoxResult.Yes Then
                     'Download
                     tResStr = ResString("2105", Select_Language)
                     LBx.Items.Add(" " & tResStr)
@@ -156,12 +155,12 @@ Public Class frmupdate 'Deklaration Frm'
     ByVal fPrefix As String, ByVal fProgress As ProgressBar) As Boolean
         Dim readBytes(999) As Byte
         Dim bytes As Integer
-        Dim uPrefix As String
+        Dim destFile As String
         Dim tResStr As String
         Dim fileRes As HttpWebResponse = Nothing
         Dim destStream As FileStream = Nothing
         tResStr = ResString("2114", Select_Language)
-        uPrefix = fPfad & fName & fPrefix
+        destFile = fPfad & fName & fPrefix
 
 
         Try
@@ -175,8 +174,8 @@ Public Class frmupdate 'Deklaration Frm'
             '' Initialize the Web requests and stream readers
             Dim fileReq As HttpWebRequest = DirectCast(WebRequest.Create(fUrl & fName), HttpWebRequest)
             fileRes = DirectCast(fileReq.GetResponse(), HttpWebResponse)
-            destStream = New FileStream(uPrefix, FileMode.Create)
-            Dim writerStream As Stream = fileReq.GetResponse().GetResponseStream()
+            destStream = New FileStream(destFile, FileMode.Create)
+            Dim responseStream As Stream = fileReq.GetResponse().GetResponseStream()
 
             '' This is the filesize and the progressbar's maximum value
             fProgress.Maximum = fileRes.ContentLength
@@ -187,7 +186,7 @@ Public Class frmupdate 'Deklaration Frm'
 
             Do
 
-                bytes = writerStream.Read(readBytes, 0, 1000)
+                bytes = responseStream.Read(readBytes, 0, 1000)
                 destStream.Write(readBytes, 0, bytes)
                 If fProgress.Value + bytes <= fProgress.Maximum Then fProgress.Value += bytes Else fProgress.Value = fProgress.Maximum
                 Lbl_3.Text = "Downloading " & CInt((fProgress.Value / 1024)) & "kb of " &
@@ -200,7 +199,7 @@ Public Class frmupdate 'Deklaration Frm'
 
             fProgress.Value = fProgress.Maximum
 
-            writerStream.Close()
+            responseStream.Close()
             destStream.Close()
 
 
@@ -235,7 +234,7 @@ Public Class frmupdate 'Deklaration Frm'
             sr.BaseStream.Seek(0, SeekOrigin.Begin)
 
             While sr.Peek() > -1
-                li = sr.ReadLine().ToString
+                li = sr.ReadLine()
                 If Not Trim(li) = "" Then
                     UpListArray.Add(li)
                     UpListe_Array = True
@@ -274,14 +273,12 @@ L0:
     Private Function UpFiles_download(ByVal dUrl As String, ByVal PcPfad As String, ByVal filename As String, ByVal pProgress As ProgressBar) As Boolean
         Dim readBytes(999) As Byte
         Dim bytes As Integer
-        Dim uPrefix As String
-        Dim uPost As String
+        Dim destFile As String
         Dim tResStr As String
         Dim fileRes As HttpWebResponse = Nothing
         Dim destStream As FileStream = Nothing
-        uPost = ""
         tResStr = ResString("2114", Select_Language)
-        uPrefix = PcPfad & filename & uPost
+        destFile = PcPfad & filename
         Try
             Lbl_1.Text = tResStr & " " & filename
             Lbl_2.Text = ""
@@ -293,8 +290,8 @@ L0:
             '' Initialize the Web requests and stream readers
             Dim fileReq As HttpWebRequest = DirectCast(WebRequest.Create(dUrl & filename), HttpWebRequest)
             fileRes = DirectCast(fileReq.GetResponse(), HttpWebResponse)
-            destStream = New FileStream(uPrefix, FileMode.Create)
-            Dim writerStream As Stream = fileReq.GetResponse().GetResponseStream()
+            destStream = New FileStream(destFile, FileMode.Create)
+            Dim responseStream As Stream = fileReq.GetResponse().GetResponseStream()
 
             '' This is the filesize and the progressbar's maximum value
             pProgress.Maximum = fileRes.ContentLength
@@ -305,7 +302,7 @@ L0:
 
             Do
 
-                bytes = writerStream.Read(readBytes, 0, 1000)
+                bytes = responseStream.Read(readBytes, 0, 1000)
                 destStream.Write(readBytes, 0, bytes)
                 If pProgress.Value + bytes <= pProgress.Maximum Then pProgress.Value += bytes Else pProgress.Value = pProgress.Maximum
                 Lbl_3.Text = "Downloading " & CInt((pProgress.Value / 1024)) & "kb of " &
@@ -318,7 +315,7 @@ L0:
 
             pProgress.Value = pProgress.Maximum
 
-            writerStream.Close()
+            responseStream.Close()
             destStream.Close()
 
             Return True
@@ -362,15 +359,15 @@ tError:
     As Boolean
         Dim Arr, erg As Integer
         Dim FileName As String
-        Dim Tpo As String
+        Dim FileExt As String
         UpFiles_Distribute = False
 
         Arr = UpArray.Count
         Try
             For erg = 0 To Arr - 1
                 FileName = Trim(UpArray(erg))
-                Tpo = Trim(RightStr(FileName, ".", True))
-                Select Case Tpo
+                FileExt = Trim(RightStr(FileName, ".", True))
+                Select Case FileExt
                     Case ".exe"
                         If File.Exists(User_PcPfad & FileName) = True Then
                             File.Delete(User_PcPfad & FileName)

@@ -11,12 +11,10 @@ Module ptfunctionen
     Public Sub Language_Ini()
         Dim rd As CultureInfo
         rd = Thread.CurrentThread.CurrentCulture
-        Dim t1_lg As String
-        Dim lgstr As String
-        t1_lg = Trim(rd.ToString)
-        lgstr = t1_lg
+        Dim CultureName As String
+        CultureName = Trim(rd.ToString)
         ' Only exact culture names match, so a variant such as de-AT falls back to English.
-        Select Case lgstr
+        Select Case CultureName
             Case "de-DE" : Select_Language = CDe
             Case "en-US" : Select_Language = CUs
             Case "fr-FR" : Select_Language = CFr
@@ -35,13 +33,10 @@ Module ptfunctionen
 
         Dim pts_lang As String
         Dim t1 As String
-        Dim T2 As String
 
         t1 = "Error"
 
-        T2 = Select_Language
-
-        Select Case T2
+        Select Case Select_Language
             Case CDe : pts_lang = "jmanager.deres"
             Case CUs : pts_lang = "jmanager.usres"
             Case CFr : pts_lang = "jmanager.frres"
@@ -53,13 +48,13 @@ Module ptfunctionen
         ' is returned.
         rm = New ResourceManager(pts_lang, GetType(frmupdate).Assembly)
 
-        Dim t5 As String
-        t5 = rm.GetString(rIndex)
+        Dim ResText As String
+        ResText = rm.GetString(rIndex)
 
         ' Text made only of spaces counts as missing.
-        If Trim(t5) <> "" Then
+        If Trim(ResText) <> "" Then
 
-            t1 = t5
+            t1 = ResText
 
         Else
 
@@ -79,19 +74,17 @@ Err_Ini:
     ''' Returns an empty string for a blank path or a file that does not exist.
     ''' </summary>
     Public Function ptFileVersion(ByVal ptPfadDatei As String) As String
-        Dim t8 As String
-        Dim V_Repprt As String = ""
+        Dim V_Report As String = ""
         If Trim(ptPfadDatei) = "" Then
             Return ""
         Else
             If File.Exists(ptPfadDatei) Then
                 ' A file without a version resource has no product version: it gives "".
-                t8 = FileVersionInfo.GetVersionInfo(ptPfadDatei).ProductVersion & ""
-                V_Repprt = t8
+                V_Report = FileVersionInfo.GetVersionInfo(ptPfadDatei).ProductVersion & ""
             Else
-                V_Repprt = ""
+                V_Report = ""
             End If
         End If
-        Return (V_Repprt)
+        Return (V_Report)
     End Function
 End Module
