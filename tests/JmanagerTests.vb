@@ -60,7 +60,7 @@ Public Class JmanagerTests
     End Function
 
     <Fact>
-    Public Sub J1_Start_ListsTheInstalledVersionInTheUsersLanguage()
+    Public Sub Start_ListsTheInstalledVersionInTheUsersLanguage()
         Dim frm = Start(culture:="de-DE")
         Assert.Equal({" Installierte Version: " & _installed}, Lines(frm))
         Assert.Equal("&Starten", frm.BtnStart.Text)
@@ -68,7 +68,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J1_StartedFromAnotherFolder_ListsTheVersionInTheProgramFolder()
+    Public Sub StartedFromAnotherFolder_ListsTheVersionInTheProgramFolder()
         ' start.main as the program runs it, from a shortcut's folder; the window is read and closed from its loop.
         Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elsewhere-" & Guid.NewGuid().ToString("N"))).FullName)
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
@@ -89,7 +89,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J1_ProgramWithoutVersionResource_ListsNoVersion()
+    Public Sub ProgramWithoutVersionResource_ListsNoVersion()
         Start().Close()
         File.WriteAllText(Path.Combine(_dir, "fennodor.exe"), "no program")
         Dim frm As New jmanager.frmupdate
@@ -100,7 +100,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J1_FrenchAndSpanishHaveTheirTexts_OtherLanguagesGetEnglish()
+    Public Sub FrenchAndSpanishHaveTheirTexts_OtherLanguagesGetEnglish()
         For Each c In {({"fr-FR", "&Démarrer"}), ({"es-ES", "&Iniciar"}), ({"de-AT", "&Start"})}
             Dim frm = Start(culture:=c(0))
             Assert.Equal(c(1), frm.BtnStart.Text)
@@ -109,7 +109,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J2_NewerVersion_DownloadsTheListAndPutsEachFileInPlace()
+    Public Sub NewerVersion_DownloadsTheListAndPutsEachFileInPlace()
         Dim frm = Start("9.9")
         Dim download = Path.Combine(_server.Folder, "download")
         File.WriteAllText(Path.Combine(download, "updatelist.txt"), "spider.dat" & vbCrLf & "update.html" & vbCrLf & "readme.txt" & vbCrLf)
@@ -129,7 +129,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J2_NewerVersion_AnsweringNo_Closes()
+    Public Sub NewerVersion_AnsweringNo_Closes()
         ' 10 is newer than the installed 3, compared as numbers.
         Dim frm = Start("10.0")
         Using d As New Dialogs(DialogResult.No)
@@ -141,7 +141,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J3_SameVersion_SaysSoAndDisablesStart()
+    Public Sub SameVersion_SaysSoAndDisablesStart()
         Dim frm = Start()
         File.WriteAllText(Path.Combine(_server.Folder, "download", "version.txt"), _installed)
         Using d As New Dialogs()
@@ -154,7 +154,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J4_FailingServer_GivesItsMessage()
+    Public Sub FailingServer_GivesItsMessage()
         ' No version.txt: the version query fails. Then a newer version whose update list is missing.
         Dim frm = Start()
         Using d As New Dialogs()
@@ -173,7 +173,7 @@ Public Class JmanagerTests
     End Sub
 
     <Fact>
-    Public Sub J5_Exit_StartsFennodorAndCloses()
+    Public Sub Exit_StartsFennodorAndCloses()
         Dim frm = Start()
         ' The manager itself was started from another folder.
         Directory.SetCurrentDirectory(Path.GetTempPath())
