@@ -16,7 +16,6 @@ Partial Public Class frmoption
         On Error GoTo FehlerMelden
         Dim pos As Integer
         Dim itemx As Integer
-        Dim dummy As String
         ' ubu holds the text that no engine URL may contain. Every case compares against it
         ' ignoring case.
         Dim ubu As String = "velrevia"
@@ -150,8 +149,7 @@ Partial Public Class frmoption
                             ' the text box, so "title" becomes "title=". The box keeps this change
                             ' even if a later check exits. A second confirm will not append again,
                             ' because the "=" is then found.
-                            dummy = GBTxtit.Text & "="
-                            GBTxtit.Text = dummy
+                            GBTxtit.Text = GBTxtit.Text & "="
                         End If
 
                     End If
@@ -180,8 +178,7 @@ Partial Public Class frmoption
                         ' Same repair as the title: a missing "=" is appended to the text box.
                         pos = InStr(GBTxkbz.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxkbz.Text & "="
-                            GBTxkbz.Text = dummy
+                            GBTxkbz.Text = GBTxkbz.Text & "="
                         End If
                     End If
                     If Trim(GBTxkbzmax.Text) = "" Then
@@ -208,8 +205,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(GBTxbes.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxbes.Text & "="
-                            GBTxbes.Text = dummy
+                            GBTxbes.Text = GBTxbes.Text & "="
                         End If
                     End If
                     If Trim(GBTxbesmax.Text) = "" Then
@@ -234,8 +230,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(GBTxkey.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxkey.Text & "="
-                            GBTxkey.Text = dummy
+                            GBTxkey.Text = GBTxkey.Text & "="
                         End If
                     End If
                     If Trim(GBTxkeymax.Text) = "" Then
@@ -292,8 +287,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(GBTxsidedate.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxsidedate.Text & "="
-                            GBTxsidedate.Text = dummy
+                            GBTxsidedate.Text = GBTxsidedate.Text & "="
                         End If
                     End If
 
@@ -332,8 +326,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(GBTxemail.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxemail.Text & "="
-                            GBTxemail.Text = dummy
+                            GBTxemail.Text = GBTxemail.Text & "="
                         End If
                     End If
                     ' The entry URL field follows the same repair rule as email.
@@ -345,8 +338,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(GBTxeinturl.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = GBTxeinturl.Text & "="
-                            GBTxeinturl.Text = dummy
+                            GBTxeinturl.Text = GBTxeinturl.Text & "="
                         End If
                     End If
                     ' The wait time is copied into v_cwtime during validation. Since it is the
@@ -401,8 +393,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxEngTi.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxEngTi.Text & "="
-                            TxEngTi.Text = dummy
+                            TxEngTi.Text = TxEngTi.Text & "="
                         End If
                     End If
                     If Trim(TxEngTiMax.Text) = "" Then
@@ -427,8 +418,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxEngDesc.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxEngDesc.Text & "="
-                            TxEngDesc.Text = dummy
+                            TxEngDesc.Text = TxEngDesc.Text & "="
                         End If
                     End If
                     If Trim(TxEngDescMax.Text) = "" Then
@@ -453,8 +443,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxEngKeyw.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxEngKeyw.Text & "="
-                            TxEngKeyw.Text = dummy
+                            TxEngKeyw.Text = TxEngKeyw.Text & "="
                         End If
                     End If
                     If Trim(TxEngKeywMax.Text) = "" Then
@@ -503,8 +492,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxEngAddUrl.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxEngAddUrl.Text & "="
-                            TxEngAddUrl.Text = dummy
+                            TxEngAddUrl.Text = TxEngAddUrl.Text & "="
                         End If
                     End If
 
@@ -517,8 +505,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxEngeMail.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxEngeMail.Text & "="
-                            TxEngeMail.Text = dummy
+                            TxEngeMail.Text = TxEngeMail.Text & "="
                         End If
                     End If
                     If Trim(TxEngPass.Text) = "" Then
@@ -626,8 +613,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxGoss_Title.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxGoss_Title.Text & "="
-                            TxGoss_Title.Text = dummy
+                            TxGoss_Title.Text = TxGoss_Title.Text & "="
                         End If
                     End If
                     If Trim(TxGoss_Title_Maxc.Text) = "" Then
@@ -650,8 +636,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxGoss_Desc.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxGoss_Desc.Text & "="
-                            TxGoss_Desc.Text = dummy
+                            TxGoss_Desc.Text = TxGoss_Desc.Text & "="
                         End If
                     End If
                     If Trim(TxGoss_Desc_Maxc.Text) = "" Then
@@ -697,8 +682,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxGoss_Add_Url.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxGoss_Add_Url.Text & "="
-                            TxGoss_Add_Url.Text = dummy
+                            TxGoss_Add_Url.Text = TxGoss_Add_Url.Text & "="
                         End If
                     End If
                     ' The contact name follows the case 1 name rule: "=" required with a value
@@ -732,8 +716,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxGoss_CMail.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = TxGoss_CMail.Text & "="
-                            TxGoss_CMail.Text = dummy
+                            TxGoss_CMail.Text = TxGoss_CMail.Text & "="
                         End If
                     End If
                     ' TxGoss_Add needs "=" with a value after it, reported as message 21027 for
@@ -809,8 +792,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ps_Title.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ps_Title.Text & "="
-                            Tx_Ps_Title.Text = dummy
+                            Tx_Ps_Title.Text = Tx_Ps_Title.Text & "="
                         End If
                     End If
                     If Trim(Tx_Ps_Title_Maxz.Text) = "" Then
@@ -834,8 +816,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ps_Description.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ps_Description.Text & "="
-                            Tx_Ps_Description.Text = dummy
+                            Tx_Ps_Description.Text = Tx_Ps_Description.Text & "="
                         End If
                     End If
                     If Trim(Tx_Ps_Description_Maxz.Text) = "" Then
@@ -859,8 +840,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ps_Keywords.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ps_Keywords.Text & "="
-                            Tx_Ps_Keywords.Text = dummy
+                            Tx_Ps_Keywords.Text = Tx_Ps_Keywords.Text & "="
                         End If
                     End If
                     If Trim(Tx_Ps_Keywords_Maxz.Text) = "" Then
@@ -933,8 +913,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ps_Email.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ps_Email.Text & "="
-                            Tx_Ps_Email.Text = dummy
+                            Tx_Ps_Email.Text = Tx_Ps_Email.Text & "="
                         End If
                     End If
 
@@ -975,8 +954,7 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Ps_Reserve_1.Text, rwertpruf, CompareMethod.Text)
                             If pos = 0 Then
-                                dummy = Tx_Ps_Reserve_1.Text & "="
-                                Tx_Ps_Reserve_1.Text = dummy
+                                Tx_Ps_Reserve_1.Text = Tx_Ps_Reserve_1.Text & "="
                             End If
                         End If
 
@@ -993,8 +971,7 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Ps_Reserve_2.Text, rwertpruf, CompareMethod.Text)
                             If pos = 0 Then
-                                dummy = Tx_Ps_Reserve_2.Text & "="
-                                Tx_Ps_Reserve_2.Text = dummy
+                                Tx_Ps_Reserve_2.Text = Tx_Ps_Reserve_2.Text & "="
                             End If
                         End If
 
@@ -1009,8 +986,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ps_Eintrurl.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ps_Eintrurl.Text & "="
-                            Tx_Ps_Eintrurl.Text = dummy
+                            Tx_Ps_Eintrurl.Text = Tx_Ps_Eintrurl.Text & "="
                         End If
                     End If
 
@@ -1100,8 +1076,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Iu_Title.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Iu_Title.Text & "="
-                            Tx_Iu_Title.Text = dummy
+                            Tx_Iu_Title.Text = Tx_Iu_Title.Text & "="
                         End If
                     End If
                     If Trim(Tx_Iu_Title_Maxz.Text) = "" Then
@@ -1125,8 +1100,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Iu_Description.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Iu_Description.Text & "="
-                            Tx_Iu_Description.Text = dummy
+                            Tx_Iu_Description.Text = Tx_Iu_Description.Text & "="
                         End If
                     End If
                     If Trim(Tx_Iu_Description_Maxz.Text) = "" Then
@@ -1157,8 +1131,7 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Iu_Keywords.Text, rwertpruf, CompareMethod.Text)
                             If pos = 0 Then
-                                dummy = Tx_Iu_Keywords.Text & "="
-                                Tx_Iu_Keywords.Text = dummy
+                                Tx_Iu_Keywords.Text = Tx_Iu_Keywords.Text & "="
                             End If
                             ' The keyword maximum is checked only when keywords are not skipped.
                             ' With skipped keywords an empty maximum passes unchecked. Its
@@ -1287,8 +1260,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Iu_Email.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Iu_Email.Text & "="
-                            Tx_Iu_Email.Text = dummy
+                            Tx_Iu_Email.Text = Tx_Iu_Email.Text & "="
                         End If
                     End If
                     ' The address is skipped when it contains the value of pointer. Otherwise it
@@ -1355,8 +1327,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Iu_Eintrurl.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Iu_Eintrurl.Text & "="
-                            Tx_Iu_Eintrurl.Text = dummy
+                            Tx_Iu_Eintrurl.Text = Tx_Iu_Eintrurl.Text & "="
                         End If
                     End If
                     ' The download URL is skipped on an exact match of the value of pointer.
@@ -1447,8 +1418,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ey_Title.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ey_Title.Text & "="
-                            Tx_Ey_Title.Text = dummy
+                            Tx_Ey_Title.Text = Tx_Ey_Title.Text & "="
                         End If
                     End If
                     If Trim(Tx_Ey_Title_Maxz.Text) = "" Then
@@ -1472,8 +1442,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ey_Description.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ey_Description.Text & "="
-                            Tx_Ey_Description.Text = dummy
+                            Tx_Ey_Description.Text = Tx_Ey_Description.Text & "="
                         End If
                     End If
                     If Trim(Tx_Ey_Description_Maxz.Text) = "" Then
@@ -1502,8 +1471,7 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Ey_Keywords.Text, rwertpruf, CompareMethod.Text)
                             If pos = 0 Then
-                                dummy = Tx_Ey_Keywords.Text & "="
-                                Tx_Ey_Keywords.Text = dummy
+                                Tx_Ey_Keywords.Text = Tx_Ey_Keywords.Text & "="
                             End If
                             ' This maximum uses message 20015 where case 5 uses 21020 for the same
                             ' role.
@@ -1609,8 +1577,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ey_Email.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ey_Email.Text & "="
-                            Tx_Ey_Email.Text = dummy
+                            Tx_Ey_Email.Text = Tx_Ey_Email.Text & "="
                         End If
                     End If
 
@@ -1623,8 +1590,7 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(Tx_Ey_Eintrurl.Text, rwertpruf, CompareMethod.Text)
                         If pos = 0 Then
-                            dummy = Tx_Ey_Eintrurl.Text & "="
-                            Tx_Ey_Eintrurl.Text = dummy
+                            Tx_Ey_Eintrurl.Text = Tx_Ey_Eintrurl.Text & "="
                         End If
                     End If
                     ' The password follows the category pattern here: "=" required and not last,
