@@ -15,17 +15,17 @@ Partial Public Class frmoption
         ' ends there without saving, without clearing editFlag and without closing the form.
         On Error GoTo FehlerMelden
         Dim pos As Integer
-        Dim itemx As Integer
-        ' ubu holds the text that no engine URL may contain. Every case compares against it
+        Dim trimmedLength As Integer
+        ' bannedText holds the text that no engine URL may contain. Every case compares against it
         ' ignoring case.
-        Dim ubu As String = "velrevia"
+        Dim bannedText As String = "velrevia"
         ' rwertpruf is the "=" that separates name and value in the form-field settings.
         Dim rwertpruf As String = "="
         Dim http As String = "http://"
         Dim fragez As String = "?"
-        ' pointer is the marker that lets optional fields skip their checks. Some fields test for
+        ' skipMarker is the marker that lets optional fields skip their checks. Some fields test for
         ' containment and others for equality, as noted at each use.
-        Dim pointer As String = "nothing"
+        Dim skipMarker As String = "nothing"
 
         ' cError_No is set before each stage so the error box at FehlerMelden shows which stage
         ' failed. The codes are stage labels, not an execution order; case 6, for example, uses
@@ -102,9 +102,9 @@ Partial Public Class frmoption
                 ' saving after the general checks.
                 Case 1
                     cError_No = "104"
-                    ' The URL is refused when it contains the value of ubu anywhere. Because of
+                    ' The URL is refused when it contains the value of bannedText anywhere. Because of
                     ' CompareMethod.Text the match ignores letter case.
-                    pos = InStr(GBTxurl.Text, ubu, CompareMethod.Text)
+                    pos = InStr(GBTxurl.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         ' The tab is selected before Focus because a box on a hidden tab page
@@ -264,12 +264,12 @@ Partial Public Class frmoption
                             GBTxcatkz.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(GBTxcatkz.Text))
-                        ' pos is the position of the first "=" and itemx is the trimmed length, so
+                        trimmedLength = Len(Trim(GBTxcatkz.Text))
+                        ' pos is the position of the first "=" and trimmedLength is the trimmed length, so
                         ' equality means that "=" is the last character. For example, "cat=12"
-                        ' gives pos 4 and itemx 6 and is accepted, while "cat=" gives 4 and 4 and
+                        ' gives pos 4 and trimmedLength 6 and is accepted, while "cat=" gives 4 and 4 and
                         ' is rejected. A category must therefore carry a value after its "=".
-                        If pos = itemx Then
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 6
                             GBTxcatkz.Focus()
@@ -303,8 +303,8 @@ Partial Public Class frmoption
                     ' title is silently appended.
                     pos = InStr(GBTxname.Text, rwertpruf, CompareMethod.Text)
                     If pos > 0 Then
-                        itemx = Len(Trim(GBTxname.Text))
-                        If itemx = pos Then
+                        trimmedLength = Len(Trim(GBTxname.Text))
+                        If trimmedLength = pos Then
                             MessageBox.Show(ResString("20025", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 6
                             GBTxname.Focus()
@@ -356,7 +356,7 @@ Partial Public Class frmoption
                     ' ***********************************************************************
                 Case 2
                     cError_No = "105"
-                    pos = InStr(TxEngUrl.Text, ubu, CompareMethod.Text)
+                    pos = InStr(TxEngUrl.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 7
@@ -475,8 +475,8 @@ Partial Public Class frmoption
                             TxEngCategorie.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(TxEngCategorie.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(TxEngCategorie.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 7
                             TxEngCategorie.Focus()
@@ -519,8 +519,8 @@ Partial Public Class frmoption
                         ' trailing "=" both give message 20018.
                         pos = InStr(TxEngPass.Text, rwertpruf, CompareMethod.Text)
                         If pos > 0 Then
-                            itemx = Len(Trim(TxEngPass.Text))
-                            If itemx = pos Then
+                            trimmedLength = Len(Trim(TxEngPass.Text))
+                            If trimmedLength = pos Then
                                 MessageBox.Show(ResString("20018", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 7
                                 TxEngPass.Focus()
@@ -545,8 +545,8 @@ Partial Public Class frmoption
                         ' message 21026.
                         pos = InStr(TxEngAgb.Text, rwertpruf, CompareMethod.Text)
                         If pos > 0 Then
-                            itemx = Len(Trim(TxEngAgb.Text))
-                            If itemx = pos Then
+                            trimmedLength = Len(Trim(TxEngAgb.Text))
+                            If trimmedLength = pos Then
                                 MessageBox.Show(ResString("21026", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 7
                                 TxEngAgb.Focus()
@@ -578,7 +578,7 @@ Partial Public Class frmoption
                     cError_No = "106"
                     ' Case 3 repeats the URL rules on tab 8. Unlike cases 1 and 2 it has no
                     ' keyword field.
-                    pos = InStr(TxGoss_Ubg_Url.Text, ubu, CompareMethod.Text)
+                    pos = InStr(TxGoss_Ubg_Url.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 8
@@ -666,8 +666,8 @@ Partial Public Class frmoption
                             TxGoss_Cat.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(TxGoss_Cat.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(TxGoss_Cat.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 8
                             TxGoss_Cat.Focus()
@@ -695,8 +695,8 @@ Partial Public Class frmoption
                     End If
                     pos = InStr(TxGoss_CName.Text, rwertpruf, CompareMethod.Text)
                     If pos > 0 Then
-                        itemx = Len(Trim(TxGoss_CName.Text))
-                        If itemx = pos Then
+                        trimmedLength = Len(Trim(TxGoss_CName.Text))
+                        If trimmedLength = pos Then
                             MessageBox.Show(ResString("20025", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 8
                             TxGoss_CName.Focus()
@@ -729,8 +729,8 @@ Partial Public Class frmoption
                     Else
                         pos = InStr(TxGoss_Add.Text, rwertpruf, CompareMethod.Text)
                         If pos > 0 Then
-                            itemx = Len(Trim(TxGoss_Add.Text))
-                            If itemx = pos Then
+                            trimmedLength = Len(Trim(TxGoss_Add.Text))
+                            If trimmedLength = pos Then
                                 MessageBox.Show(ResString("21027", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 8
                                 TxGoss_Add.Focus()
@@ -756,7 +756,7 @@ Partial Public Class frmoption
                 Case 4
                     cError_No = "107"
                     ' Case 4 applies the same URL rules on tab 9.
-                    pos = InStr(Tx_Ps_GoUrl.Text, ubu, CompareMethod.Text)
+                    pos = InStr(Tx_Ps_GoUrl.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 9
@@ -869,8 +869,8 @@ Partial Public Class frmoption
                             Tx_Ps_Category.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(Tx_Ps_Category.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(Tx_Ps_Category.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 9
                             Tx_Ps_Category.Focus()
@@ -888,8 +888,8 @@ Partial Public Class frmoption
 
                         pos = InStr(Tx_Ps_Pass_1.Text, rwertpruf, CompareMethod.Text)
                         If pos > 0 Then
-                            itemx = Len(Trim(Tx_Ps_Pass_1.Text))
-                            If itemx = pos Then
+                            trimmedLength = Len(Trim(Tx_Ps_Pass_1.Text))
+                            If trimmedLength = pos Then
                                 MessageBox.Show(ResString("20018", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 9
                                 Tx_Ps_Pass_1.Focus()
@@ -926,8 +926,8 @@ Partial Public Class frmoption
                     End If
                     pos = InStr(Tx_Ps_Name.Text, rwertpruf, CompareMethod.Text)
                     If pos > 0 Then
-                        itemx = Len(Trim(Tx_Ps_Name.Text))
-                        If itemx = pos Then
+                        trimmedLength = Len(Trim(Tx_Ps_Name.Text))
+                        If trimmedLength = pos Then
                             MessageBox.Show(ResString("20025", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 9
                             Tx_Ps_Name.Focus()
@@ -940,10 +940,10 @@ Partial Public Class frmoption
                         Exit Sub
                     End If
 
-                    ' Reserve 1 is skipped only when its trimmed text equals the value of pointer,
+                    ' Reserve 1 is skipped only when its trimmed text equals the value of skipMarker,
                     ' ignoring case, so "NOTHING " skips and "r1=nothing" does not. Any other text
                     ' must be non-empty and gets "=" appended when it has none.
-                    If LCase(Trim(Tx_Ps_Reserve_1.Text)) <> LCase(pointer) Then
+                    If LCase(Trim(Tx_Ps_Reserve_1.Text)) <> LCase(skipMarker) Then
                         '* In Lcase müssen wir dieses aufbereiten.
                         'These statement will pass when you did not enter the Reserve 1. But it results error if you enter .
                         If Trim(Tx_Ps_Reserve_1.Text) = "" Then
@@ -959,9 +959,9 @@ Partial Public Class frmoption
                         End If
 
                     End If
-                    ' Reserve 2 follows the Reserve 1 rule, an exact match of the value of pointer
+                    ' Reserve 2 follows the Reserve 1 rule, an exact match of the value of skipMarker
                     ' to skip, with message 20021.
-                    If LCase(Trim(Tx_Ps_Reserve_2.Text)) <> LCase(pointer) Then
+                    If LCase(Trim(Tx_Ps_Reserve_2.Text)) <> LCase(skipMarker) Then
                         'These statement will pass when you did not enter the Reserve 2. But it results error if you enter .
                         If Trim(Tx_Ps_Reserve_2.Text) = "" Then
                             MessageBox.Show(ResString("20021", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1040,7 +1040,7 @@ Partial Public Class frmoption
                     '************************************************************
                     cError_No = "108"
                     ' Case 5 applies the same URL rules on tab 10.
-                    pos = InStr(Tx_Iu_GoUrl.Text, ubu, CompareMethod.Text)
+                    pos = InStr(Tx_Iu_GoUrl.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 10
@@ -1116,11 +1116,11 @@ Partial Public Class frmoption
                         Exit Sub
                     End If
 
-                    ' Keyword checks are skipped when the text contains the value of pointer
+                    ' Keyword checks are skipped when the text contains the value of skipMarker
                     ' anywhere, in any letter case, for example "Nothing" or "keywords=nothing".
                     ' This is a containment test. The Reserve, City and DownloadUrl fields instead
                     ' require the whole trimmed text to equal it.
-                    pos = InStr(LCase(Tx_Iu_Keywords.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Iu_Keywords.Text), skipMarker, CompareMethod.Text)
 
                     If pos = 0 Then
                         If Trim(Tx_Iu_Keywords.Text) = "" Then
@@ -1152,7 +1152,7 @@ Partial Public Class frmoption
                     End If
 
                     ' The main category cannot be skipped. Only the two optional categories below
-                    ' honour the value of pointer.
+                    ' honour the value of skipMarker.
                     If Trim(Tx_Iu_Category.Text) = "" Then
                         MessageBox.Show(ResString("20016", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 10
@@ -1166,8 +1166,8 @@ Partial Public Class frmoption
                             Tx_Iu_Category.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(Tx_Iu_Category.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(Tx_Iu_Category.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 10
                             Tx_Iu_Category.Focus()
@@ -1175,10 +1175,10 @@ Partial Public Class frmoption
                         End If
                     End If
 
-                    ' Optional category 1 is skipped when its text contains the value of pointer.
+                    ' Optional category 1 is skipped when its text contains the value of skipMarker.
                     ' Otherwise it follows the category rule with its own messages, 21006 when
                     ' empty and 21007 when "=" is missing or last.
-                    pos = InStr(LCase(Tx_Iu_Op_1_Category.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Iu_Op_1_Category.Text), skipMarker, CompareMethod.Text)
 
                     If pos = 0 Then
                         If Trim(Tx_Iu_Op_1_Category.Text) = "" Then
@@ -1194,8 +1194,8 @@ Partial Public Class frmoption
                                 Tx_Iu_Op_1_Category.Focus()
                                 Exit Sub
                             End If
-                            itemx = Len(Trim(Tx_Iu_Op_1_Category.Text))
-                            If pos = itemx Then
+                            trimmedLength = Len(Trim(Tx_Iu_Op_1_Category.Text))
+                            If pos = trimmedLength Then
                                 MessageBox.Show(ResString("21007", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 10
                                 Tx_Iu_Op_1_Category.Focus()
@@ -1204,7 +1204,7 @@ Partial Public Class frmoption
                         End If
                     End If
                     ' Optional category 2 is handled the same way, with messages 21008 and 21009.
-                    pos = InStr(LCase(Tx_Iu_Op_2_Category.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Iu_Op_2_Category.Text), skipMarker, CompareMethod.Text)
                     If pos = 0 Then
                         If Trim(Tx_Iu_Op_2_Category.Text) = "" Then
                             MessageBox.Show(ResString("21008", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1219,8 +1219,8 @@ Partial Public Class frmoption
                                 Tx_Iu_Op_2_Category.Focus()
                                 Exit Sub
                             End If
-                            itemx = Len(Trim(Tx_Iu_Op_2_Category.Text))
-                            If pos = itemx Then
+                            trimmedLength = Len(Trim(Tx_Iu_Op_2_Category.Text))
+                            If pos = trimmedLength Then
                                 MessageBox.Show(ResString("21009", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 10
                                 Tx_Iu_Op_2_Category.Focus()
@@ -1238,8 +1238,8 @@ Partial Public Class frmoption
                     End If
                     pos = InStr(Tx_Iu_Name.Text, rwertpruf, CompareMethod.Text)
                     If pos > 0 Then
-                        itemx = Len(Trim(Tx_Iu_Name.Text))
-                        If itemx = pos Then
+                        trimmedLength = Len(Trim(Tx_Iu_Name.Text))
+                        If trimmedLength = pos Then
                             MessageBox.Show(ResString("20025", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 10
                             Tx_Iu_Name.Focus()
@@ -1263,9 +1263,9 @@ Partial Public Class frmoption
                             Tx_Iu_Email.Text = Tx_Iu_Email.Text & "="
                         End If
                     End If
-                    ' The address is skipped when it contains the value of pointer. Otherwise it
+                    ' The address is skipped when it contains the value of skipMarker. Otherwise it
                     ' needs "=" with a value after it, and all three failures give message 21011.
-                    pos = InStr(LCase(Tx_Iu_address.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Iu_address.Text), skipMarker, CompareMethod.Text)
                     If pos = 0 Then
                         If Trim(Tx_Iu_address.Text) = "" Then
                             MessageBox.Show(ResString("21011", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1275,8 +1275,8 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Iu_address.Text, rwertpruf, CompareMethod.Text)
                             If pos > 0 Then
-                                itemx = Len(Trim(Tx_Iu_address.Text))
-                                If itemx = pos Then
+                                trimmedLength = Len(Trim(Tx_Iu_address.Text))
+                                If trimmedLength = pos Then
                                     MessageBox.Show(ResString("21011", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     Tabopt.SelectedIndex = 10
                                     Tx_Iu_address.Focus()
@@ -1294,7 +1294,7 @@ Partial Public Class frmoption
                     ' City is skipped only on an exact match after lowercasing and trimming, so
                     ' "city=nothing" is checked and accepted. Otherwise "=" with a value after it
                     ' is required, with message 21012.
-                    If Trim(LCase(Tx_Iu_City.Text)) <> pointer Then
+                    If Trim(LCase(Tx_Iu_City.Text)) <> skipMarker Then
                         If Trim(Tx_Iu_City.Text) = "" Then
                             MessageBox.Show(ResString("21012", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 10
@@ -1303,8 +1303,8 @@ Partial Public Class frmoption
                         Else
                             pos = InStr(Tx_Iu_City.Text, rwertpruf, CompareMethod.Text)
                             If pos > 0 Then
-                                itemx = Len(Trim(Tx_Iu_City.Text))
-                                If itemx = pos Then
+                                trimmedLength = Len(Trim(Tx_Iu_City.Text))
+                                If trimmedLength = pos Then
                                     MessageBox.Show(ResString("21012", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     Tabopt.SelectedIndex = 10
                                     Tx_Iu_City.Focus()
@@ -1330,10 +1330,10 @@ Partial Public Class frmoption
                             Tx_Iu_Eintrurl.Text = Tx_Iu_Eintrurl.Text & "="
                         End If
                     End If
-                    ' The download URL is skipped on an exact match of the value of pointer.
+                    ' The download URL is skipped on an exact match of the value of skipMarker.
                     ' Otherwise it must contain "=" and may end with it, like the hidden field,
                     ' with message 21013.
-                    If Trim(LCase(Tx_Iu_DownLoadUrl.Text)) <> pointer Then
+                    If Trim(LCase(Tx_Iu_DownLoadUrl.Text)) <> skipMarker Then
 
                         If Trim(Tx_Iu_DownLoadUrl.Text) = "" Then
                             MessageBox.Show(ResString("21013", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1382,7 +1382,7 @@ Partial Public Class frmoption
                     '************************************************************
                     cError_No = "113"
                     ' Case 6 applies the same URL rules on tab 11.
-                    pos = InStr(Tx_Ey_GoUrl.Text, ubu, CompareMethod.Text)
+                    pos = InStr(Tx_Ey_GoUrl.Text, bannedText, CompareMethod.Text)
                     If pos > 0 Then
                         MessageBox.Show(ResString("20006", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Tabopt.SelectedIndex = 11
@@ -1459,8 +1459,8 @@ Partial Public Class frmoption
                     End If
 
                     ' Containment skip as in case 5. A keyword entry containing the value of
-                    ' pointer also skips its maximum.
-                    pos = InStr(LCase(Tx_Ey_Keywords.Text), pointer, CompareMethod.Text)
+                    ' skipMarker also skips its maximum.
+                    pos = InStr(LCase(Tx_Ey_Keywords.Text), skipMarker, CompareMethod.Text)
 
                     If pos = 0 Then
                         If Trim(Tx_Ey_Keywords.Text) = "" Then
@@ -1504,8 +1504,8 @@ Partial Public Class frmoption
                             Tx_Ey_Category.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(Tx_Ey_Category.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(Tx_Ey_Category.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20017", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 11
                             Tx_Ey_Category.Focus()
@@ -1513,9 +1513,9 @@ Partial Public Class frmoption
                         End If
                     End If
 
-                    ' The import key is skipped when it contains the value of pointer. Otherwise
+                    ' The import key is skipped when it contains the value of skipMarker. Otherwise
                     ' it follows the category rule, and all three failures give message 22008.
-                    pos = InStr(LCase(Tx_Ey_Import_Key.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Ey_Import_Key.Text), skipMarker, CompareMethod.Text)
 
                     If pos = 0 Then
                         If Trim(Tx_Ey_Import_Key.Text) = "" Then
@@ -1531,8 +1531,8 @@ Partial Public Class frmoption
                                 Tx_Ey_Import_Key.Focus()
                                 Exit Sub
                             End If
-                            itemx = Len(Trim(Tx_Ey_Import_Key.Text))
-                            If pos = itemx Then
+                            trimmedLength = Len(Trim(Tx_Ey_Import_Key.Text))
+                            If pos = trimmedLength Then
                                 MessageBox.Show(ResString("22008", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 11
                                 Tx_Ey_Import_Key.Focus()
@@ -1542,7 +1542,7 @@ Partial Public Class frmoption
                     End If
 
                     ' The country field is handled like the import key, with message 22009.
-                    pos = InStr(LCase(Tx_Ey_Land.Text), pointer, CompareMethod.Text)
+                    pos = InStr(LCase(Tx_Ey_Land.Text), skipMarker, CompareMethod.Text)
 
                     If pos = 0 Then
                         If Trim(Tx_Ey_Land.Text) = "" Then
@@ -1558,8 +1558,8 @@ Partial Public Class frmoption
                                 Tx_Ey_Land.Focus()
                                 Exit Sub
                             End If
-                            itemx = Len(Trim(Tx_Ey_Land.Text))
-                            If pos = itemx Then
+                            trimmedLength = Len(Trim(Tx_Ey_Land.Text))
+                            If pos = trimmedLength Then
                                 MessageBox.Show(ResString("22009", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Tabopt.SelectedIndex = 11
                                 Tx_Ey_Land.Focus()
@@ -1608,8 +1608,8 @@ Partial Public Class frmoption
                             Tx_Ey_PassWord.Focus()
                             Exit Sub
                         End If
-                        itemx = Len(Trim(Tx_Ey_PassWord.Text))
-                        If pos = itemx Then
+                        trimmedLength = Len(Trim(Tx_Ey_PassWord.Text))
+                        If pos = trimmedLength Then
                             MessageBox.Show(ResString("20018", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Tabopt.SelectedIndex = 11
                             Tx_Ey_PassWord.Focus()
