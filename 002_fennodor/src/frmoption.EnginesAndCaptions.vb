@@ -35,11 +35,7 @@ Partial Public Class frmoption
         save_button()
     End Sub
 
-    ''' <summary>
-    ''' With no Handles clause, this runs only if it is attached to RB_IndexU.CheckedChanged with
-    ''' AddHandler. The same holds for every other handler in this file that has no Handles clause.
-    ''' </summary>
-    Private Sub RB_RB_IndexU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_IndexU.CheckedChanged
+    Private Sub RB_IndexU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB_IndexU.CheckedChanged
         If RB_IndexU.Checked Then
             frmjeanie.User_Export = 5
         End If

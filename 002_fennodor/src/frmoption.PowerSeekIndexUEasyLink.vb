@@ -161,10 +161,6 @@ frmjeanie.cPs_Title_Maxz = Me.Tx_Ps_Title_Maxz.Text
 save_button()
 End Sub
 
-''' <summary>
-''' This handler and the other Ps digit filters are wired through Handles clauses. The remaining
-''' KeyPress and TextChanged handlers in this form are connected elsewhere.
-''' </summary>
 Private Sub Tx_Ps_Title_Maxz_KeyPress(ByVal sender As Object, _
                                      ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tx_Ps_Title_Maxz.KeyPress
 If frmoptiondat.NumTextBox_0_9(Asc(e.KeyChar)) = True Then

@@ -11,23 +11,22 @@ Partial Public Class frmoption
 	''' </summary>
 	Private Sub Btnpfad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnpfad.Click
         On Error GoTo err_Rtn
-        Dim datei As String
+        Dim folder As String
         Dim dFileBrowser As Windows.Forms.FolderBrowserDialog
-        Dim s_curdir As String = ""
 
         dFileBrowser = New FolderBrowserDialog
         ' The dialog opens at frmjeanie.datpfad, not at the path shown in GBTpfad.
         dFileBrowser.SelectedPath = frmjeanie.datpfad
         If dFileBrowser.ShowDialog = DialogResult.OK Then
-            datei = dFileBrowser.SelectedPath
-            GBTpfad.Text = datei.ToString
-            frmjeanie.v_GBTpfad = datei.ToString
+            folder = dFileBrowser.SelectedPath
+            GBTpfad.Text = folder
+            frmjeanie.v_GBTpfad = folder
             ' The options file is always named options.dat inside the chosen folder. For example,
             ' "C:\data" gives "C:\data\options.dat".
             frmjeanie.datei_option = frmjeanie.v_GBTpfad & "\" & "options.dat"
             ' The folder is stored before the file check, so it is kept whether or not options.dat
             ' already exists there.
-            frmoptiondat.SavePfadIni(datei)
+            frmoptiondat.SavePfadIni(folder)
             save_button()
             ' An options file already in the folder is loaded; otherwise the current settings are
             ' written there.
@@ -258,9 +257,8 @@ err_Rtn:
         save_button()
 	End Sub
 	
-	Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBcBupdate.CheckedChanged
+	Private Sub GBcBupdate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GBcBupdate.CheckedChanged
 		
-		' The handler name does not match the control. It reads GBcBupdate.
 		If GBcBupdate.Checked Then
 			frmjeanie.v_GBcBupdate = "Ja"
 		Else
@@ -285,8 +283,8 @@ err_Rtn:
 	End Sub
 	
 	Private Sub TxFilter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxFilter.TextChanged
-		' Same one-entry-per-line rule as the keyword filter. This is one of the few handlers with
-		' a Handles clause, so it also runs when load_data assigns TxFilter.Lines.
+		' Same one-entry-per-line rule as the keyword filter. Like the other change handlers, it
+		' also runs when load_data assigns TxFilter.Lines.
 		frmjeanie.v_fidomain = TxFilter.Lines
         save_button()
 	End Sub
@@ -304,10 +302,9 @@ err_Rtn:
 	
 	
 	''' <summary>
-	''' Copies the values held in frmjeanie into the controls. If the change handlers are attached,
-	''' each assignment that alters a control raises its event and writes the same value back.
-	''' TxFilter is always attached, so assigning its Lines can call save_button and enable Btnok
-	''' during loading.
+	''' Copies the values held in frmjeanie into the controls. Each assignment that alters a control
+	''' raises its change handler, which writes the same value back and calls save_button, so Btnok
+	''' can be enabled during loading.
 	''' </summary>
 	Private Sub load_data()
 		
