@@ -43,7 +43,7 @@ Public Class FennodorSettingsTests
     End Function
 
     <Fact>
-    Public Sub O1_EditsReachTheirSettings_OkSavesThem_CancelReadsTheSavedOnesBack()
+    Public Sub EditsReachTheirSettings_OkSavesThem_CancelReadsTheSavedOnesBack()
         Start()
         fennodor.startup.User_Export = 0
         Dim frm = Open()
@@ -88,7 +88,7 @@ Public Class FennodorSettingsTests
     End Sub
 
     <Fact>
-    Public Sub O2_Ok_RefusesAnEmptyOrZeroTimeoutOrSize_AndSavesNothing()
+    Public Sub Ok_RefusesAnEmptyOrZeroTimeoutOrSize_AndSavesNothing()
         Start()
         Using d As New Dialogs()
             Dim frm = Open()
@@ -105,7 +105,7 @@ Public Class FennodorSettingsTests
     End Sub
 
     <Fact>
-    Public Sub O3_OkChecksTheChosenLayout_AndThePresetsFillTheirTabs()
+    Public Sub OkChecksTheChosenLayout_AndThePresetsFillTheirTabs()
         Start()
         Using d As New Dialogs()
             Dim frm = Open()
@@ -144,7 +144,7 @@ Public Class FennodorSettingsTests
     End Sub
 
     <Fact>
-    Public Sub O4_ChosenDataFolderAndStyle_AreKeptForTheNextStart()
+    Public Sub ChosenDataFolderAndStyle_AreKeptForTheNextStart()
         Dim dir = Start()
         Dim other = Path.Combine(dir, "other")
         Directory.CreateDirectory(other)
