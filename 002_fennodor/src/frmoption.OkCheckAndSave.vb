@@ -1658,9 +1658,9 @@ FehlerMelden:
         ' The stack trace is appended to cError_Msg with +=, so the shown text also carries
         ' whatever cError_Msg held before.
         cError_Msg += Err.GetException.StackTrace
-        ' The message is built from cError_1, the stage code, the accumulated text and cError_2,
-        ' with cError_3 as the title. The form stays open afterwards.
-        MessageBox.Show(cError_1 & cError_No & cError_Msg & cError_2, cError_3, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' The message is built from cErrorPrefix, the stage code, the accumulated text and cErrorSuffix,
+        ' with cErrorTitle as the title. The form stays open afterwards.
+        MessageBox.Show(cErrorPrefix & cError_No & cError_Msg & cErrorSuffix, cErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     End Sub
 

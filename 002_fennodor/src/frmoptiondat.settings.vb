@@ -1,12 +1,12 @@
 Partial Module frmoptiondat
 
-    ' Error box of the options dialog (frmoption.Btnok_Click): text cError_1 & stage & detail &
-    ' cError_2, title cError_3. cError_No is the stage code the dialog sets as it goes.
+    ' Error box of the options dialog (frmoption.Btnok_Click): text cErrorPrefix & stage & detail &
+    ' cErrorSuffix, title cErrorTitle. cError_No is the stage code the dialog sets as it goes.
     Public cError_No As String = ""
     Public cError_Msg As String = ""
-    Public cError_1 As String = "Fennodor error "
-    Public cError_2 As String = ""
-    Public cError_3 As String = "Fennodor"
+    Public cErrorPrefix As String = "Fennodor error "
+    Public cErrorSuffix As String = ""
+    Public cErrorTitle As String = "Fennodor"
 
     ''' <summary>
     ''' Reads the options file (datei_option) back into the globals; keeps them as they are where
