@@ -253,7 +253,7 @@ Partial Module frmoptiondat
         If IO.File.Exists(datei_catalog) Then
             For Each satz As String In IO.File.ReadAllLines(datei_catalog)
                 Dim feld As String() = Split(satz, vbTab)
-                If feld.Length > 1 AndAlso UrlSchluessel(feld(1)) = UrlSchluessel(v_caeinturl) Then Return ""
+                If feld.Length > cCatUrl AndAlso UrlSchluessel(feld(cCatUrl)) = UrlSchluessel(v_caeinturl) Then Return ""
                 nr = Math.Max(nr, CInt(Val(feld(0))))
             Next
         End If
