@@ -204,7 +204,7 @@ Err_h:
     End Sub
 
 
-    Private Sub mainspider__Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmmain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         Call MySize()
 
@@ -215,7 +215,6 @@ Err_h:
 
         Dim X_BoxHoch, X_LblTop As Integer
         Dim FrmWd As Integer
-        Dim X_LblPbar As Integer
         Dim Breite As Integer
         Dim Start As Integer
 
@@ -227,8 +226,7 @@ Err_h:
             Case cbtnetest
         End Select
 
-        Dim Thingy As System.Drawing.Point = (tbar.Location)
-        Start = Thingy.Y
+        Start = tbar.Location.Y
 
         '#################################################
         'sichere Position
@@ -249,12 +247,11 @@ Err_h:
         ' left panel's, and the found labels sit 19 px above that height. Example: panel 600 gives
         ' box 298 and labels at y 279.
         If (cXpColorStyle_No = cXpColorStyle_Bottom) Or (cXpColorStyle_No = cXpColorStyle_Right) Then
-            X_BoxHoch = XpBox_eMail.Width
-            X_LblTop = (XpPanel_Left.Height - 302)
-            XpBox_eMail.Size = New System.Drawing.Size(200, X_LblTop)
-            X_LblPbar = (X_LblTop - 19)
-            lbl_found.Location = New System.Drawing.Point(6, X_LblPbar)
-            lbl_foundcount.Location = New System.Drawing.Point(90, X_LblPbar)
+            X_BoxHoch = (XpPanel_Left.Height - 302)
+            XpBox_eMail.Size = New System.Drawing.Size(200, X_BoxHoch)
+            X_LblTop = (X_BoxHoch - 19)
+            lbl_found.Location = New System.Drawing.Point(6, X_LblTop)
+            lbl_foundcount.Location = New System.Drawing.Point(90, X_LblTop)
         End If
     End Sub
 
@@ -444,7 +441,7 @@ Err_h:
 
     '########################################################################################################
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFexit.Click
+    Private Sub mFexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFexit.Click
 
         If Spider_start_aktiv = True Then
             If beArb_Todo = True Then
@@ -729,7 +726,6 @@ Err_h:
     Private Sub XpLink_View_LinkClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles XpLink_View.LinkClicked
         On Error GoTo Err_hXpLink_View
         Dim strc As String
-        Dim c1 As Integer
 
         If File.Exists(datei_indexed) = True Then
             ' The indexed file is copied over indexed_html, replacing any earlier copy, before the
@@ -745,7 +741,7 @@ Err_h:
 
             ' Shell does not wait for the viewer and returns its process id. The browser is
             ' given the page to open.
-            c1 = Shell("""" & datei_indexedview & """ """ & indexed_html & """", AppWinStyle.NormalFocus, False)
+            Shell("""" & datei_indexedview & """ """ & indexed_html & """", AppWinStyle.NormalFocus, False)
         Else
             strc = ResString("905", Select_Language)
             MsgBox(strc, MsgBoxStyle.Information, ResString("10002", Select_Language))
@@ -775,16 +771,13 @@ Err_hXpLink_View:
     End Function
 
     Public Sub OnTimer(ByVal source As Object, ByVal e As System.Timers.ElapsedEventArgs)
-        Dim zu As String = ""
-        zu = TimeString
-
         ' timestart is filled only on the first tick after it was empty.
         If Len(Trim(timestart)) = 0 Then
             timestart = TimeString
         End If
 
         ' Row 6 shows the clock time of the latest tick, not the elapsed time.
-        lvw.Items(6).SubItems(1).Text = Trim(zu)
+        lvw.Items(6).SubItems(1).Text = Trim(TimeString)
 
     End Sub
 

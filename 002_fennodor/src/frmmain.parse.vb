@@ -761,7 +761,7 @@ Fehler:
         frmECat.ShowDialog(Me)
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFupdate.Click
+    Private Sub mFupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFupdate.Click
         Dim shm As String
         Dim hsh As Integer
         Dim shell_manager As String
