@@ -473,23 +473,20 @@ fehler:
 		
 	End Function
 	Public Sub cPetS()
-		Dim acl As AssemblyInfo = New AssemblyInfo
-		Dim zclrrrte As Integer
 		Dim abgezogen As String
-		Dim mopa As Boolean
+		Dim metaOk As Boolean
 		Dim StartP As Integer
-		Dim goma As Boolean
+		Dim notRead As Boolean
 		Dim webRequest As System.Net.HttpWebRequest
 		Dim webResponse As System.Net.WebResponse
 		Dim strResult As String
-		Dim urlx As System.Net.HttpWebRequest
 		Dim sDom As String
 		Dim uListe As String
-		Dim zpa As String
+		Dim catNo As String
 		abgezogen = ""
 		uListe = ""
 		strResult = ""
-		zpa = ""
+		catNo = ""
         
 		' A user agent that is already set is kept. The default is filled in only when the value
 		' is blank.
@@ -499,7 +496,7 @@ fehler:
 		
 		vor_eintrag_url = frmoptiondat.cStrGo("kW3R4Nj547k=")
 		azBytesRead = 0
-		goma = False
+		notRead = False
 		StartP = 0
         
         
@@ -507,8 +504,7 @@ fehler:
 		todogo.TrimToSize()
 		' With an empty queue the sub returns here, before the Go/Stop links are reset and before
 		' myende runs.
-		zclrrrte = todogo.Count
-		If zclrrrte > 0 Then
+		If todogo.Count > 0 Then
 			prgStop = False
 		Else
 			prgStop = True
@@ -588,11 +584,11 @@ fehler:
 						' It is reset before the next address so the size limit does not count
 						' earlier pages.
 						azBytesRead = 0
-						goma = False
+						notRead = False
 					Else
-						' goma marks a page that was not read, so the meta checks, indexing and
+						' notRead marks a page that was not read, so the meta checks, indexing and
 						' link following below are skipped for it.
-						goma = True
+						notRead = True
 						
 						Status_Log_Session(6, 0, "")
 						Status_Fuss_Zeile(2, 0)
@@ -602,7 +598,6 @@ fehler:
 						' cleared here or every later page would be treated as oversized too.
 						iCheck = False
 						webResponse.Close()
-						urlx = Nothing
 						webResponse = Nothing
 						webRequest = Nothing
 					End If
@@ -611,21 +606,20 @@ fehler:
                     
 				Catch excpt As Exception When Not TypeOf excpt Is System.Threading.ThreadAbortException
 					' Any failure in the request, the size count or the read lands here (not Stop,
-					' which ends this thread). Setting goma sends the page to the branch that skips
+					' which ends this thread). Setting notRead sends the page to the branch that skips
 					' parsing, which counts it as failed.
 					Status_Log_Session(3, 0, "")
 					Status_Fuss_Zeile(4, 0)
 					PbarZeigen(pbar, 0)
 					uListe = ""
-					urlx = Nothing
 					webRequest = Nothing
-					goma = True
+					notRead = True
 				Finally
 					' What the page holds is closed, also when Stop aborts the thread.
 					If webResponse IsNot Nothing Then webResponse.Close()
 				End Try
 				
-				If goma = False Then
+				If notRead = False Then
 					
                     
 					' A page is a candidate for the index only if it carries meta tags (either
@@ -633,25 +627,25 @@ fehler:
 					' a meta match.
 					If find_meta(uListe) = True Then
 						Status_Log_Session(34, 0, abgezogen)
-						mopa = True
+						metaOk = True
 					ElseIf find_meta_dc(uListe) = True Then 
 						Status_Log_Session(34, 0, abgezogen)
-						mopa = True
+						metaOk = True
 					Else
-						mopa = False
+						metaOk = False
 					End If
 					
 					
                     
 					If SideKeyw_Filter(uListe) = False Then
 						Status_Log_Session(26, 0, abgezogen)
-						mopa = False
+						metaOk = False
 					End If
 					
 					Zaehle_Visited_Hoch()
 					
                     
-					If mopa = True Then
+					If metaOk = True Then
 						variablen_bereinigen()
 						v_caeinturl = Trim(abgezogen)
 						If cXpColorStyle_No = cXpColorStyle_Bottom Or cXpColorStyle_No = cXpColorStyle_Right Then
@@ -661,9 +655,9 @@ fehler:
 						End If
                         
                         
-						zpa = save_catalog()
+						catNo = save_catalog()
                         
-						If zpa <> "" Then
+						If catNo <> "" Then
                             
                             
                             
@@ -674,13 +668,13 @@ fehler:
 							save_indexd()
 							Zaehle_Indexed_Hoch()
                             
-							save_Sidecat(zpa)
+							save_Sidecat(catNo)
 							Zaehle_Total_Hoch()
 						End If
 						' The page is done, also when the catalogue holds it already.
 						Zaehle_Todo_Runter()
 						action_vari_leeren()
-						zpa = ""
+						catNo = ""
                         
                         
 					Else
@@ -709,7 +703,7 @@ fehler:
 					
                     
 				Else
-					goma = False
+					notRead = False
 					Zaehle_Failed_Hoch()
 					
 					Zaehle_Todo_Runter()
@@ -724,7 +718,7 @@ fehler:
 				Zaehle_Todo_Runter()
 			End If
 			
-			mopa = False
+			metaOk = False
 			StartP = StartP + 1
             
 			' This is checked after every queue entry, including ones that were skipped.
