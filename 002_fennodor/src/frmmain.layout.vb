@@ -676,8 +676,8 @@ Err_h:
                 pbar.Visible = True
 
                 Dim ts1 As New ThreadStart(AddressOf cPetS)
-                Sp1 = New Thread(ts1)
-                Sp1.Start()
+                CrawlThread = New Thread(ts1)
+                CrawlThread.Start()
             Else
                 strc2 = ResString("900", Select_Language)
                 MsgBox(strc2, MsgBoxStyle.Information, ResString("10002", Select_Language))

@@ -41,7 +41,7 @@ Partial Public Class frmmain
         Call Status_Fuss_Zeile(29, 0)
         m1 = Split(sx, ";")
         For i = 0 To m1.Length - 1
-            t = m1(i).ToString()
+            t = m1(i)
             If Trim(t) = "" Then
                 GoTo next_me
             End If
@@ -391,8 +391,8 @@ Fehler:
 
         Call Status_Fuss_Zeile(15, 0)
         Try
-            Sp1.Abort()
-            Sp1 = Nothing
+            CrawlThread.Abort()
+            CrawlThread = Nothing
         Catch ex As System.Threading.ThreadAbortException
             System.Threading.Thread.ResetAbort()
         Catch ex As Exception
@@ -464,7 +464,7 @@ Fehler:
 
     Private Sub mDtodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDtodo.Click
         Dim slet As New frmeditTodo
-        If Val(Str(todogo.Count)) > 0 Then
+        If todogo.Count > 0 Then
             slet.ShowDialog(Me)
             todogo.Clear()
 
@@ -636,14 +636,14 @@ Fehler:
     End Sub
 
     Public Sub suche_link_frames(ByVal s_text As String)
-        Dim pos, pose, pos1, pos7, pos_x As Integer
+        Dim pos, pose, pos1, pos7 As Integer
         Dim c_hr_inhalt As String
-        Dim cTitlepo As String = "frame"
+        Dim cFrameTag As String = "frame"
         Dim p_href As Integer
         Dim c_hr_href, c_hr_name As String
         Dim r, lz As Integer
-        Dim err_your_link As String = "src=" & Chr(34)
-        Dim cerr_your_link As String = Chr(34)
+        Dim src_quote As String = "src=" & Chr(34)
+        Dim end_quote As String = Chr(34)
         Dim iGo As Integer
         Dim cut_link As String
         Dim elink As String
@@ -651,7 +651,7 @@ Fehler:
         pos = 1
         ' Only the first "frame" (case-insensitive) is located. Every src=" after it counts,
         ' whether or not it sits inside a frame tag.
-        pos = InStr(pos, s_text, cTitlepo, 1)
+        pos = InStr(pos, s_text, cFrameTag, 1)
 
         Call Status_Fuss_Zeile(27, 0)
         If pos > 0 Then
@@ -660,16 +660,15 @@ Fehler:
                 ' The search restarts at pos, which moves forward only after a non-empty value.
                 ' After a miss, every remaining pass repeats the same search, so at most four src
                 ' values are taken per page.
-                pos1 = InStr(pos, s_text, err_your_link, 1)
+                pos1 = InStr(pos, s_text, src_quote, 1)
 
                 If pos1 > 0 Then
                     ' Skips the five characters of src=" so pos1 points at the value. For example,
                     ' <frame src="a.htm"> gives pos1 13, closing quote 18 and cut_link a.htm.
                     pos1 = pos1 + 5
-                    pos7 = InStr(pos1, s_text, cerr_your_link, 1)
+                    pos7 = InStr(pos1, s_text, end_quote, 1)
 
                     If pos7 > 0 Then
-                        pos7 = pos7
                         'muss größer pos1 sein
                         If pos7 > pos1 Then
                             cut_link = Mid(s_text, pos1, pos7 - pos1)
@@ -742,8 +741,7 @@ Fehler:
                                 End If
                             End If
 
-                            pos_x = pos7 + 2
-                            pos = pos_x
+                            pos = pos7 + 2
                         End If
                     End If
                 End If
@@ -762,16 +760,13 @@ Fehler:
     End Sub
 
     Private Sub mFupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mFupdate.Click
-        Dim shm As String
-        Dim hsh As Integer
         Dim shell_manager As String
 
         Try
-            shm = IO.Path.Combine(instpfad, "jmanager.exe")
-            shell_manager = shm
-            ' Style 1 opens jmanager.exe in a normal focused window. This form closes only if
+            shell_manager = IO.Path.Combine(instpfad, "jmanager.exe")
+            ' NormalFocus opens jmanager.exe in a normal focused window. This form closes only if
             ' Shell succeeded, because an exception skips Me.Close.
-            hsh = Shell(shell_manager, 1)
+            Shell(shell_manager, AppWinStyle.NormalFocus)
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ResString("10002", Select_Language))

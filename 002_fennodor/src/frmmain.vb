@@ -89,7 +89,7 @@ Partial Public Class frmmain
 #End Region
 
     ' The crawl's worker thread, and the count of e-mail addresses found.
-    Private Sp1 As System.Threading.Thread
+    Private CrawlThread As System.Threading.Thread
     Private cEcont As Integer
 
     ''' <summary>True while the program runs on a registered trial (not licensed, trial valid).</summary>
