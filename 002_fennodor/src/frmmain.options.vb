@@ -169,15 +169,14 @@ Partial Public Class frmmain
     End Sub
 
     Private Sub CB_MyTodo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CB_MyTodo.KeyDown
-        ' 46 is the numeric value of Keys.Delete, which CStr turns into the string "46".
-        If CStr(e.KeyCode) = "46" Then
+        If e.KeyCode = Keys.Delete Then
             If cAktTodoFile = "todo" Then
                 MessageBox.Show(ResString("11805", Select_Language), ResString("10002", Select_Language), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 Dim answer As Int32
                 answer = MessageBox.Show(ResString("11807", Select_Language), ResString("11808", Select_Language), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-                ' 6 is DialogResult.Yes, so No and Cancel both keep the list.
-                If answer = 6 Then
+                ' No and Cancel both keep the list.
+                If answer = Windows.Forms.DialogResult.Yes Then
                     cDelItemTodo(CB_MyTodo, CB_MyTodo.Text)
                     CB_MyTodo.Text = ""
                     CB_MyTodo.Refresh()

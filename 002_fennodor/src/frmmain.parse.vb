@@ -189,13 +189,13 @@ Fehler:
                 Call Status_Fuss_Zeile(21, 0)
                 ' The search runs on a lowercased copy from clen on, so "<A " and "<a " both
                 ' match. The loop ends only when no further "<a " is found.
-                clen = InStr(clen, LCase(cU), "<a ", 1)
+                clen = InStr(clen, LCase(cU), "<a ", CompareMethod.Text)
 
                 If clen > 0 Then
                     Call Status_Fuss_Zeile(16, 0)
                     ' pos is the first ">" after the anchor start. If none follows, pos is 0, the
                     ' test below fails and the scan moves on by one character.
-                    pos = InStr(clen, cU, ">", 1)
+                    pos = InStr(clen, cU, ">", CompareMethod.Text)
 
                     If pos - clen > 1 Then
                         'einsprung vom endlosschleifen
@@ -283,7 +283,7 @@ Fehler:
                                                 If Trim(vor_eintrag_url) <> "" Then
 
                                                     Call Status_Fuss_Zeile(19, 0)
-                                                    r = VB.StrComp(UCase(Trim(vor_eintrag_url)), UCase(Trim(c_hr_name)), 1)
+                                                    r = VB.StrComp(UCase(Trim(vor_eintrag_url)), UCase(Trim(c_hr_name)), CompareMethod.Text)
 
 
                                                     If r = 0 Then
@@ -477,25 +477,25 @@ Fehler:
             lvw.Items.Item(3).SubItems(1).Text = Trim(Str(toz))
         Else
             Dim mdgs As String = frmoptiondat.ResString("960", Select_Language)
-            MsgBox(mdgs, 64, frmoptiondat.ResString("10002", Select_Language))
+            MsgBox(mdgs, MsgBoxStyle.Information, frmoptiondat.ResString("10002", Select_Language))
             Exit Sub
         End If
 
     End Sub
 
     Private Sub mDempall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDempall.Click
-        Dim xx As MsgBoxResult
-        Dim xy As String
-        Dim xz As String
+        Dim answer As MsgBoxResult
+        Dim question As String
+        Dim title As String
 
-        xy = frmoptiondat.ResString("961", Select_Language)
-        xz = frmoptiondat.ResString("964", Select_Language)
+        question = frmoptiondat.ResString("961", Select_Language)
+        title = frmoptiondat.ResString("964", Select_Language)
 
         'Nachfrage
-        xx = MsgBox(xy, 36, xz)
+        answer = MsgBox(question, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, title)
 
-        ' Style 36 is Yes/No with a question icon, and 6 is Yes. Any other answer deletes nothing.
-        If xx = 6 Then
+        ' Any answer but Yes deletes nothing.
+        If answer = MsgBoxResult.Yes Then
             Call s_deleted_all()
         Else
             Exit Sub
@@ -503,17 +503,17 @@ Fehler:
     End Sub
 
     Private Sub mDemptodo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDemptodo.Click
-        Dim xx As MsgBoxResult
-        Dim xy As String
-        Dim xz As String
+        Dim answer As MsgBoxResult
+        Dim question As String
+        Dim title As String
 
-        xy = frmoptiondat.ResString("962", Select_Language)
-        xz = frmoptiondat.ResString("964", Select_Language)
+        question = frmoptiondat.ResString("962", Select_Language)
+        title = frmoptiondat.ResString("964", Select_Language)
 
         'Nachfrage
-        xx = MsgBox(xy, 36, xz)
+        answer = MsgBox(question, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, title)
 
-        If xx = 6 Then
+        If answer = MsgBoxResult.Yes Then
             Call s_deleted_todo()
         Else
             Exit Sub
@@ -521,17 +521,17 @@ Fehler:
     End Sub
 
     Private Sub mDempind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDempind.Click
-        Dim xx As MsgBoxResult
-        Dim xy As String
-        Dim xz As String
+        Dim answer As MsgBoxResult
+        Dim question As String
+        Dim title As String
 
-        xy = frmoptiondat.ResString("963", Select_Language)
-        xz = frmoptiondat.ResString("964", Select_Language)
+        question = frmoptiondat.ResString("963", Select_Language)
+        title = frmoptiondat.ResString("964", Select_Language)
 
         'Nachfrage
-        xx = MsgBox(xy, 36, xz)
+        answer = MsgBox(question, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, title)
 
-        If xx = 6 Then
+        If answer = MsgBoxResult.Yes Then
             Call s_deleted_indexed()
         Else
             Exit Sub
@@ -596,7 +596,7 @@ Fehler:
         lvw.Items.Item(0).SubItems(1).Text = Trim("0")
         lvw.Items.Item(2).SubItems(1).Text = Trim("0")
 
-        MsgBox(frmoptiondat.ResString("965", Select_Language), 64, frmoptiondat.ResString("10002", Select_Language))
+        MsgBox(frmoptiondat.ResString("965", Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString("10002", Select_Language))
     End Sub
 
     ''' <summary>
@@ -618,7 +618,7 @@ Fehler:
         toz = 0
         todogo.clear()
 
-        MsgBox(frmoptiondat.ResString("966", Select_Language), 64, frmoptiondat.ResString("10002", Select_Language))
+        MsgBox(frmoptiondat.ResString("966", Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString("10002", Select_Language))
 
     End Sub
 
@@ -632,7 +632,7 @@ Fehler:
             System.IO.File.Delete(datei_indexed_sich)
         End If
 
-        MsgBox(frmoptiondat.ResString("967", Select_Language), 64, frmoptiondat.ResString("10002", Select_Language))
+        MsgBox(frmoptiondat.ResString("967", Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString("10002", Select_Language))
     End Sub
 
     Public Sub suche_link_frames(ByVal s_text As String)
@@ -651,7 +651,7 @@ Fehler:
         pos = 1
         ' Only the first "frame" (case-insensitive) is located. Every src=" after it counts,
         ' whether or not it sits inside a frame tag.
-        pos = InStr(pos, s_text, cFrameTag, 1)
+        pos = InStr(pos, s_text, cFrameTag, CompareMethod.Text)
 
         Call Status_Fuss_Zeile(27, 0)
         If pos > 0 Then
@@ -660,13 +660,13 @@ Fehler:
                 ' The search restarts at pos, which moves forward only after a non-empty value.
                 ' After a miss, every remaining pass repeats the same search, so at most four src
                 ' values are taken per page.
-                pos1 = InStr(pos, s_text, src_quote, 1)
+                pos1 = InStr(pos, s_text, src_quote, CompareMethod.Text)
 
                 If pos1 > 0 Then
                     ' Skips the five characters of src=" so pos1 points at the value. For example,
                     ' <frame src="a.htm"> gives pos1 13, closing quote 18 and cut_link a.htm.
                     pos1 = pos1 + 5
-                    pos7 = InStr(pos1, s_text, end_quote, 1)
+                    pos7 = InStr(pos1, s_text, end_quote, CompareMethod.Text)
 
                     If pos7 > 0 Then
                         'muss größer pos1 sein
@@ -708,7 +708,7 @@ Fehler:
 
                                         If Trim(vor_eintrag_url) <> "" Then
                                             Call Status_Fuss_Zeile(19, 0)
-                                            r = VB.StrComp(UCase(Trim(vor_eintrag_url)), UCase(Trim(cut_link)), 1)
+                                            r = VB.StrComp(UCase(Trim(vor_eintrag_url)), UCase(Trim(cut_link)), CompareMethod.Text)
 
                                             If r = 0 Then
                                                 '############################################################
