@@ -83,8 +83,8 @@ Public Class FennodorEmailTests
     <Fact>
     Public Sub Addresses_AreFoundOnceEachWithTheirDomain()
         Dim page = "<a href=""mailto:Info@Site.example"">Info@Site.example</a>, or a.b-c@mail.site.example. Not @x nor y@z"
-        Assert.Equal("Info@Site.example;a.b-c@mail.site.example", New fennodor.cA().cAa(page))
-        Assert.Equal("", New fennodor.cA().cAa("no address"))
+        Assert.Equal("Info@Site.example;a.b-c@mail.site.example", New fennodor.EmailFinder().Addresses(page))
+        Assert.Equal("", New fennodor.EmailFinder().Addresses("no address"))
         Assert.Equal("mail.site.example", fennodor.cMdom("a.b-c@mail.site.example"))
         Assert.Equal("", fennodor.cMdom("nobody"))
     End Sub

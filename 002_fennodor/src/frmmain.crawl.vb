@@ -650,7 +650,7 @@ fehler:
 						v_caeinturl = Trim(abgezogen)
 						If cXpColorStyle_No = cXpColorStyle_Bottom Or cXpColorStyle_No = cXpColorStyle_Right Then
 							If cXPFind = True Then
-								cego(uListe, abgezogen, sDom)
+								cEmailSearch(uListe, abgezogen, sDom)
 							End If
 						End If
                         

@@ -16,11 +16,11 @@ Imports System.Text
 Partial Public Class frmmain
     Inherits System.Windows.Forms.Form
 
-    Private Function cego(ByVal cs As String, ByVal cdo As String, ByVal cDoName As String)
+    Private Function cEmailSearch(ByVal cs As String, ByVal cdo As String, ByVal cDoName As String)
         ' The crawl calls this from its own thread; the e-mail list is filled on the window's thread.
-        If InvokeRequired Then Return Invoke(New Func(Of String, String, String, Object)(AddressOf cego), cs, cdo, cDoName)
+        If InvokeRequired Then Return Invoke(New Func(Of String, String, String, Object)(AddressOf cEmailSearch), cs, cdo, cDoName)
         On Error GoTo Fehler
-        Dim cL As New cA
+        Dim cL As New EmailFinder
         Dim sx As String
         Dim m1() As String
         Dim i As Integer
@@ -31,7 +31,7 @@ Partial Public Class frmmain
         Call Status_Fuss_Zeile(28, 0)
 
         'in kleinbuschstaben umwandeln
-        sx = VB.LCase(cL.cAa(cs))
+        sx = VB.LCase(cL.Addresses(cs))
 
         If Trim(sx) = "" Then
             'nichts zu suchen

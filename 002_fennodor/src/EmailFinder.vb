@@ -1,10 +1,10 @@
 ''' <summary>
-''' Finds the e-mail addresses in the text of a page (the crawl's e-mail search, cego).
+''' Finds the e-mail addresses in the text of a page (the crawl's e-mail search, cEmailSearch).
 ''' </summary>
-Public Class cA
+Public Class EmailFinder
 
     ''' <summary>Every address in the page, each once, joined by ";" ("" when there is none).</summary>
-    Public Function cAa(ByVal cPage As String) As String
+    Public Function Addresses(ByVal cPage As String) As String
         Dim found As New ArrayList()
         For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(cPage & "", "[A-Za-z0-9._%+-]+@(?:[A-Za-z0-9-]+\.)+[A-Za-z]{2,}")
             If Not found.Contains(m.Value) Then found.Add(m.Value)
