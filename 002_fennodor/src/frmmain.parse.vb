@@ -162,22 +162,12 @@ Fehler:
 
     Public Function cPetu(ByVal cU As String)
         On Error GoTo Fehler1
-        Dim pos, clen, x As Long
+        Dim pos, clen As Long
         Dim k, r As Integer
-        Dim s As String
-        Dim vbm As String = ""
-        Dim vtext As String
-        Dim hr_text As String = ""
-        Dim c_hr_inhalt As String = ""
-        Dim r_tim As Long = 0
         Dim c_hr_name As String = ""
         Dim link_hyper As String
         Dim elink As String = ""
-        Dim for_find_mail_start As Boolean = False
-        Dim iii As Integer = 0
 
-        vtext = ""
-        hr_text = ""
         Call Status_Fuss_Zeile(5, 0)
 
 
@@ -219,7 +209,6 @@ Fehler:
                                 Call Status_Fuss_Zeile(17, 0)
 
                                 c_hr_name = frmoptiondat.cExtractLink(link_hyper)
-                                r_tim = r_tim + 1
 
                                 Call Status_Fuss_Zeile(18, 0)
 
@@ -369,10 +358,6 @@ Fehler:
     End Function
 
     Public Sub myende()
-
-        Dim toen, todo1, clm As String
-        Dim dbcm As SqlClient.SqlCommand
-        Dim dbRead As SqlClient.SqlDataReader
 
         If Spider_start_aktiv = True Then
 
@@ -636,12 +621,9 @@ Fehler:
     End Sub
 
     Public Sub suche_link_frames(ByVal s_text As String)
-        Dim pos, pose, pos1, pos7 As Integer
-        Dim c_hr_inhalt As String
+        Dim pos, pos1, pos7 As Integer
         Dim cFrameTag As String = "frame"
-        Dim p_href As Integer
-        Dim c_hr_href, c_hr_name As String
-        Dim r, lz As Integer
+        Dim r As Integer
         Dim src_quote As String = "src=" & Chr(34)
         Dim end_quote As String = Chr(34)
         Dim iGo As Integer
