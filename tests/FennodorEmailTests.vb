@@ -2,7 +2,7 @@ Public Class FennodorEmailTests
 
     <Fact>
     Public Sub M12_EmailOptions_AreSavedAndComeBack()
-        FennodorStart.Prepare(202)
+        FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Bottom)
         Using New Dialogs(onDialog:=Sub(f)
                                        CType(f, fennodor.frmemail).CbTrenn.Text = "CRLF"
                                        CType(f, fennodor.frmemail).TxFilter.Text = "noreply" & vbCrLf & vbCrLf & " @spam.example "
@@ -25,7 +25,7 @@ Public Class FennodorEmailTests
 
     <Fact>
     Public Sub M12_AddressList_IsEditedAndExported()
-        FennodorStart.Prepare(404)
+        FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Right)
         File.WriteAllLines(fennodor.datei_email_dat, {"a@x.example", "b@y.example"})
         fennodor.cEmailTrenn = ","
         Dim frm As New fennodor.frmeditemail()
@@ -45,7 +45,7 @@ Public Class FennodorEmailTests
 
     <Fact>
     Public Sub M13_GoogleExtract_AppendsTheResultUrlsToTheChosenList()
-        Dim dir = FennodorStart.Prepare(603)
+        Dim dir = FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Left)
         Dim www = Path.Combine(dir, "srv", "www")
         Directory.CreateDirectory(Path.Combine(www, "a.example"))
         Directory.CreateDirectory(Path.Combine(www, "b.example"))
@@ -91,7 +91,7 @@ Public Class FennodorEmailTests
 
     <Fact>
     Public Sub Addresses_AreFilteredCheckedExportedAndControlled()
-        FennodorStart.Prepare(202)
+        FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Bottom)
         fennodor.cEmailFilter = {"noreply", "@spam.example"}
         Assert.True(fennodor.cEmailToFilter("NoReply@site.example"))
         Assert.True(fennodor.cEmailToFilter("x@spam.example"))

@@ -63,7 +63,7 @@ Public Class FennodorMainCrawlTests
 
     <Fact>
     Public Sub M2_Crawl_IndexesTheSite_ReadsMetaAndDublinCore_FollowsLinks_FindsEmails()
-        Dim f = Window(202, "Ja", {Home})
+        Dim f = Window(fennodor.startup.cXpColorStyle_Bottom, "Ja", {Home})
         Using server = Site()
             Assert.Equal({Res("22017")}, Crawl(f))
         End Using
@@ -86,7 +86,7 @@ Public Class FennodorMainCrawlTests
     <Fact>
     Public Sub M2_Stop_WritesBackTheRest_M3_ClosingRefused_M19_ExitLockedDuringTheCrawl()
         Dim urls = Enumerable.Range(1, 100).Select(Function(i) "http://www.none.example/p" & i & ".html").ToArray()
-        Dim f = Window(301, "Ja", urls)
+        Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", urls)
         Using server = Site(), d As New Dialogs(DialogResult.Yes)
             ClickLink(f.XpLink_Go)
             Dim until = DateTime.Now.AddSeconds(10)
@@ -123,7 +123,7 @@ Public Class FennodorMainCrawlTests
 
     <Fact>
     Public Sub M2_StoppedInTheMiddleOfPagesAgainAndAgain_ALaterCrawlStillIndexes()
-        Dim f = Window(301, "Ja", {Home & "n0.html"})
+        Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home & "n0.html"})
         Using server = Site(), d As New Dialogs(DialogResult.Yes)
             ' A chain of pages of 40 KB each: a Stop cuts into a page that is being read.
             For i = 0 To 299
@@ -149,7 +149,7 @@ Public Class FennodorMainCrawlTests
     <Fact>
     Public Sub M2_TrialMode_StopsAtFourDocuments_AlsoOnASecondCrawl()
         Dim pages = Enumerable.Range(1, 6).Select(Function(i) Home & "p" & i & ".html").ToArray()
-        Dim f = Window(301, "Nein", pages.Take(5).ToArray(), trial:=True)
+        Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Nein", pages.Take(5).ToArray(), trial:=True)
         Using server = Site()
             Assert.Equal(2, Crawl(f).Count)
             Assert.Equal(4, Records().Length)
@@ -164,7 +164,7 @@ Public Class FennodorMainCrawlTests
 
     <Fact>
     Public Sub M7_ConsiderToggles_SwitchTheRulesOfTheNextCrawl()
-        Dim f = Window(202, "Ja", {Home})
+        Dim f = Window(fennodor.startup.cXpColorStyle_Bottom, "Ja", {Home})
         For Each item In {f.Mnu_Option_1, f.Mnu_Option_2, f.Mnu_Option_3, f.Mnu_Option_4, f.Mnu_Option_5}
             item.PerformClick()
         Next
@@ -182,7 +182,7 @@ Public Class FennodorMainCrawlTests
 
     <Fact>
     Public Sub M8_EmptyFiles_IndexTodoAll_OnlyAfterYes()
-        Dim f = Window(301, "Ja", {Home})
+        Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home})
         Dim files = {fennodor.datei_indexed, fennodor.datei_indexed_sich, fennodor.datei_catalog, fennodor.datei_cata_sich, fennodor.datei_sidecat,
                      fennodor.datei_sidecat_sich, fennodor.datei_index_control, fennodor.datei_todo_sich}
         For Each name In files
@@ -208,7 +208,7 @@ Public Class FennodorMainCrawlTests
 
     <Fact>
     Public Sub M9_IndexView_CopiesTheIndexAndStartsTheViewer()
-        Dim f = Window(301, "Ja", {Home})
+        Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home})
         Using d As New Dialogs()
             ClickLink(f.XpLink_View)
             Assert.Equal({Res("904")}, d.Seen)

@@ -52,8 +52,8 @@ Public Class FennodorMainTests
 
     <Fact>
     Public Sub M1_EachEdition_HasItsPanelsMenusTitleRowsAndTheme()
-        For Each c In {(301, False, False, "1801"), (202, True, False, "11404"), (603, False, True, "11427"), (404, True, True, "11428")}
-            Dim trial = c.Item1 = 404
+        For Each c In {(fennodor.startup.cXpColorStyle_Top, False, False, "1801"), (fennodor.startup.cXpColorStyle_Bottom, True, False, "11404"), (fennodor.startup.cXpColorStyle_Left, False, True, "11427"), (fennodor.startup.cXpColorStyle_Right, True, True, "11428")}
+            Dim trial = c.Item1 = fennodor.startup.cXpColorStyle_Right
             Dim frm = Open(c.Item1, trial)
             Assert.Equal({c.Item2, c.Item2, c.Item3, trial, trial}, {frm.XpBox_eMail.Visible, frm.mEmail.Visible, frm.mGoogle.Visible, frm.Menu_Buy_1.Visible, frm.mHelpReg.Visible})
             Assert.Equal({Res(c.Item4), "todo", Res("601"), Res("607")}, {frm.Text, frm.CB_MyTodo.Text, frm.lvw.Items(0).Text, frm.lvw.Items(6).Text})
@@ -64,7 +64,7 @@ Public Class FennodorMainTests
 
     <Fact>
     Public Sub M4_Resize_LaysOutThePanels()
-        Dim frm = Open(202)
+        Dim frm = Open(fennodor.startup.cXpColorStyle_Bottom)
         Dim log = frm.XpBox_Log.Height
         Dim email = frm.XpBox_eMail.Height
         frm.ClientSize = New Drawing.Size(1100, frm.ClientSize.Height + 200)
@@ -102,7 +102,7 @@ Public Class FennodorMainTests
 
     <Fact>
     Public Sub MenusAndLinks_OpenTheirForms_RegistrationShowsVersionAndKey_BuyNowOpensTheShop()
-        Dim frm = Open(404, trial:=True)
+        Dim frm = Open(fennodor.startup.cXpColorStyle_Right, trial:=True)
         Dim opened As New List(Of String)
         Dim reg As String() = Nothing
         Dim out As New StringWriter()

@@ -18,7 +18,8 @@ Namespace SHDocVw
     Module Program
 
         Sub Main(ByVal args As String())
-            Dim ie As New InternetExplorer With {.Visible = True}
+            Dim ie As New InternetExplorer
+            ie.Visible = True
             ie.Navigate(String.Join(" ", args))
         End Sub
 

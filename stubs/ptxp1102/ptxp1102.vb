@@ -77,7 +77,8 @@ Namespace ptxp1102
                 Return _header
             End Get
             Set(ByVal value As String)
-                _header = If(value, "")
+                If value Is Nothing Then value = ""
+                _header = value
                 Invalidate()
             End Set
         End Property
