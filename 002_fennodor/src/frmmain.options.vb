@@ -28,12 +28,12 @@ Partial Public Class frmmain
         Else
             Mnu_Option_2.Checked = False
         End If
-        If Trim(v_CBoxcgi = "Ja") = True Then
+        If v_CBoxcgi = "Ja" Then
             Mnu_Option_3.Checked = True
         Else
             Mnu_Option_3.Checked = False
         End If
-        If Trim(v_CBoxurl = "Ja") = True Then
+        If v_CBoxurl = "Ja" Then
             Mnu_Option_4.Checked = True
         Else
             Mnu_Option_4.Checked = False
