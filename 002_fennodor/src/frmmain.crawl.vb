@@ -479,13 +479,11 @@ fehler:
 		Dim notRead As Boolean
 		Dim webRequest As System.Net.HttpWebRequest
 		Dim webResponse As System.Net.WebResponse
-		Dim strResult As String
 		Dim sDom As String
-		Dim uListe As String
+		Dim pageText As String
 		Dim catNo As String
 		abgezogen = ""
-		uListe = ""
-		strResult = ""
+		pageText = ""
 		catNo = ""
         
 		' A user agent that is already set is kept. The default is filled in only when the value
@@ -573,13 +571,12 @@ fehler:
 						' decoded with it regardless of any charset the server sends.
 						Dim sr As StreamReader = New StreamReader(webResponse.GetResponseStream, System.Text.Encoding.Default)
 						
-						strResult = sr.ReadToEnd
+						pageText = sr.ReadToEnd
 						
 						Status_Log_Session(5, azBytesRead, "")
 						Status_Fuss_Zeile(1, azBytesRead)
 						sr.Close()
 						webResponse.Close()
-						uListe = strResult
 						' azBytesRead is a running total that ProgressBarinPercent only adds to.
 						' It is reset before the next address so the size limit does not count
 						' earlier pages.
@@ -592,7 +589,7 @@ fehler:
 						
 						Status_Log_Session(6, 0, "")
 						Status_Fuss_Zeile(2, 0)
-						uListe = ""
+						pageText = ""
 						azBytesRead = 0
 						' ProgressBarinPercent only ever sets iCheck to True, so it has to be
 						' cleared here or every later page would be treated as oversized too.
@@ -611,7 +608,7 @@ fehler:
 					Status_Log_Session(3, 0, "")
 					Status_Fuss_Zeile(4, 0)
 					PbarZeigen(pbar, 0)
-					uListe = ""
+					pageText = ""
 					webRequest = Nothing
 					notRead = True
 				Finally
@@ -625,10 +622,10 @@ fehler:
 					' A page is a candidate for the index only if it carries meta tags (either
 					' check) and then passes SideKeyw_Filter. Failing the keyword filter overrides
 					' a meta match.
-					If find_meta(uListe) = True Then
+					If find_meta(pageText) = True Then
 						Status_Log_Session(34, 0, abgezogen)
 						metaOk = True
-					ElseIf find_meta_dc(uListe) = True Then 
+					ElseIf find_meta_dc(pageText) = True Then 
 						Status_Log_Session(34, 0, abgezogen)
 						metaOk = True
 					Else
@@ -637,7 +634,7 @@ fehler:
 					
 					
                     
-					If SideKeyw_Filter(uListe) = False Then
+					If SideKeyw_Filter(pageText) = False Then
 						Status_Log_Session(26, 0, abgezogen)
 						metaOk = False
 					End If
@@ -650,7 +647,7 @@ fehler:
 						v_caeinturl = Trim(abgezogen)
 						If cXpColorStyle_No = cXpColorStyle_Bottom Or cXpColorStyle_No = cXpColorStyle_Right Then
 							If cXPFind = True Then
-								cEmailSearch(uListe, abgezogen, sDom)
+								cEmailSearch(pageText, abgezogen, sDom)
 							End If
 						End If
                         
@@ -694,8 +691,8 @@ fehler:
 					' or not it was indexed.
 					If v_CBoxurl = "Ja" Then
                         
-						cPetu(uListe)
-						suche_link_frames(uListe)
+						cPetu(pageText)
+						suche_link_frames(pageText)
                         
 					End If
 					
