@@ -219,13 +219,6 @@ Err_h:
         Dim Start As Integer
 
 
-        Const cbtnetest = "NORMAL"
-
-        Select Case WindowState.ToString
-
-            Case cbtnetest
-        End Select
-
         Start = tbar.Location.Y
 
         '#################################################

@@ -388,7 +388,7 @@ Fehler:
         pbar.Value = 0
         aTimer.Enabled = False
         prgStop = True
-        Call Status_Log_Session(20, 0, CStr(0))
+        Call Status_Log_Session(20, 0, "0")
 
         XpLink_Go.Enabled = True
         XpLink_Stop.Enabled = False
@@ -544,7 +544,7 @@ Fehler:
 
         If System.IO.File.Exists(datei_todo) Then
             System.IO.File.Delete(datei_todo)
-            lvw.Items.Item(3).SubItems(1).Text = Trim("0")
+            lvw.Items.Item(3).SubItems(1).Text = "0"
         End If
 
         If System.IO.File.Exists(datei_todo_sich) Then
@@ -553,8 +553,8 @@ Fehler:
 
         If System.IO.File.Exists(datei_indexed) Then
             System.IO.File.Delete(datei_indexed)
-            lvw.Items.Item(1).SubItems(1).Text = Trim("0")
-            lvw.Items.Item(4).SubItems(1).Text = Trim("0")
+            lvw.Items.Item(1).SubItems(1).Text = "0"
+            lvw.Items.Item(4).SubItems(1).Text = "0"
         End If
 
         If System.IO.File.Exists(datei_indexed_sich) Then
@@ -578,8 +578,8 @@ Fehler:
         ' The index control lists the pages catalogued, so the next crawl may take them again.
         System.IO.File.Delete(datei_index_control)
         '*********************************************************
-        lvw.Items.Item(0).SubItems(1).Text = Trim("0")
-        lvw.Items.Item(2).SubItems(1).Text = Trim("0")
+        lvw.Items.Item(0).SubItems(1).Text = "0"
+        lvw.Items.Item(2).SubItems(1).Text = "0"
 
         MsgBox(frmoptiondat.ResString("965", Select_Language), MsgBoxStyle.Information, frmoptiondat.ResString("10002", Select_Language))
     End Sub
@@ -592,7 +592,7 @@ Fehler:
 
         If System.IO.File.Exists(datei_todo) Then
             System.IO.File.Delete(datei_todo)
-            lvw.Items.Item(3).SubItems(1).Text = Trim("0")
+            lvw.Items.Item(3).SubItems(1).Text = "0"
         End If
         If System.IO.File.Exists(datei_todo_sich) Then
             System.IO.File.Delete(datei_todo_sich)
@@ -610,8 +610,8 @@ Fehler:
     Public Sub s_deleted_indexed()
         If System.IO.File.Exists(datei_indexed) Then
             System.IO.File.Delete(datei_indexed)
-            lvw.Items.Item(1).SubItems(1).Text = Trim("0")
-            lvw.Items.Item(4).SubItems(1).Text = Trim("0")
+            lvw.Items.Item(1).SubItems(1).Text = "0"
+            lvw.Items.Item(4).SubItems(1).Text = "0"
         End If
         If System.IO.File.Exists(datei_indexed_sich) Then
             System.IO.File.Delete(datei_indexed_sich)
