@@ -162,7 +162,7 @@ Fehler:
 
     Public Function cPetu(ByVal cU As String)
         On Error GoTo Fehler1
-        Dim pos, clen As Long
+        Dim pos, a_pos As Long
         Dim k, r As Integer
         Dim c_hr_name As String = ""
         Dim link_hyper As String
@@ -173,28 +173,28 @@ Fehler:
 
         If cU <> "" Then
 
-            clen = 1
+            a_pos = 1
 
             Do
                 Call Status_Fuss_Zeile(21, 0)
-                ' The search runs on a lowercased copy from clen on, so "<A " and "<a " both
+                ' The search runs on a lowercased copy from a_pos on, so "<A " and "<a " both
                 ' match. The loop ends only when no further "<a " is found.
-                clen = InStr(clen, LCase(cU), "<a ", CompareMethod.Text)
+                a_pos = InStr(a_pos, LCase(cU), "<a ", CompareMethod.Text)
 
-                If clen > 0 Then
+                If a_pos > 0 Then
                     Call Status_Fuss_Zeile(16, 0)
                     ' pos is the first ">" after the anchor start. If none follows, pos is 0, the
                     ' test below fails and the scan moves on by one character.
-                    pos = InStr(clen, cU, ">", CompareMethod.Text)
+                    pos = InStr(a_pos, cU, ">", CompareMethod.Text)
 
-                    If pos - clen > 1 Then
+                    If pos - a_pos > 1 Then
                         'einsprung vom endlosschleifen
                         'wenn HRef am ende ist
                         pos = pos + 1
                         ' pos was moved past ">", so the cut keeps the whole tag. For example, cU
-                        ' = x<a href="p.htm"> gives clen 2 and pos 18, so link_hyper is <a
+                        ' = x<a href="p.htm"> gives a_pos 2 and pos 18, so link_hyper is <a
                         ' href="p.htm"> (16 characters).
-                        link_hyper = Mid(cU, clen, pos - clen)
+                        link_hyper = Mid(cU, a_pos, pos - a_pos)
 
                         ' A second "<" before the ">" means the tag is broken or unterminated, so
                         ' the anchor is skipped.
@@ -312,14 +312,14 @@ Fehler:
 
                                 ' Together with the increment below, the next search starts right
                                 ' after this tag's ">", so its attributes are not scanned again.
-                                clen = pos - 1
+                                a_pos = pos - 1
                             End If
                         End If
                     End If
                 Else
                     Exit Do
                 End If
-                clen = clen + 1
+                a_pos = a_pos + 1
 
             Loop
         Else
