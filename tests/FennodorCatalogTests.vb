@@ -26,7 +26,7 @@ Public Class FennodorCatalogTests
     End Sub
 
     <Fact>
-    Public Sub M10_EditRecords_SavesTheEditsAndDeletesTheRecordsDeleted()
+    Public Sub EditRecords_SavesTheEditsAndDeletesTheRecordsDeleted()
         Start()
         Open(New frmeditsidecat(), Sub(f)
                                        Dim e = CType(f, frmeditsidecat)
@@ -46,11 +46,11 @@ Public Class FennodorCatalogTests
     End Sub
 
     <Fact>
-    Public Sub M11_Submit_SendsEachRecordToTheChosenLayout_MyEnginesAndIndexU()
+    Public Sub Submit_SendsEachRecordToTheChosenLayout_MyEnginesAndIndexU()
         Dim dir = Path.Combine(Path.GetTempPath(), "engine-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Start()
-        _OptiondatSys.Optiondat_Cleer() : _OptiondatSys.AddOptiondat(New optiondat()) : _OptiondatSys.SaveOptionDat()
+        _OptiondatSys.Optiondat_Clear() : _OptiondatSys.AddOptiondat(New optiondat()) : _OptiondatSys.SaveOptionDat()
         v_cEngUrl = "http://engine.example/add.php?" : v_cEngVbZ = "&" : v_cEngTi = "title=" : v_cEngTiMax = "5"
         v_cEngDesc = "description=" : v_cEngDescMax = "250" : v_cEngKeyw = "keywords=nothing" : v_cEngKeywMax = "100"
         v_cEngCate = "category=3" : v_cEngAddUrl = "url=" : v_cEngEmail = "email=" : v_cEngPass = "password=pw" : v_cEngAgb = "agb=1" : v_cEngWaitTime = "1"

@@ -12,7 +12,7 @@ Public Class FennodorCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M6_AddToTodoList_QueuesTheUrlsAndAppendsThemToTheActiveList()
+    Public Sub AddToTodoList_QueuesTheUrlsAndAppendsThemToTheActiveList()
         Start("http://a.example/")
         Dim f As New frmaddtodo()
         f.Show()
@@ -26,7 +26,7 @@ Public Class FennodorCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M6_EditTodoList_SavesTheEditedListToTheActiveFile()
+    Public Sub EditTodoList_SavesTheEditedListToTheActiveFile()
         Start("http://a.example/", "http://b.example/")
         Dim f As New frmeditTodo()
         f.Show()
@@ -38,7 +38,7 @@ Public Class FennodorCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M6_CreateTodoList_NeedsANameAndACategory_ThenTheWindowSwitchesToItAndDelDeletesIt()
+    Public Sub CreateTodoList_NeedsANameAndACategory_ThenTheWindowSwitchesToItAndDelDeletesIt()
         Start()
         Dim f As New FrmNewTodo()
         f.Show()
@@ -112,7 +112,7 @@ Public Class FennodorCrawlTests
         Assert.Equal({"p.htm", "a b.htm", "/x.html"}, {cExtractLink("href=""p.htm"" target=x>"), cExtractLink("HREF='a b.htm'>"), cExtractLink("href=/x.html>")})
         Assert.Equal({"http://www.site.example/dir/sub/p.htm", "http://www.site.example/x.html", "http://other.example/", "", "", ""},
                      {Urls_Bilden("sub/p.htm#top"), Urls_Bilden("/x.html"), Urls_Bilden("http://other.example/"), Urls_Bilden("mailto:a@b.example"), Urls_Bilden("javascript:go()"), Urls_Bilden("#top")})
-        Assert.Equal({True, True, False, False}, {cUrlCkeck("http://site.example/a"), cUrlCkeck("http://www.site.example/b"), cUrlCkeck("http://other.example/"), cUrlCkeck("")})
+        Assert.Equal({True, True, False, False}, {cUrlCheck("http://site.example/a"), cUrlCheck("http://www.site.example/b"), cUrlCheck("http://other.example/"), cUrlCheck("")})
         Assert.Equal({True, True, False}, {CheckFrontpage("http://s.example/_vti_cnf/a.htm"), cCheckCgiBin("http://s.example/cgi-bin/x.pl"), CheckFrontpage("http://s.example/vti.htm")})
         ' The options: file extensions, domain extensions, query strings, directory depth.
         v_IndEx = "htm, .html;php" : v_DomEx = ".example de" : v_cBoxquery = "Ja" : v_GBTxvz = "2"

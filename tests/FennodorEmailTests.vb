@@ -1,7 +1,7 @@
 Public Class FennodorEmailTests
 
     <Fact>
-    Public Sub M12_EmailOptions_AreSavedAndComeBack()
+    Public Sub EmailOptions_AreSavedAndComeBack()
         FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Bottom)
         Using New Dialogs(onDialog:=Sub(f)
                                        CType(f, fennodor.frmemail).CbTrenn.Text = "CRLF"
@@ -24,7 +24,7 @@ Public Class FennodorEmailTests
     End Sub
 
     <Fact>
-    Public Sub M12_AddressList_IsEditedAndExported()
+    Public Sub AddressList_IsEditedAndExported()
         FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Right)
         File.WriteAllLines(fennodor.datei_email_dat, {"a@x.example", "b@y.example"})
         fennodor.cEmailTrenn = ","
@@ -44,7 +44,7 @@ Public Class FennodorEmailTests
     End Sub
 
     <Fact>
-    Public Sub M13_GoogleExtract_AppendsTheResultUrlsToTheChosenList()
+    Public Sub GoogleExtract_AppendsTheResultUrlsToTheChosenList()
         Dim dir = FennodorStart.Prepare(fennodor.startup.cXpColorStyle_Left)
         Dim www = Path.Combine(dir, "srv", "www")
         Directory.CreateDirectory(Path.Combine(www, "a.example"))
@@ -72,7 +72,7 @@ Public Class FennodorEmailTests
     End Sub
 
     <Fact>
-    Public Sub M17_About_ShowsNameAndVersion()
+    Public Sub About_ShowsNameAndVersion()
         Dim frm As New fennodor.FrmAbout()
         frm.Show()
         Pump()

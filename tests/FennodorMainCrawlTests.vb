@@ -14,7 +14,7 @@ Public Class FennodorMainCrawlTests
         FennodorStart.Prepare(edition)
         fennodor.cWinPanelPosX = trial
         fennodor.cSkinColorBack = trial
-        fennodor._OptiondatSys.Optiondat_Cleer()
+        fennodor._OptiondatSys.Optiondat_Clear()
         fennodor._OptiondatSys.AddOptiondat(New fennodor.optiondat With {.itimeout = "10", .iwtime = "0", .imaxdat = "100", .iallurl = follow, .idatex = "htm html"})
         fennodor._OptiondatSys.SaveOptionDat()
         File.WriteAllLines(fennodor.datei_todo, urls)
@@ -62,7 +62,7 @@ Public Class FennodorMainCrawlTests
     End Function
 
     <Fact>
-    Public Sub M2_Crawl_IndexesTheSite_ReadsMetaAndDublinCore_FollowsLinks_FindsEmails()
+    Public Sub Crawl_IndexesTheSite_ReadsMetaAndDublinCore_FollowsLinks_FindsEmails()
         Dim f = Window(fennodor.startup.cXpColorStyle_Bottom, "Ja", {Home})
         Using server = Site()
             Assert.Equal({Res("22017")}, Crawl(f))
@@ -84,7 +84,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M2_Stop_WritesBackTheRest_M3_ClosingRefused_M19_ExitLockedDuringTheCrawl()
+    Public Sub Stop_WritesBackTheRest_ClosingRefused_ExitLockedDuringTheCrawl()
         Dim urls = Enumerable.Range(1, 100).Select(Function(i) "http://www.none.example/p" & i & ".html").ToArray()
         Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", urls)
         Using server = Site(), d As New Dialogs(DialogResult.Yes)
@@ -122,7 +122,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M2_StoppedInTheMiddleOfPagesAgainAndAgain_ALaterCrawlStillIndexes()
+    Public Sub StoppedInTheMiddleOfPagesAgainAndAgain_ALaterCrawlStillIndexes()
         Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home & "n0.html"})
         Using server = Site(), d As New Dialogs(DialogResult.Yes)
             ' A chain of pages of 40 KB each: a Stop cuts into a page that is being read.
@@ -147,7 +147,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M2_TrialMode_StopsAtFourDocuments_AlsoOnASecondCrawl()
+    Public Sub TrialMode_StopsAtFourDocuments_AlsoOnASecondCrawl()
         Dim pages = Enumerable.Range(1, 6).Select(Function(i) Home & "p" & i & ".html").ToArray()
         Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Nein", pages.Take(5).ToArray(), trial:=True)
         Using server = Site()
@@ -163,7 +163,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M7_ConsiderToggles_SwitchTheRulesOfTheNextCrawl()
+    Public Sub ConsiderToggles_SwitchTheRulesOfTheNextCrawl()
         Dim f = Window(fennodor.startup.cXpColorStyle_Bottom, "Ja", {Home})
         For Each item In {f.Mnu_Option_1, f.Mnu_Option_2, f.Mnu_Option_3, f.Mnu_Option_4, f.Mnu_Option_5}
             item.PerformClick()
@@ -181,7 +181,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M8_EmptyFiles_IndexTodoAll_OnlyAfterYes()
+    Public Sub EmptyFiles_IndexTodoAll_OnlyAfterYes()
         Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home})
         Dim files = {fennodor.datei_indexed, fennodor.datei_indexed_sich, fennodor.datei_catalog, fennodor.datei_cata_sich, fennodor.datei_sidecat,
                      fennodor.datei_sidecat_sich, fennodor.datei_index_control, fennodor.datei_todo_sich}
@@ -207,7 +207,7 @@ Public Class FennodorMainCrawlTests
     End Sub
 
     <Fact>
-    Public Sub M9_IndexView_CopiesTheIndexAndStartsTheViewer()
+    Public Sub IndexView_CopiesTheIndexAndStartsTheViewer()
         Dim f = Window(fennodor.startup.cXpColorStyle_Top, "Ja", {Home})
         Using d As New Dialogs()
             ClickLink(f.XpLink_View)

@@ -51,7 +51,7 @@ Public Class FennodorMainTests
     End Function
 
     <Fact>
-    Public Sub M1_EachEdition_HasItsPanelsMenusTitleRowsAndTheme()
+    Public Sub EachEdition_HasItsPanelsMenusTitleRowsAndTheme()
         For Each c In {(fennodor.startup.cXpColorStyle_Top, False, False, "1801"), (fennodor.startup.cXpColorStyle_Bottom, True, False, "11404"), (fennodor.startup.cXpColorStyle_Left, False, True, "11427"), (fennodor.startup.cXpColorStyle_Right, True, True, "11428")}
             Dim trial = c.Item1 = fennodor.startup.cXpColorStyle_Right
             Dim frm = Open(c.Item1, trial)
@@ -63,7 +63,7 @@ Public Class FennodorMainTests
     End Sub
 
     <Fact>
-    Public Sub M4_Resize_LaysOutThePanels()
+    Public Sub Resize_LaysOutThePanels()
         Dim frm = Open(fennodor.startup.cXpColorStyle_Bottom)
         Dim log = frm.XpBox_Log.Height
         Dim email = frm.XpBox_eMail.Height
@@ -74,7 +74,7 @@ Public Class FennodorMainTests
     End Sub
 
     <Fact>
-    Public Sub M5_OptionsFromMenuKeyAndLink_SettingsComeBack()
+    Public Sub OptionsFromMenuKeyAndLink_SettingsComeBack()
         Dim frm = Open()
         fennodor.startup.User_Export = 0
         Dim query = True
@@ -131,7 +131,7 @@ Public Class FennodorMainTests
     End Sub
 
     <Fact>
-    Public Sub M14_M15_LanguageSwitchesTheTexts_StyleIsKeptForTheNextStart()
+    Public Sub LanguageSwitchesTheTexts_StyleIsKeptForTheNextStart()
         Dim frm = Open()
         For Each c In {(frm.mGerman, fennodor.startup.CDe), (frm.mEnglisch, fennodor.startup.CUs)}
             c.Item1.PerformClick()
@@ -150,7 +150,7 @@ Public Class FennodorMainTests
     End Sub
 
     <Fact>
-    Public Sub M16_M18_HelpBookAndUpdateManager_AreStartedFromTheProgramFolder()
+    Public Sub HelpBookAndUpdateManager_AreStartedFromTheProgramFolder()
         Dim frm = Open()
         Assert.True(Starts(frm.mHelpcon, "ebook.exe"))
         Assert.True(Starts(frm.mHelpstart, "ebook.exe"))

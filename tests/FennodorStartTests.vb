@@ -23,7 +23,7 @@ Public Class FennodorStartTests
     End Sub
 
     <Fact>
-    Public Sub F1_FreshStart_TrialFormChecksItsFields_TheServerRefuses_NoMainWindow()
+    Public Sub FreshStart_TrialFormChecksItsFields_TheServerRefuses_NoMainWindow()
         Dim orderOffered = False
         Using server As New StandInServer(FreshStart())
             Using d As New Dialogs(onDialog:=Sub(f) f.BeginInvoke(Sub()
@@ -53,7 +53,7 @@ Public Class FennodorStartTests
     End Sub
 
     <Fact>
-    Public Sub F4_OrderForm_ChecksItsFields_TheServerAnswersUnpaid()
+    Public Sub OrderForm_ChecksItsFields_TheServerAnswersUnpaid()
         Dim folder = FreshStart()
         fennodor.startup.CheckConn = New fennodor.CheckInternetConnection()
         Dim stillOpen = False

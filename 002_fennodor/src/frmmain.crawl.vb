@@ -472,7 +472,7 @@ fehler:
 fehler: 
 		
 	End Function
-	Public Sub cPetS()
+	Public Sub cCrawlPages()
 		Dim abgezogen As String
 		Dim metaOk As Boolean
 		Dim StartP As Integer
@@ -691,7 +691,7 @@ fehler:
 					' or not it was indexed.
 					If v_CBoxurl = "Ja" Then
                         
-						cPetu(pageText)
+						cFollowLinks(pageText)
 						suche_link_frames(pageText)
                         
 					End If
@@ -758,7 +758,7 @@ fehler:
 	End Sub
 	
 	''' <summary>
-	''' Fetches sURL through its own request, separate from the response cPetS already holds. It
+	''' Fetches sURL through its own request, separate from the response cCrawlPages already holds. It
 	''' only counts bytes into azBytesRead and moves the bar. The caller must reset azBytesRead to 0
 	''' first, since this only adds to it. Any error returns Nothing with no message, leaving
 	''' iCheck as it was; the stream is closed on every way out, also when Stop aborts the thread.
@@ -781,7 +781,7 @@ fehler:
 
                 ' maxFileKb is compared with the raw byte total in azBytesRead, not a kilobyte
                 ' count, and a value of 0 or less turns the limit off. Once it is exceeded, iBytes
-                ' is forced to 0 so the loop ends after this chunk, and iCheck tells cPetS to drop
+                ' is forced to 0 so the loop ends after this chunk, and iCheck tells cCrawlPages to drop
                 ' the page.
                 If azBytesRead > maxFileKb Then
                     iBytes = 0

@@ -668,7 +668,7 @@ Err_h:
                 lvw.Items(5).SubItems(1).Text = Trim(TimeString)
                 pbar.Visible = True
 
-                Dim ts1 As New ThreadStart(AddressOf cPetS)
+                Dim ts1 As New ThreadStart(AddressOf cCrawlPages)
                 CrawlThread = New Thread(ts1)
                 CrawlThread.Start()
             Else

@@ -160,7 +160,7 @@ Fehler:
 
     End Function
 
-    Public Function cPetu(ByVal cU As String)
+    Public Function cFollowLinks(ByVal cU As String)
         On Error GoTo Fehler1
         Dim pos, a_pos As Long
         Dim k, r As Integer
@@ -243,7 +243,7 @@ Fehler:
 
                                 '###################################################
                                 'nur wenn action dom
-                                If frmoptiondat.cUrlCkeck(elink) = False Then
+                                If frmoptiondat.cUrlCheck(elink) = False Then
                                     elink = ""
                                 End If
                                 '###################################################
@@ -670,7 +670,7 @@ Fehler:
 
                             '###################################################
                             'nur wenn action dom
-                            If frmoptiondat.cUrlCkeck(elink) = False Then
+                            If frmoptiondat.cUrlCheck(elink) = False Then
                                 elink = ""
                             End If
                             '###################################################

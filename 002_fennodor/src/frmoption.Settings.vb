@@ -584,7 +584,7 @@ err_Rtn:
         aOptiondat.cGoosWaitTime = frmjeanie.v_cGoosWaitTime
         ' The order clear, add, save is required. Saving before the add would write without the
         ' record built above.
-        frmjeanie._OptiondatSys.Optiondat_Cleer()
+        frmjeanie._OptiondatSys.Optiondat_Clear()
         frmjeanie._OptiondatSys.AddOptiondat(aOptiondat)
         frmjeanie._OptiondatSys.SaveOptionDat()
 

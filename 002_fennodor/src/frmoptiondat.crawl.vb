@@ -1,5 +1,5 @@
 ''' <summary>
-''' What the crawl (frmmain.cPetS, cPetu, suche_link_frames) rests on: the URL gates, the links,
+''' What the crawl (frmmain.cCrawlPages, cFollowLinks, suche_link_frames) rests on: the URL gates, the links,
 ''' the meta tags, the filters and the record files. The files are UTF-8 text, one entry a line:
 ''' - datei_catalog: a catalogue record, its fields joined by a tab: key (a number), page URL,
 '''   title, short description, description, keywords, date, author, e-mail, category ("field=value"
@@ -106,7 +106,7 @@ Partial Module frmoptiondat
     End Function
 
     ''' <summary>True when the address lies in the domain being crawled (action_url).</summary>
-    Public Function cUrlCkeck(ByVal url As String) As Boolean
+    Public Function cUrlCheck(ByVal url As String) As Boolean
         Return cExtrDom(url) <> "" And cExtrDom(url) = cExtrDom(action_url)
     End Function
 

@@ -6,7 +6,7 @@ Public Class optiondataction
     Private Shared ReadOnly cXml As New System.Xml.Serialization.XmlSerializer(GetType(Generic.List(Of optiondat)))
     Private ReadOnly cList As New Generic.List(Of optiondat)
 
-    Public Sub Optiondat_Cleer()
+    Public Sub Optiondat_Clear()
         cList.Clear()
     End Sub
 
