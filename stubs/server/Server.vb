@@ -64,7 +64,9 @@ Module Server
             Log(req)
             Write(ctx, "Zahlung offen", "text/html")
         ElseIf host = "www.google.com" Then
-            Write(ctx, Results(If(req.QueryString("q"), "")), "text/html")
+            Dim query As String = req.QueryString("q")
+            If query Is Nothing Then query = ""
+            Write(ctx, Results(query), "text/html")
         Else
             Dim file = Path.Combine(_folder, "www", host, urlPath.TrimStart("/"c))
             If Directory.Exists(file) Then file = Path.Combine(file, "index.html")
@@ -82,9 +84,15 @@ Module Server
         Dim www = Path.Combine(_folder, "www")
         Dim page As New StringBuilder("<html><body>" & vbLf)
         If Directory.Exists(www) Then
-            For Each file In Directory.GetFiles(www, "*", SearchOption.AllDirectories).OrderBy(Function(f) f)
+            Dim files As String() = Directory.GetFiles(www, "*", SearchOption.AllDirectories)
+            Array.Sort(files)
+            For Each file In files
                 Dim text = IO.File.ReadAllText(file)
-                If words.All(Function(w) text.IndexOf(w, StringComparison.OrdinalIgnoreCase) >= 0) Then
+                Dim holdsAll As Boolean = True
+                For Each w In words
+                    If text.IndexOf(w, StringComparison.OrdinalIgnoreCase) < 0 Then holdsAll = False
+                Next
+                If holdsAll Then
                     page.Append("<a href=""http://" & file.Substring(www.Length + 1).Replace("\"c, "/"c) & """>" & Path.GetFileName(file) & "</a><br>" & vbLf)
                 End If
             Next
@@ -99,7 +107,13 @@ Module Server
         End If
         Dim ext = Path.GetExtension(file).ToLowerInvariant()
         Dim body = IO.File.ReadAllBytes(file)
-        ctx.Response.ContentType = If(ext = ".html" OrElse ext = ".htm", "text/html", If(ext = ".txt", "text/plain", "application/octet-stream"))
+        If ext = ".html" OrElse ext = ".htm" Then
+            ctx.Response.ContentType = "text/html"
+        ElseIf ext = ".txt" Then
+            ctx.Response.ContentType = "text/plain"
+        Else
+            ctx.Response.ContentType = "application/octet-stream"
+        End If
         ctx.Response.ContentLength64 = body.Length
         ctx.Response.OutputStream.Write(body, 0, body.Length)
     End Sub
@@ -113,7 +127,8 @@ Module Server
 
     ''' <summary>Appends the request (method, URL, body) to requests.log.</summary>
     Private Sub Log(ByVal req As HttpListenerRequest)
-        Dim body = If(req.HasEntityBody, New StreamReader(req.InputStream, req.ContentEncoding).ReadToEnd(), "")
+        Dim body As String = ""
+        If req.HasEntityBody Then body = New StreamReader(req.InputStream, req.ContentEncoding).ReadToEnd()
         IO.File.AppendAllText(Path.Combine(_folder, "requests.log"), req.HttpMethod & " " & req.RawUrl & vbLf & body & vbLf)
     End Sub
 
